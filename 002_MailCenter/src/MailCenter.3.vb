@@ -149,14 +149,6 @@ Partial Public Class MailCenter
         myclients()
     End Sub
 
-    Public Property csfilename() As String
-        Get
-            Return _csfilename
-        End Get
-        Set(ByVal value As String)
-            _csfilename = value
-        End Set
-    End Property
     Sub showBaloonTip(ByVal txt As String, ByVal ttl As String, ByVal icon As Int32)
         NotifyIcon1.BalloonTipText = txt
         NotifyIcon1.BalloonTipTitle = ttl

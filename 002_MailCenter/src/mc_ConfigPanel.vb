@@ -5,7 +5,7 @@ Public Class mc_ConfigPanel
     Private Sub mc_ConfigPanel_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Fields show whatever a newly constructed btmail reports.
-        Dim objMailClient As New MailCenter.btmail
+        Dim objMailClient As New btmail
 
         emladd.Text = objMailClient.UserName
         passwrd.Text = objMailClient.Password
@@ -19,7 +19,7 @@ Public Class mc_ConfigPanel
         ' to the user.
         If isValidForm() Then
 
-            Dim objMailClient As New MailCenter.btmail
+            Dim objMailClient As New btmail
 
             objMailClient.UserName = emladd.Text
             objMailClient.Password = passwrd.Text

@@ -311,8 +311,8 @@ Namespace MailCenterMembers
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
     Public Class McMembersSoapClient
-        Inherits System.ServiceModel.ClientBase(Of MailCenter.MailCenterMembers.McMembersSoap)
-        Implements MailCenter.MailCenterMembers.McMembersSoap
+        Inherits System.ServiceModel.ClientBase(Of MailCenterMembers.McMembersSoap)
+        Implements MailCenterMembers.McMembersSoap
         
         ''' <summary>
         ''' The parameterless form reads the endpoint for McMembersSoap from the application
@@ -351,19 +351,19 @@ Namespace MailCenterMembers
         ''' contract unchanged to the channel.
         ''' </summary>
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function MailCenterMembers_McMembersSoap_GetMember(ByVal request As MailCenter.MailCenterMembers.GetMemberRequest) As MailCenter.MailCenterMembers.GetMemberResponse Implements MailCenter.MailCenterMembers.McMembersSoap.GetMember
+        Public Function MailCenterMembers_McMembersSoap_GetMember(ByVal request As MailCenterMembers.GetMemberRequest) As MailCenterMembers.GetMemberResponse Implements MailCenterMembers.McMembersSoap.GetMember
             ' Service faults and transport failures surface from this call as exceptions. No
             ' failure is turned into a return value here.
             Return MyBase.Channel.GetMember(request)
         End Function
         
-        Public Function GetMember(ByVal uname As String) As MailCenter.MailCenterMembers.ZENRORIO_Member
-            Dim inValue As MailCenter.MailCenterMembers.GetMemberRequest = New MailCenter.MailCenterMembers.GetMemberRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.GetMemberRequestBody()
+        Public Function GetMember(ByVal uname As String) As MailCenterMembers.ZENRORIO_Member
+            Dim inValue As MailCenterMembers.GetMemberRequest = New MailCenterMembers.GetMemberRequest()
+            inValue.Body = New MailCenterMembers.GetMemberRequestBody()
             inValue.Body.uname = uname
             ' Calling through the interface cast routes into the explicit implementation above, so
             ' every request goes through the same channel call.
-            Dim retVal As MailCenter.MailCenterMembers.GetMemberResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).GetMember(inValue)
+            Dim retVal As MailCenterMembers.GetMemberResponse = CType(Me,MailCenterMembers.McMembersSoap).GetMember(inValue)
             ' Body is read without a check, so a reply with no body element raises
             ' NullReferenceException here. A returned GetMemberResult of Nothing is passed on to
             ' the caller as is.
@@ -371,7 +371,7 @@ Namespace MailCenterMembers
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function MailCenterMembers_McMembersSoap_UpdateMember(ByVal request As MailCenter.MailCenterMembers.UpdateMemberRequest) As MailCenter.MailCenterMembers.UpdateMemberResponse Implements MailCenter.MailCenterMembers.McMembersSoap.UpdateMember
+        Public Function MailCenterMembers_McMembersSoap_UpdateMember(ByVal request As MailCenterMembers.UpdateMemberRequest) As MailCenterMembers.UpdateMemberResponse Implements MailCenterMembers.McMembersSoap.UpdateMember
             Return MyBase.Channel.UpdateMember(request)
         End Function
         
@@ -379,32 +379,32 @@ Namespace MailCenterMembers
         ''' Whatever string the service returns is passed back unchanged. This method does not
         ''' interpret it.
         ''' </summary>
-        Public Function UpdateMember(ByVal MCUser As MailCenter.MailCenterMembers.ZENRORIO_Member) As String
-            Dim inValue As MailCenter.MailCenterMembers.UpdateMemberRequest = New MailCenter.MailCenterMembers.UpdateMemberRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.UpdateMemberRequestBody()
+        Public Function UpdateMember(ByVal MCUser As MailCenterMembers.ZENRORIO_Member) As String
+            Dim inValue As MailCenterMembers.UpdateMemberRequest = New MailCenterMembers.UpdateMemberRequest()
+            inValue.Body = New MailCenterMembers.UpdateMemberRequestBody()
             inValue.Body.MCUser = MCUser
-            Dim retVal As MailCenter.MailCenterMembers.UpdateMemberResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).UpdateMember(inValue)
+            Dim retVal As MailCenterMembers.UpdateMemberResponse = CType(Me,MailCenterMembers.McMembersSoap).UpdateMember(inValue)
             Return retVal.Body.UpdateMemberResult
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function MailCenterMembers_McMembersSoap_AddNewMember(ByVal request As MailCenter.MailCenterMembers.AddNewMemberRequest) As MailCenter.MailCenterMembers.AddNewMemberResponse Implements MailCenter.MailCenterMembers.McMembersSoap.AddNewMember
+        Public Function MailCenterMembers_McMembersSoap_AddNewMember(ByVal request As MailCenterMembers.AddNewMemberRequest) As MailCenterMembers.AddNewMemberResponse Implements MailCenterMembers.McMembersSoap.AddNewMember
             Return MyBase.Channel.AddNewMember(request)
         End Function
         
         ''' <summary>
         ''' As with UpdateMember, the result string is returned exactly as received.
         ''' </summary>
-        Public Function AddNewMember(ByVal MCUser As MailCenter.MailCenterMembers.ZENRORIO_Member) As String
-            Dim inValue As MailCenter.MailCenterMembers.AddNewMemberRequest = New MailCenter.MailCenterMembers.AddNewMemberRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.AddNewMemberRequestBody()
+        Public Function AddNewMember(ByVal MCUser As MailCenterMembers.ZENRORIO_Member) As String
+            Dim inValue As MailCenterMembers.AddNewMemberRequest = New MailCenterMembers.AddNewMemberRequest()
+            inValue.Body = New MailCenterMembers.AddNewMemberRequestBody()
             inValue.Body.MCUser = MCUser
-            Dim retVal As MailCenter.MailCenterMembers.AddNewMemberResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).AddNewMember(inValue)
+            Dim retVal As MailCenterMembers.AddNewMemberResponse = CType(Me,MailCenterMembers.McMembersSoap).AddNewMember(inValue)
             Return retVal.Body.AddNewMemberResult
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function MailCenterMembers_McMembersSoap_UserExist(ByVal request As MailCenter.MailCenterMembers.UserExistRequest) As MailCenter.MailCenterMembers.UserExistResponse Implements MailCenter.MailCenterMembers.McMembersSoap.UserExist
+        Public Function MailCenterMembers_McMembersSoap_UserExist(ByVal request As MailCenterMembers.UserExistRequest) As MailCenterMembers.UserExistResponse Implements MailCenterMembers.McMembersSoap.UserExist
             Return MyBase.Channel.UserExist(request)
         End Function
         
@@ -413,15 +413,15 @@ Namespace MailCenterMembers
         ''' from a free user name.
         ''' </summary>
         Public Function UserExist(ByVal uname As String) As Boolean
-            Dim inValue As MailCenter.MailCenterMembers.UserExistRequest = New MailCenter.MailCenterMembers.UserExistRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.UserExistRequestBody()
+            Dim inValue As MailCenterMembers.UserExistRequest = New MailCenterMembers.UserExistRequest()
+            inValue.Body = New MailCenterMembers.UserExistRequestBody()
             inValue.Body.uname = uname
-            Dim retVal As MailCenter.MailCenterMembers.UserExistResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).UserExist(inValue)
+            Dim retVal As MailCenterMembers.UserExistResponse = CType(Me,MailCenterMembers.McMembersSoap).UserExist(inValue)
             Return retVal.Body.UserExistResult
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function MailCenterMembers_McMembersSoap_EmailExist(ByVal request As MailCenter.MailCenterMembers.EmailExistRequest) As MailCenter.MailCenterMembers.EmailExistResponse Implements MailCenter.MailCenterMembers.McMembersSoap.EmailExist
+        Public Function MailCenterMembers_McMembersSoap_EmailExist(ByVal request As MailCenterMembers.EmailExistRequest) As MailCenterMembers.EmailExistResponse Implements MailCenterMembers.McMembersSoap.EmailExist
             Return MyBase.Channel.EmailExist(request)
         End Function
         
@@ -429,10 +429,10 @@ Namespace MailCenterMembers
         ''' A reply missing the result element returns False, the same as an unused address.
         ''' </summary>
         Public Function EmailExist(ByVal emailadd As String) As Boolean
-            Dim inValue As MailCenter.MailCenterMembers.EmailExistRequest = New MailCenter.MailCenterMembers.EmailExistRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.EmailExistRequestBody()
+            Dim inValue As MailCenterMembers.EmailExistRequest = New MailCenterMembers.EmailExistRequest()
+            inValue.Body = New MailCenterMembers.EmailExistRequestBody()
             inValue.Body.emailadd = emailadd
-            Dim retVal As MailCenter.MailCenterMembers.EmailExistResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).EmailExist(inValue)
+            Dim retVal As MailCenterMembers.EmailExistResponse = CType(Me,MailCenterMembers.McMembersSoap).EmailExist(inValue)
             Return retVal.Body.EmailExistResult
         End Function
         
@@ -441,7 +441,7 @@ Namespace MailCenterMembers
         ''' is told apart from the two-string overload only by its parameter type.
         ''' </summary>
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function LoginValidate(ByVal request As MailCenter.MailCenterMembers.LoginValidateRequest) As MailCenter.MailCenterMembers.LoginValidateResponse Implements MailCenter.MailCenterMembers.McMembersSoap.LoginValidate
+        Public Function LoginValidate(ByVal request As MailCenterMembers.LoginValidateRequest) As MailCenterMembers.LoginValidateResponse Implements MailCenterMembers.McMembersSoap.LoginValidate
             Return MyBase.Channel.LoginValidate(request)
         End Function
         
@@ -450,17 +450,17 @@ Namespace MailCenterMembers
         ''' message.
         ''' </summary>
         Public Function LoginValidate(ByVal uname As String, ByVal upass As String) As Boolean
-            Dim inValue As MailCenter.MailCenterMembers.LoginValidateRequest = New MailCenter.MailCenterMembers.LoginValidateRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.LoginValidateRequestBody()
+            Dim inValue As MailCenterMembers.LoginValidateRequest = New MailCenterMembers.LoginValidateRequest()
+            inValue.Body = New MailCenterMembers.LoginValidateRequestBody()
             inValue.Body.uname = uname
             inValue.Body.upass = upass
-            Dim retVal As MailCenter.MailCenterMembers.LoginValidateResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).LoginValidate(inValue)
+            Dim retVal As MailCenterMembers.LoginValidateResponse = CType(Me,MailCenterMembers.McMembersSoap).LoginValidate(inValue)
             ' A False here may mean a refused login or a reply that lacked the result element.
             Return retVal.Body.LoginValidateResult
         End Function
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function MailCenterMembers_McMembersSoap_LoginCount(ByVal request As MailCenter.MailCenterMembers.LoginCountRequest) As MailCenter.MailCenterMembers.LoginCountResponse Implements MailCenter.MailCenterMembers.McMembersSoap.LoginCount
+        Public Function MailCenterMembers_McMembersSoap_LoginCount(ByVal request As MailCenterMembers.LoginCountRequest) As MailCenterMembers.LoginCountResponse Implements MailCenterMembers.McMembersSoap.LoginCount
             Return MyBase.Channel.LoginCount(request)
         End Function
         
@@ -468,10 +468,10 @@ Namespace MailCenterMembers
         ''' A return of 0 may be a real count or a reply without the result element.
         ''' </summary>
         Public Function LoginCount(ByVal uname As String) As Integer
-            Dim inValue As MailCenter.MailCenterMembers.LoginCountRequest = New MailCenter.MailCenterMembers.LoginCountRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.LoginCountRequestBody()
+            Dim inValue As MailCenterMembers.LoginCountRequest = New MailCenterMembers.LoginCountRequest()
+            inValue.Body = New MailCenterMembers.LoginCountRequestBody()
             inValue.Body.uname = uname
-            Dim retVal As MailCenter.MailCenterMembers.LoginCountResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).LoginCount(inValue)
+            Dim retVal As MailCenterMembers.LoginCountResponse = CType(Me,MailCenterMembers.McMembersSoap).LoginCount(inValue)
             Return retVal.Body.LoginCountResult
         End Function
         
@@ -480,7 +480,7 @@ Namespace MailCenterMembers
         ''' parameter types.
         ''' </summary>
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
-        Public Function changepassword(ByVal request As MailCenter.MailCenterMembers.changepasswordRequest) As MailCenter.MailCenterMembers.changepasswordResponse Implements MailCenter.MailCenterMembers.McMembersSoap.changepassword
+        Public Function changepassword(ByVal request As MailCenterMembers.changepasswordRequest) As MailCenterMembers.changepasswordResponse Implements MailCenterMembers.McMembersSoap.changepassword
             Return MyBase.Channel.changepassword(request)
         End Function
         
@@ -489,12 +489,12 @@ Namespace MailCenterMembers
         ''' and npass at the call site still compiles, because all three are strings.
         ''' </summary>
         Public Function changepassword(ByVal uname As String, ByVal cpass As String, ByVal npass As String) As Boolean
-            Dim inValue As MailCenter.MailCenterMembers.changepasswordRequest = New MailCenter.MailCenterMembers.changepasswordRequest()
-            inValue.Body = New MailCenter.MailCenterMembers.changepasswordRequestBody()
+            Dim inValue As MailCenterMembers.changepasswordRequest = New MailCenterMembers.changepasswordRequest()
+            inValue.Body = New MailCenterMembers.changepasswordRequestBody()
             inValue.Body.uname = uname
             inValue.Body.cpass = cpass
             inValue.Body.npass = npass
-            Dim retVal As MailCenter.MailCenterMembers.changepasswordResponse = CType(Me,MailCenter.MailCenterMembers.McMembersSoap).changepassword(inValue)
+            Dim retVal As MailCenterMembers.changepasswordResponse = CType(Me,MailCenterMembers.McMembersSoap).changepassword(inValue)
             ' False covers both a change the service refused and a reply without the result
             ' element.
             Return retVal.Body.changepasswordResult

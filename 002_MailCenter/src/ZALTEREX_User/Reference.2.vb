@@ -31,14 +31,14 @@ Namespace ZALTEREX_User
             Me.results = results
         End Sub
         
-        Public ReadOnly Property Result() As MailCenter.ZALTEREX_User.ZENRORIO_Member
+        Public ReadOnly Property Result() As ZENRORIO_Member
             Get
                 ' Throws before any result is read: a TargetInvocationException wrapping Error if
                 ' the call failed, or InvalidOperationException if it was cancelled. Check Error
                 ' and Cancelled first to avoid the throw.
                 Me.RaiseExceptionIfNecessary
                 ' A reply without a member yields Nothing rather than an exception.
-                Return CType(Me.results(0),MailCenter.ZALTEREX_User.ZENRORIO_Member)
+                Return CType(Me.results(0),ZENRORIO_Member)
             End Get
         End Property
     End Class
