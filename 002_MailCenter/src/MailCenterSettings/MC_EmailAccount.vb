@@ -38,9 +38,9 @@ Module MC_EmailAccount
     Public Function mcSMTP_Acc(acc As Integer) As mcSMTPHost
         Dim mailaccount As New mcSMTPHost
 
-        mailaccount.EmailAddress = EmailAccnts(3, acc)
-        mailaccount.Password = EmailAccnts(4, acc)
-        mailaccount.SMTP_Server = EmailAccnts(5, acc)
+        mailaccount.EmailAddress = EmailAccnts.Rows(acc)(3)
+        mailaccount.Password = EmailAccnts.Rows(acc)(4)
+        mailaccount.SMTP_Server = EmailAccnts.Rows(acc)(5)
         Return mailaccount
     End Function
 
