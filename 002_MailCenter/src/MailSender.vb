@@ -19,11 +19,46 @@ Friend Class MailSender
         InitializeComponent()
     End Sub
 
+    ''' <summary>
+    ''' mailsender.exe &lt;campaign&gt; &lt;event&gt;, spaces in each name written as "+", as CampaignLauncher starts it.
+    ''' </summary>
     <STAThread()> _
-    Public Shared Sub Main()
+    Public Shared Sub Main(ByVal args() As String)
         Application.EnableVisualStyles()
-        Application.Run(New MailSender())
+        Dim sender As MailSender = FromArguments(args)
+        If sender Is Nothing Then
+            MsgBox("Usage: mailsender.exe <campaign> <event> of a saved event with an email account", MsgBoxStyle.Exclamation, "ZENMEZO MC Mail Sender")
+            Exit Sub
+        End If
+        Application.Run(sender)
     End Sub
+
+    ''' <summary>
+    ''' Builds the sender of one saved event, or returns Nothing when the arguments, the event or its
+    ''' account (SenderEmail, 1-based row of MailServersDT) are missing.
+    ''' </summary>
+    Public Shared Function FromArguments(ByVal args() As String) As MailSender
+        If args.Length <> 2 Then Return Nothing
+        Dim cmpEvent As ZENMEZOCampaign = New CampaignMethod(args(0).Replace("+", " ")).GetEvent(args(1).Replace("+", " "))
+        Dim accounts As DataTable = MailCenterSettings.MC_EmailAccount.MailServersDT()
+        If cmpEvent.EventName Is Nothing OrElse cmpEvent.SenderEmail < 1 OrElse cmpEvent.SenderEmail > accounts.Rows.Count Then Return Nothing
+        Dim folder As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\"
+        Dim clients As DataTable = New EmailFileMethod().GetMailListFile(folder & "MailList\" & cmpEvent.MailList)
+        ' Column 0 holds subject, body, sender and CC; each later column one recipient.
+        Dim list(3, clients.Rows.Count) As String
+        list(0, 0) = cmpEvent.Subject
+        list(1, 0) = My.Computer.FileSystem.ReadAllText(folder & "Emails\" & cmpEvent.EmailFile)
+        list(2, 0) = cmpEvent.SenderName & "<" & accounts.Rows(cmpEvent.SenderEmail - 1)(1) & ">"
+        list(3, 0) = String.Empty
+        For i As Integer = 1 To clients.Rows.Count
+            list(1, i) = clients.Rows(i - 1)(0) & "<" & clients.Rows(i - 1)(1) & ">"
+        Next
+        Dim attachments As AttachmentCollection = New MailMessage().Attachments
+        For Each attached As String In cmpEvent.AttachList
+            If IO.File.Exists(attached) Then attachments.Add(New Attachment(attached))
+        Next
+        Return New MailSender(list, attachments, cmpEvent.SenderEmail - 1, cmpEvent.IsHTML, cmpEvent.Priority)
+    End Function
 
     Public Sub New(ByVal SenderList As Object, ByVal attch As AttachmentCollection, ByVal inx As Integer, ByVal mhtml As Boolean, ByVal prrty As Integer)
         ' Set the form text
@@ -139,7 +174,6 @@ Friend Class MailSender
     Private Sub backgroundWorker1_DoWork(ByVal sender As Object, _
        ByVal e As System.ComponentModel.DoWorkEventArgs)
         ' Do some time-consuming work on this thread.
-        Dim tempCollect As New templateCollection
         Dim e_list = e.Argument
         Dim mailBody As String
         CancelProcess = False
@@ -197,9 +231,7 @@ Friend Class MailSender
             End If
 
 
-            If mailHTML Then
-                MM.Body = mailBody
-            End If
+            MM.Body = mailBody
 
 
             MM.Subject = e_list(0, 0)
