@@ -1,6 +1,6 @@
 Public Class BT_Login
     Dim csmf As New MailCenterMembers.McMembersSoapClient
-    Dim _online As New MailCenterMembers.ZENRORIO_Member
+    Dim _online As New ZALTEREX_User.ZENRORIO_Member
     Dim mu As New MailUser
     Dim mcr As New zenroRioReg
 
@@ -28,7 +28,7 @@ Public Class BT_Login
         Me.lblLoginStatus.Text = "Type Email and Password"
     End Sub
 
-    Public ReadOnly Property OnlineUser() As MailCenterMembers.ZENRORIO_Member
+    Public ReadOnly Property OnlineUser() As ZALTEREX_User.ZENRORIO_Member
         Get
             Return _online
         End Get

@@ -97,7 +97,7 @@ Public Class RegisterMailCenter
         SplitContainer1.Panel1Collapsed = False
         SplitContainer1.Panel2Collapsed = True
         Me.Height = 115
-        Dim memc As New MailCenterMembers.ZENRORIO_Member
+        Dim memc As New ZALTEREX_User.ZENRORIO_Member
         memc.Name = UserName.Text
         memc.EmailAdress = EmailAddress.Text
         memc.Password = PasswordTextBox.Text
@@ -135,7 +135,7 @@ Public Class RegisterMailCenter
         ' error and the form is restored.
         Dim madd As String = zenrorio_mem.AddNewMember(memc)
         If madd = "ok" Then
-            Dim mchost As New ZALTEREXHost.mcImageHostSoapClient
+            Dim mchost As New MailCenterHost.mcImageHost
             Dim servr As String = "host"
             If Not MailCenterSettings.CSMS_RegInfo.zenrorioActivate() Then
                 Dim trialx As MailCenterSettings.TrialVersion = MailCenterSettings.CSMS_RegInfo.GetTrial()

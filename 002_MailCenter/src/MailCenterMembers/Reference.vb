@@ -23,6 +23,367 @@ Namespace MailCenterMembers
         End Sub
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class GetMemberRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetMember", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As GetMemberRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As GetMemberRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class GetMemberRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public uname As String
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal uname As String)
+            MyBase.New
+            Me.uname = uname
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class GetMemberResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetMemberResponse", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As GetMemberResponseBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As GetMemberResponseBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class GetMemberResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public GetMemberResult As ZALTEREX_User.ZENRORIO_Member
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal GetMemberResult As ZALTEREX_User.ZENRORIO_Member)
+            MyBase.New
+            Me.GetMemberResult = GetMemberResult
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class UpdateMemberRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="UpdateMember", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As UpdateMemberRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As UpdateMemberRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class UpdateMemberRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public MCUser As ZALTEREX_User.ZENRORIO_Member
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal MCUser As ZALTEREX_User.ZENRORIO_Member)
+            MyBase.New
+            Me.MCUser = MCUser
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class UpdateMemberResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="UpdateMemberResponse", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As UpdateMemberResponseBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As UpdateMemberResponseBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class UpdateMemberResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public UpdateMemberResult As String
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal UpdateMemberResult As String)
+            MyBase.New
+            Me.UpdateMemberResult = UpdateMemberResult
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class AddNewMemberRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="AddNewMember", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As AddNewMemberRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As AddNewMemberRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class AddNewMemberRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public MCUser As ZALTEREX_User.ZENRORIO_Member
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal MCUser As ZALTEREX_User.ZENRORIO_Member)
+            MyBase.New
+            Me.MCUser = MCUser
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class AddNewMemberResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="AddNewMemberResponse", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As AddNewMemberResponseBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As AddNewMemberResponseBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class AddNewMemberResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public AddNewMemberResult As String
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal AddNewMemberResult As String)
+            MyBase.New
+            Me.AddNewMemberResult = AddNewMemberResult
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class UserExistRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="UserExist", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As UserExistRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As UserExistRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class UserExistRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public uname As String
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal uname As String)
+            MyBase.New
+            Me.uname = uname
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class UserExistResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="UserExistResponse", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As UserExistResponseBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As UserExistResponseBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class UserExistResponseBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(Order:=0)>  _
+        Public UserExistResult As Boolean
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal UserExistResult As Boolean)
+            MyBase.New
+            Me.UserExistResult = UserExistResult
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class EmailExistRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="EmailExist", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As EmailExistRequestBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As EmailExistRequestBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://memberservice.example/")>  _
+    Public Class EmailExistRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public emailadd As String
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal emailadd As String)
+            MyBase.New
+            Me.emailadd = emailadd
+        End Sub
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Public Class EmailExistResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="EmailExistResponse", [Namespace]:="http://memberservice.example/", Order:=0)>  _
+        Public Body As EmailExistResponseBody
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Sub New(ByVal Body As EmailExistResponseBody)
+            MyBase.New
+            Me.Body = Body
+        End Sub
+    End Class
+    
     ''' <summary>
     ''' With IsWrapped set to false, no operation wrapper element is added around the body. The Body
     ''' member's Name and Namespace alone become the outgoing XML element, so they must match what
@@ -357,7 +718,7 @@ Namespace MailCenterMembers
             Return MyBase.Channel.GetMember(request)
         End Function
         
-        Public Function GetMember(ByVal uname As String) As MailCenterMembers.ZENRORIO_Member
+        Public Function GetMember(ByVal uname As String) As ZALTEREX_User.ZENRORIO_Member
             Dim inValue As MailCenterMembers.GetMemberRequest = New MailCenterMembers.GetMemberRequest()
             inValue.Body = New MailCenterMembers.GetMemberRequestBody()
             inValue.Body.uname = uname
@@ -379,7 +740,7 @@ Namespace MailCenterMembers
         ''' Whatever string the service returns is passed back unchanged. This method does not
         ''' interpret it.
         ''' </summary>
-        Public Function UpdateMember(ByVal MCUser As MailCenterMembers.ZENRORIO_Member) As String
+        Public Function UpdateMember(ByVal MCUser As ZALTEREX_User.ZENRORIO_Member) As String
             Dim inValue As MailCenterMembers.UpdateMemberRequest = New MailCenterMembers.UpdateMemberRequest()
             inValue.Body = New MailCenterMembers.UpdateMemberRequestBody()
             inValue.Body.MCUser = MCUser
@@ -395,7 +756,7 @@ Namespace MailCenterMembers
         ''' <summary>
         ''' As with UpdateMember, the result string is returned exactly as received.
         ''' </summary>
-        Public Function AddNewMember(ByVal MCUser As MailCenterMembers.ZENRORIO_Member) As String
+        Public Function AddNewMember(ByVal MCUser As ZALTEREX_User.ZENRORIO_Member) As String
             Dim inValue As MailCenterMembers.AddNewMemberRequest = New MailCenterMembers.AddNewMemberRequest()
             inValue.Body = New MailCenterMembers.AddNewMemberRequestBody()
             inValue.Body.MCUser = MCUser
