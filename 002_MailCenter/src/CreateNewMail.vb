@@ -43,7 +43,7 @@ Public Class CreateNewMail
             ' Image 0 is used for the first category and image 1 for all the others.
             If ListBox1.SelectedIndex > 0 Then im = 1
             For Each F1 As String In F
-                filedir = F1.Split("\"c)
+                filedir = F1.Split(IO.Path.DirectorySeparatorChar)
                 ' After reversing, element 0 is the file name without its folder.
                 Array.Reverse(filedir)
                 FileName = filedir(0).Split("."c)

@@ -37,7 +37,8 @@ Module MC_EmailAccount
     ''' <remarks>Highly recommended to use method: getMailServer</remarks>
     Public Function mcSMTP_Acc(acc As Integer) As mcSMTPHost
         Dim mailaccount As New mcSMTPHost
-
+        ' Read again, so an account added in Options since the start is found.
+        EmailAccnts = MailServersDT()
         mailaccount.EmailAddress = EmailAccnts.Rows(acc)(3)
         mailaccount.Password = EmailAccnts.Rows(acc)(4)
         mailaccount.SMTP_Server = EmailAccnts.Rows(acc)(5)
