@@ -43,7 +43,7 @@ Public Class MailCenterDS
     End Function
 
     Function ConnectionString() As String
-        Return ("")
+        Return ("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\data\ContactBook.accdb")
     End Function
 
     ''' <summary>
