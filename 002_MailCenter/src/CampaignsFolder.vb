@@ -105,9 +105,9 @@ Public Class CampaignsFolder
             z = 0
             Dim rrr As String
             For Each rrr In CampaignList 'read DB file names
-                ' Splitting the path on "\" and reversing puts the file name first, e.g.
-                ' "...\Campaigns\Summer.mcc" gives biz(0) = "Summer.mcc".
-                biz = rrr.Split("\")
+                ' Splitting the path on the folder separator and reversing puts the file name
+                ' first, e.g. "...\Campaigns\Summer.mcc" gives biz(0) = "Summer.mcc".
+                biz = rrr.Split(IO.Path.DirectorySeparatorChar)
                 System.Array.Reverse(biz)
                 ' The item text is the file name up to its first dot, so "Summer.mcc" shows as
                 ' "Summer".
@@ -124,7 +124,7 @@ Public Class CampaignsFolder
         End Try
     End Sub
 
-    Private Sub NewCampaignsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewCampaignsToolStripMenuItem.Click, NewCampaignFolderToolStripMenuItem.Click
+    Private Sub NewCampaignsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewCampaignsToolStripMenuItem.Click, NewCampaignFolderToolStripMenuItem.Click, btnNew.Click
         ' The list is reloaded only when the dialog returns OK.
         Dim Res As DialogResult = CreateCampaign.ShowDialog
         If Res = Windows.Forms.DialogResult.OK Then
@@ -133,7 +133,7 @@ Public Class CampaignsFolder
 
     End Sub
 
-    Private Sub ListView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick, OpenCampaignsToolStripMenuItem.Click, OpenToolStripMenuItem.Click
+    Private Sub ListView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick, OpenCampaignsToolStripMenuItem.Click, OpenToolStripMenuItem.Click, btnOpen.Click
         ' Opens one campaign window for each selected item, keyed by the name without its
         ' extension.
         For Each lv As ListViewItem In ListView1.SelectedItems
