@@ -39,8 +39,8 @@ Public Class CampaignLauncher
     Private Sub CampaignLauncher_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadsender()
         If task = "new" Then
-            Eventdate.Text = Today
-            EventTime.Text = TimeOfDay
+            Eventdate.Value = Today
+            EventTime.Value = Now
             If SenderEmail.Items.Count > 0 Then SenderEmail.SelectedIndex = 0
             Label1.Text = String.Empty
             Label4.Text = String.Empty
@@ -73,8 +73,8 @@ Public Class CampaignLauncher
             Label4.Text = "Mail List count = " & MailList.Rows.Count
 
             cmpname.Text = myCmpEvent.EventName
-            Eventdate.Text = myCmpEvent.LaunchDate
-            EventTime.Text = myCmpEvent.LaunchTime
+            Eventdate.Value = DateTime.Parse(myCmpEvent.LaunchDate)
+            EventTime.Value = DateTime.Parse(myCmpEvent.LaunchTime)
             SenderName.Text = myCmpEvent.SenderName
             mailsubject.Text = myCmpEvent.Subject
             ' SenderEmail is stored 1-based. A stored 0 (saved with no account) gives index -1,
@@ -139,7 +139,7 @@ Public Class CampaignLauncher
         Dim emailfile As New System.Windows.Forms.OpenFileDialog
         emailfile.FileName = cmpemail.Text
         emailfile.DefaultExt = "htm"
-        emailfile.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\emails"
+        emailfile.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\Emails"
         emailfile.AddExtension = True
         emailfile.Title = "MailCenter Email Files"
         emailfile.Filter = "HTML files (*.htm *.html)|*.htm;*.html|Mail Center files (*.mcf)|*.mcf|Rich Text files (*.rtf)|*.rtf|Text files (*.txt)|*.txt|All files (*.*)|*.*"
@@ -152,7 +152,7 @@ Public Class CampaignLauncher
                 ' Preview and later loads rebuild the path from that folder. A copy that fails
                 ' because the file already exists is ignored, and this relies on the exception
                 ' message text.
-                FileIO.FileSystem.CopyFile(emailfile.FileName, FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\emails\" & System.IO.Path.GetFileName(emailfile.FileName))
+                FileIO.FileSystem.CopyFile(emailfile.FileName, FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\Emails\" & System.IO.Path.GetFileName(emailfile.FileName))
             Catch ex As Exception
                 If InStr(LCase(ex.Message), "already exist") = 0 Then
                     MsgBox(ex.Message)
@@ -169,7 +169,7 @@ Public Class CampaignLauncher
         Dim MailListfile As New System.Windows.Forms.OpenFileDialog
         MailListfile.FileName = cmpmaillist.Text
         MailListfile.DefaultExt = "raw"
-        MailListfile.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\maillist"
+        MailListfile.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\MailList"
         MailListfile.AddExtension = True
         MailListfile.Title = "MailCenter Mail List Files"
         MailListfile.Filter = "Email List files (*.raw)|*.raw|Mail Center files (*.bmc *.txt)|*.bmc;*.txt|All files (*.*)|*.*"
@@ -180,14 +180,14 @@ Public Class CampaignLauncher
             Try
                 ' Same copy rule as the email file: only the name is kept, and an existing copy is
                 ' not overwritten.
-                FileIO.FileSystem.CopyFile(MailListfile.FileName, FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\maillist\" & System.IO.Path.GetFileName(MailListfile.FileName))
+                FileIO.FileSystem.CopyFile(MailListfile.FileName, FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\MailList\" & System.IO.Path.GetFileName(MailListfile.FileName))
             Catch ex As Exception
                 If InStr(LCase(ex.Message), "already exist") = 0 Then
                     MsgBox(ex.Message)
                 End If
             End Try
             cmpmaillist.Text = System.IO.Path.GetFileName(MailListfile.FileName)
-            MailList = mfile.GetMailListFile(FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\maillist\" & cmpmaillist.Text)
+            MailList = mfile.GetMailListFile(FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\MailList\" & cmpmaillist.Text)
             myCmpEvent.MailList = cmpmaillist.Text
             Label3.Text = "Email List: " & MailList.Rows.Count & " Clients listed"
         End If
@@ -262,7 +262,7 @@ Public Class CampaignLauncher
 
     Public Sub SaveMailList()
         ' FileMode.Create overwrites any list already saved under the same event name.
-        Dim filePath As String = FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\maillist\" & myCmpEvent.EventName & ".raw"
+        Dim filePath As String = FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\MailList\" & myCmpEvent.EventName & ".raw"
         Dim FS As New IO.FileStream(filePath, IO.FileMode.Create, IO.FileAccess.Write)
         Dim sw As New IO.StreamWriter(FS)
         Dim mailadd As String = ""
@@ -441,7 +441,7 @@ Public Class CampaignLauncher
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Process.Start("IExplore.exe", FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\emails\" & cmpemail.Text)
+        Process.Start("IExplore.exe", FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\Emails\" & cmpemail.Text)
     End Sub
 
     ''' <summary>
@@ -503,7 +503,7 @@ Public Class CampaignLauncher
             Case 0
                 ' "Use File" loads the named list, or asks for one when no name is set yet.
                 If cmpmaillist.Text.Length > 0 Then
-                    MailList = mfile.GetMailListFile(FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\maillist\" & cmpmaillist.Text)
+                    MailList = mfile.GetMailListFile(FileIO.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\MailList\" & cmpmaillist.Text)
                 Else
                     OpenMailList()
                 End If
