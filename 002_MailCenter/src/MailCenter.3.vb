@@ -470,7 +470,7 @@ Partial Public Class MailCenter
                                     End If
                                 Else
                                     Dim connextstring As String() = New String() {contactsplit(0), contactsplit(1), "bad", contactsplit(3)}
-                                    BlockMailClients.Rows.Add(contactsplit)
+                                    BlockMailClients.Rows.Add(connextstring)
                                     badctr += 1
                                 End If
 

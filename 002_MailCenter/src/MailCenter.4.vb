@@ -592,7 +592,7 @@ Partial Public Class MailCenter
     Private Sub ToolStripComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
 
         BlockMailClients.ClearSelection()
-        Dim blok As String() = {"all", "err", "rep", "blk"}
+        Dim blok As String() = {"all", "err", "rep", "bad"}
         If ToolStripComboBox1.SelectedIndex = 0 Then
             BlockMailClients.SelectAll()
         Else

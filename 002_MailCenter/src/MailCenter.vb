@@ -36,6 +36,12 @@ Partial Public Class MailCenter
         ' This call is required by the designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
+        ' Rows are added as name, address, status and date. .NET drops a value that has no column,
+        ' Mono refuses it, so the date is kept in a hidden fourth column of each grid.
+        For Each grid As DataGridView In New DataGridView() {MailingClients, BlockMailClients}
+            grid.Columns.Add("Date", "Date")
+            grid.Columns(3).Visible = False
+        Next
 
     End Sub
 
