@@ -99,7 +99,7 @@ Public Class CampaignLauncher
                     mcAttach.Add(mcAttachFile)
                 End If
             Next
-
+            getAttachment()
         End If
         ' The image order built here must match the indexes returned by getIcon.
         cnfgListview()
@@ -232,9 +232,8 @@ Public Class CampaignLauncher
 
         Dim attachList As String = ""
         For Each myAttachment As Attachment In mcAttach
-            ' ContentDisposition.FileName holds only the bare file name, so the saved list carries
-            ' names, not full paths.
-            attachList &= myAttachment.ContentDisposition.FileName & ","
+            ' The file stream's name is the full path, which the load path and mailsender look for.
+            attachList &= CType(myAttachment.ContentStream, IO.FileStream).Name & ","
         Next
         ' "a.pdf,b.txt," becomes {"a.pdf", "b.txt"}. With no attachments the result is {""}, which
         ' the load path skips because no such file exists.
@@ -433,7 +432,7 @@ Public Class CampaignLauncher
         Dim logstat As String = mch.LogMailStatus(myCmpEvent.MailID, numClient, myCmpEvent.EventName)
         ' Process.Start returns immediately, so this dialog does not wait for the sending to
         ' finish.
-        Process.Start(Application.StartupPath & "\mailsender.exe", br_sets)
+        Process.Start(IO.Path.Combine(Application.StartupPath, "mailsender.exe"), br_sets)
     End Sub
 
     Private Sub Label8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label8.Click

@@ -188,6 +188,8 @@ Friend Class MailSender
 
             Dim attach As Attachment
             For Each attach In mcAttachment
+                ' Every message reads the same streams again from their start.
+                attach.ContentStream.Position = 0
                 MM.Attachments.Add(attach)
             Next
 
