@@ -11,6 +11,7 @@ Public Class DialogAnswerer
 
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private WithEvents ticker As New Timer With {.Interval = 150}
+    Private ReadOnly answered As New HashSet(Of Form)
     Public ReadOnly Messages As New List(Of String)
     Public MessageAnswer As DialogResult = DialogResult.Yes
     Public FileName As String
@@ -32,7 +33,8 @@ Public Class DialogAnswerer
                 Dim dialog = f.GetType().GetField("owner", Hidden).GetValue(f)
                 If TypeOf dialog Is FileDialog Then
                     CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = FileName
-                    CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick()
+                    Dim openSave = CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button)
+                    If answered.Add(f) Then f.BeginInvoke(New MethodInvoker(AddressOf openSave.PerformClick))
                 Else
                     CType(dialog, FolderBrowserDialog).SelectedPath = FolderPath
                     f.DialogResult = DialogResult.OK

@@ -450,7 +450,8 @@ Partial Public Class MailCenter
                         ' total. A kept line is read as name, email and two further fields, with
                         ' the email at index 1.
                         If UBound(contactsplit) > 0 Then
-
+                            ' Saved lists hold three fields a line; the fourth, the date, may be missing.
+                            If UBound(contactsplit) < 3 Then ReDim Preserve contactsplit(3)
                             contactsplit(1) = Trim(contactsplit(1))
 
                             ' The checks run in a fixed order: address format, then the
@@ -518,9 +519,10 @@ Partial Public Class MailCenter
 
 
                         contactsplit = Split(rline, "~")
-                        ' Each trash line is split into four fields. Any read error, including a
-                        ' missing trash file, ends loading silently and keeps the rows added so
-                        ' far.
+                        ' Trash lines hold three fields; the fourth, the date, may be missing. Any
+                        ' read error, including a missing trash file, ends loading silently and
+                        ' keeps the rows added so far.
+                        If UBound(contactsplit) < 3 Then ReDim Preserve contactsplit(3)
                         Dim column As String() = New String() {contactsplit(0), contactsplit(1), _
                                                                    contactsplit(2), contactsplit(3)}
                         BlockMailClients.Rows.Add(column)

@@ -373,9 +373,9 @@ Partial Public Class MailCenter
     End Sub
 
     ''' <summary>
-    ''' Each line holds four '~'-separated fields for the four block columns, e.g. "a~b~c~d". A
-    ''' missing file or a line with fewer than four fields stops loading with no message. Rows read
-    ''' before that stay.
+    ''' Each line holds '~'-separated fields for the block columns, e.g. "a~b~c", the date fourth
+    ''' when present. A missing file or a line without a "~" stops loading with no message. Rows
+    ''' read before that stay.
     ''' </summary>
     Private Sub ToolStripButton6_Click(sender As System.Object, e As System.EventArgs) Handles btnWorkSpace.Click
         'default block list
@@ -393,6 +393,7 @@ Partial Public Class MailCenter
                         Exit Do
                     End If
                     emls = Split(line, "~")
+                    If UBound(emls) < 3 Then ReDim Preserve emls(3)
                     Dim newblock() As String
                     newblock = New String() {emls(0), emls(1), emls(2), emls(3)}
                     BlockMailClients.Rows.Add(newblock)
@@ -500,9 +501,9 @@ Partial Public Class MailCenter
                 Dim i, j As Integer
                 Dim cntr As Integer = 0
 
-                For i = 0 To UBound(FLstmails) - 1
+                For i = 0 To UBound(FLstmails)
                     Dim found As Boolean = False
-                    For j = 0 To UBound(PLstmails) - 1
+                    For j = 0 To UBound(PLstmails)
                         If PLstmails(j) = FLstmails(i) Then
                             found = True
                             Exit For
