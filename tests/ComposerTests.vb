@@ -75,13 +75,18 @@ Public Class ComposerTests
     End Sub
 
     <Fact>
-    Public Sub PopulateMailLoadsTheNamedFile()
-        Dim file = IO.Path.GetTempFileName() & ".mcf"
-        IO.File.WriteAllText(file, "<html><body>Saved mail</body></html>")
-        composer.MailFileName = file
-        composer.PopulateMail()
+    Public Sub SaveWritesAnMcfFileThatOpenReadsBack()
+        Dim file = Path.Combine(Path.GetTempPath(), "composer-" & Guid.NewGuid().ToString("N") & ".mcf")
+        composer.MailBody.Text = "<html><body>Saved mail</body></html>"
+        Using answerer As New DialogAnswerer With {.FileName = file}
+            composer.btnSave.PerformClick()
+            composer.MailBody.Text = ""
+            composer.btnOpen.PerformClick()
+        End Using
+        Assert.Equal("<html><body>Saved mail</body></html>", IO.File.ReadAllText(file))
         IO.File.Delete(file)
         Assert.Equal("<html><body>Saved mail</body></html>", composer.MailBody.Text)
+        Assert.Equal(file, composer.MailFileName)
     End Sub
 
     <Fact>
