@@ -268,4 +268,15 @@ Public Class ComposerTests
         Assert.StartsWith("2-Cy<cy@x.test> Failed ", lines(1))
         Assert.Equal("**Completed List**", lines(2))
     End Sub
+
+    <Fact>
+    Public Sub SendWithNoAccountSaysSoAndOpensNoSender()
+        IO.File.Delete(accounts)
+        Using answerer As New DialogAnswerer With {.MessageAnswer = DialogResult.OK}
+            composer.btnSend.PerformClick()
+            Assert.Equal({"No SMTP Server found, go in option under setting to set up Email account."}, answerer.Messages)
+        End Using
+        Assert.Equal(-1, composer.MailFrom.SelectedIndex)
+        Assert.Empty(Application.OpenForms.OfType(Of MailSender))
+    End Sub
 End Class

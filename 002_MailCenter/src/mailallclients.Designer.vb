@@ -64,7 +64,7 @@ Partial Class mailallclients
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnNew, Me.btnOpen, Me.btnSave, Me.ToolStripSeparator1, Me.btnTag, Me.btnTable, Me.btnLink, Me.btnPicture, Me.btnForm, Me.btnInput, Me.ToolStripSeparator2, Me.btnPreview, Me.btnCampaign, Me.btnSmtp, Me.ToolStripSeparator3, Me.btnSend})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(760, 25)
+        Me.ToolStrip1.Size = New System.Drawing.Size(960, 25)
         Me.ToolStrip1.TabIndex = 0
         '
         'btnNew
@@ -181,7 +181,7 @@ Partial Class mailallclients
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 25)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(760, 60)
+        Me.Panel1.Size = New System.Drawing.Size(960, 60)
         Me.Panel1.TabIndex = 1
         '
         'Label1
@@ -234,7 +234,7 @@ Partial Class mailallclients
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.mailsubject.Location = New System.Drawing.Point(60, 33)
         Me.mailsubject.Name = "mailsubject"
-        Me.mailsubject.Size = New System.Drawing.Size(690, 20)
+        Me.mailsubject.Size = New System.Drawing.Size(890, 20)
         Me.mailsubject.TabIndex = 5
         '
         'SplitContainer3
@@ -252,7 +252,7 @@ Partial Class mailallclients
         'SplitContainer3.Panel2
         '
         Me.SplitContainer3.Panel2.Controls.Add(Me.ccs)
-        Me.SplitContainer3.Size = New System.Drawing.Size(760, 46)
+        Me.SplitContainer3.Size = New System.Drawing.Size(960, 46)
         Me.SplitContainer3.SplitterDistance = 54
         Me.SplitContainer3.TabIndex = 2
         '
@@ -272,7 +272,7 @@ Partial Class mailallclients
         Me.ccs.Multiline = True
         Me.ccs.Name = "ccs"
         Me.ccs.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.ccs.Size = New System.Drawing.Size(702, 46)
+        Me.ccs.Size = New System.Drawing.Size(902, 46)
         Me.ccs.TabIndex = 0
         '
         'MailBody
@@ -286,7 +286,7 @@ Partial Class mailallclients
         Me.MailBody.Multiline = True
         Me.MailBody.Name = "MailBody"
         Me.MailBody.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.MailBody.Size = New System.Drawing.Size(760, 429)
+        Me.MailBody.Size = New System.Drawing.Size(960, 429)
         Me.MailBody.TabIndex = 3
         Me.MailBody.WordWrap = False
         '
@@ -303,7 +303,7 @@ Partial Class mailallclients
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(760, 560)
+        Me.ClientSize = New System.Drawing.Size(960, 560)
         Me.Controls.Add(Me.MailBody)
         Me.Controls.Add(Me.SplitContainer3)
         Me.Controls.Add(Me.Panel1)

@@ -181,6 +181,7 @@ Public Class mailallclients
 
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         ' MailSender tells when there is no SMTP account; it is shown once a sender is chosen.
+        LoadSenders()
         Dim mailing As New MailSender(SendList(), New System.Net.Mail.MailMessage().Attachments, MailFrom.SelectedIndex, True, System.Net.Mail.MailPriority.Normal)
         If MailFrom.SelectedIndex >= 0 Then mailing.ShowDialog(Me)
     End Sub
