@@ -50,7 +50,7 @@ Namespace My
             ' Exit For means only the first argument is opened. The extension test ignores case.
             For Each arg In e.CommandLine
                 Dim ext = System.IO.Path.GetExtension(arg)
-                If LCase(ext) = ".mcf" Or LCase(ext) = ".raw" Then
+                If LCase(ext) = ".mcf" Or LCase(ext) = ".htm" Then
                     mailallclients.Show()
                     mailallclients.MailFileName = arg
                     mailallclients.PopulateMail()
