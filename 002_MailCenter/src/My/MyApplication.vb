@@ -50,7 +50,7 @@ Namespace My
             ' Exit For means only the first argument is opened. The extension test ignores case.
             For Each arg In e.CommandLine
                 Dim ext = System.IO.Path.GetExtension(arg)
-                If LCase(ext) = ".mcf" Or LCase(ext) = ".htm" Then
+                If LCase(ext) = ".mcf" Or LCase(ext) = ".raw" Then
                     mailallclients.Show()
                     mailallclients.MailFileName = arg
                     mailallclients.PopulateMail()
@@ -69,7 +69,7 @@ Namespace My
             ' The loop skips arguments with other extensions until one matches.
             For Each arg In e.CommandLine
                 Dim ext = System.IO.Path.GetExtension(arg)
-                If LCase(ext) = ".mcf" Or LCase(ext) = ".htm" Then
+                If LCase(ext) = ".mcf" Or LCase(ext) = ".raw" Then
                     mailallclients.MailFileName = arg
                     mailallclients.PopulateMail()
                     mailallclients.Show()
