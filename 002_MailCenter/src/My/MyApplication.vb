@@ -69,7 +69,7 @@ Namespace My
             ' The loop skips arguments with other extensions until one matches.
             For Each arg In e.CommandLine
                 Dim ext = System.IO.Path.GetExtension(arg)
-                If LCase(ext) = ".mcf" Or LCase(ext) = ".raw" Then
+                If LCase(ext) = ".mcf" Or LCase(ext) = ".htm" Then
                     mailallclients.MailFileName = arg
                     mailallclients.PopulateMail()
                     mailallclients.Show()
