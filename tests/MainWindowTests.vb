@@ -202,4 +202,90 @@ Public Class MainWindowTests
         Assert.Equal("AboutBox1", shown)
         Global.MailCenter.My.MyProject.Forms.ZALTEREXHelp.Close()
     End Sub
+
+    <Fact>
+    Public Sub TrialStartShowsDaysLeftAndBuyItem()
+        Assert.Equal("The Mailing Center Trial", window.NotifyIcon1.BalloonTipTitle)
+        Assert.Contains("You have 15 days to activate", window.NotifyIcon1.BalloonTipText)
+        Assert.Contains(window.MenuStrip1.Items.Cast(Of ToolStripItem), Function(i) i.Text = "Buy ZENMEZO Mail Center")
+        Dim shown As New List(Of String)
+        Using answerer As New DialogAnswerer With {.FormHandler = Sub(f)
+                                                                       shown.Add(f.GetType().Name)
+                                                                       f.DialogResult = DialogResult.Cancel
+                                                                   End Sub}
+            window.GetType().GetMethod("NotifyIcon1_BalloonTipClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {Nothing, EventArgs.Empty})
+            window.LogoutToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal({"LicenceKeyDialog", "BT_Login"}, shown)
+        Assert.Equal("Login", window.LogoutToolStripMenuItem.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OptionsAddEditAndDeleteAccounts()
+        Dim accounts = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter\MailServer.ini"
+        File.Delete(accounts)
+        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+            options.Show()
+            options.MailAccountsList.SelectedIndex = 0
+            options.AccName.Text = "me@example.com"
+            options.SendName.Text = "Me"
+            options.ACEmail.Text = "login"
+            options.acPassword.Text = "secret"
+            options.SMPTServer.Text = "127.0.0.1"
+            options.Apply_Button.PerformClick()
+            Assert.Equal({"1~me@example.com~Me~login~secret~127.0.0.1~25"}, File.ReadAllLines(accounts))
+            options.MailAccountsList.SelectedIndex = 1
+            options.MailAccountsList.SelectedIndex = 0
+            options.Apply_Button.PerformClick()
+            Assert.Equal({"AccName cannot be blank"}, answerer.Messages.Take(1))
+            options.MailAccountsList.SelectedIndex = 1
+            options.SendName.Text = "Renamed"
+            options.OK_Button.PerformClick()
+            Assert.Equal({"1~me@example.com~Renamed~login~secret~127.0.0.1~25"}, File.ReadAllLines(accounts))
+        End Using
+        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+            options.Show()
+            options.MailAccountsList.SelectedIndex = 0
+            options.MailAccountsList.SelectedIndex = 1
+            options.btnDelete.PerformClick()
+            Assert.Empty(File.ReadAllLines(accounts))
+        End Using
+        File.Delete(accounts)
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunStoresATrialRegistrationNumber()
+        Dim registration As New zenroRioReg
+        registration.RegNum = ""
+        Dim application As New Global.MailCenter.My.MyApplication
+        Dim config As New ZENRORIO_Config
+        config.Installed = "1"
+        application.GetType().GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(application,
+            {Nothing, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}))})
+        Dim expected = "ZENRORIO-169247358-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
+        Assert.Equal(expected, registration.RegNum)
+        application.GetType().GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(application,
+            {Nothing, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}))})
+        Assert.Equal(expected, registration.RegNum)
+    End Sub
+
+    <Fact>
+    Public Sub TrialFiguresFollowTheRegistrationNumber()
+        Dim registration As New zenroRioReg
+        Dim stamp = "-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-"
+        registration.RegNum = "ZENRORIO-169247358" & stamp & (Today.DayOfYear - 5)
+        Dim trial = MailCenterSettings.CSMS_RegInfo.GetTrial()
+        Assert.Equal({5.0, 10.0}, {trial.Duration, trial.TimeRemained})
+        Assert.False(trial.Expired)
+        Assert.Equal(Today.AddDays(15), trial.EndDate)
+        registration.RegNum = "ZENRORIO-169247358" & stamp & (Today.DayOfYear - 16)
+        Assert.True(MailCenterSettings.CSMS_RegInfo.GetTrial().Expired)
+        registration.RegNum = "ZENRORIO-1311811" & stamp & (Today.DayOfYear - 16)
+        trial = MailCenterSettings.CSMS_RegInfo.GetTrial()
+        Assert.Equal({14.0, True, False}, {trial.TimeRemained, trial.IsRegistered, trial.Expired})
+        registration.RegNum = "ZENRORIO-439770" & stamp & Today.DayOfYear
+        Assert.Null(MailCenterSettings.CSMS_RegInfo.GetTrial())
+        Assert.True(MailCenterSettings.CSMS_RegInfo.zenrorioActivate())
+        registration.RegNum = "ZENRORIO-169247358" & stamp & Today.DayOfYear
+    End Sub
 End Class
