@@ -715,7 +715,7 @@ Namespace MailCenterMembers
         Public Function MailCenterMembers_McMembersSoap_GetMember(ByVal request As MailCenterMembers.GetMemberRequest) As MailCenterMembers.GetMemberResponse Implements MailCenterMembers.McMembersSoap.GetMember
             ' Service faults and transport failures surface from this call as exceptions. No
             ' failure is turned into a return value here.
-            Return MyBase.Channel.GetMember(request)
+            Return WithoutSyncContext(Function() Me.Channel.GetMember(request))
         End Function
         
         Public Function GetMember(ByVal uname As String) As ZALTEREX_User.ZENRORIO_Member
@@ -750,7 +750,7 @@ Namespace MailCenterMembers
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
         Public Function MailCenterMembers_McMembersSoap_AddNewMember(ByVal request As MailCenterMembers.AddNewMemberRequest) As MailCenterMembers.AddNewMemberResponse Implements MailCenterMembers.McMembersSoap.AddNewMember
-            Return MyBase.Channel.AddNewMember(request)
+            Return WithoutSyncContext(Function() Me.Channel.AddNewMember(request))
         End Function
         
         ''' <summary>
@@ -766,7 +766,7 @@ Namespace MailCenterMembers
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
         Public Function MailCenterMembers_McMembersSoap_UserExist(ByVal request As MailCenterMembers.UserExistRequest) As MailCenterMembers.UserExistResponse Implements MailCenterMembers.McMembersSoap.UserExist
-            Return MyBase.Channel.UserExist(request)
+            Return WithoutSyncContext(Function() Me.Channel.UserExist(request))
         End Function
         
         ''' <summary>
@@ -783,7 +783,7 @@ Namespace MailCenterMembers
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
         Public Function MailCenterMembers_McMembersSoap_EmailExist(ByVal request As MailCenterMembers.EmailExistRequest) As MailCenterMembers.EmailExistResponse Implements MailCenterMembers.McMembersSoap.EmailExist
-            Return MyBase.Channel.EmailExist(request)
+            Return WithoutSyncContext(Function() Me.Channel.EmailExist(request))
         End Function
         
         ''' <summary>
@@ -803,7 +803,7 @@ Namespace MailCenterMembers
         ''' </summary>
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
         Public Function LoginValidate(ByVal request As MailCenterMembers.LoginValidateRequest) As MailCenterMembers.LoginValidateResponse Implements MailCenterMembers.McMembersSoap.LoginValidate
-            Return MyBase.Channel.LoginValidate(request)
+            Return WithoutSyncContext(Function() Me.Channel.LoginValidate(request))
         End Function
         
         ''' <summary>

@@ -98,7 +98,7 @@ Namespace ZENRORIORegService
         
         <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)>  _
         Public Function ZENRORIORegService_MailCenterRegServiceSoap_GetRegNumber(ByVal request As ZENRORIORegService.GetRegNumberRequest) As ZENRORIORegService.GetRegNumberResponse Implements ZENRORIORegService.MailCenterRegServiceSoap.GetRegNumber
-            Return MyBase.Channel.GetRegNumber(request)
+            Return WithoutSyncContext(Function() Me.Channel.GetRegNumber(request))
         End Function
         
         Public Function GetRegNumber(ByVal key As String, ByVal regnum As String, ByVal uname As String) As String
