@@ -149,12 +149,12 @@ Public Class BannerHTML
             ' name. upload.aspx is appended directly, so ImageUrl must already end with a path
             ' separator.
             vpath = vpath & "upload.aspx?uname=" & mycsMCReg.UserName & "&folder=" & Me.TreeView1.SelectedNode.Text
-            ' Empty user name and password, with progress UI shown and a 500 ms connection
-            ' timeout.
+            ' Empty user name and password, no progress window (Mono's VB runtime fails to
+            ' build it) and a 500 ms connection timeout.
             My.Computer.Network.UploadFile(Me.FileTextBox.Text, _
                         vpath, _
                         "", _
-                        "", True, 500)
+                        "", False, 500)
             Dim dt As DataTable
             If CSMS_RegInfo.zenrorioActivate Then
                 ' After a successful upload, the folder that received the file is reloaded so the
