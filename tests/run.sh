@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 dotnet build Tests.vbproj -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
 export MONO_IOMAP=all DISPLAY="${DISPLAY:-:99}"
 cd bin/Debug
-mono xunit.console.exe MailCenter.Tests.dll -noshadow -parallel none 2>&1 | tee xunit.out
+mono xunit.console.exe MailCenter.Tests.dll -noshadow -parallel none -appdomains denied 2>&1 | tee xunit.out
 read -r total errors failed skipped < <(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' xunit.out | tr -dc '0-9 \n' | tr -s ' ')
 total=${total:-0}; errors=${errors:-1}; failed=${failed:-0}; skipped=${skipped:-0}
 echo "$((total - errors - failed - skipped)) passed, $((failed + errors)) failed"
