@@ -31,11 +31,12 @@ Public Class ServiceTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For i = 0 To keys.Length - 1
-            For Each n In keys(i).GetValueNames().Where(Function(v) Not saved(i).ContainsKey(v))
-                keys(i).DeleteValue(n)
+            Dim key = keys(i), values = saved(i)
+            For Each n In key.GetValueNames().Where(Function(v) Not values.ContainsKey(v))
+                key.DeleteValue(n)
             Next
-            For Each v In saved(i)
-                keys(i).SetValue(v.Key, v.Value)
+            For Each v In values
+                key.SetValue(v.Key, v.Value)
             Next
         Next
         If savedHost Is Nothing Then File.Delete(hostFile) Else File.WriteAllText(hostFile, savedHost)
