@@ -68,12 +68,18 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub RegisteringStoresTheMemberCreatesItsHostAfterTheLicenceDialog()
-        Using form As New RegisterMailCenter, closer As New ModalCloser
+        Using form As New RegisterMailCenter, answerer As New DialogAnswerer
+            Dim dialogs As New List(Of String)
+            answerer.FormHandler = Sub(f)
+                                       dialogs.Add(f.Name)
+                                       f.DialogResult = DialogResult.Cancel
+                                   End Sub
             form.Show()
             Fill(form, name, name & "@mail.example")
             form.Submit.PerformClick()
-            ' The trial's licence dialog, then CreateMCHost's answer.
-            Assert.Equal({"LicenceKeyDialog", "ok"}, closer.Seen)
+            ' The trial's licence dialog ("Use trial"), then CreateMCHost's answer.
+            Assert.Equal({"LicenceKeyDialog"}, dialogs)
+            Assert.Equal({"ok"}, answerer.Messages)
             Assert.Equal(DialogResult.OK, form.DialogResult)
         End Using
         Assert.Equal(name, reg.UserName)
@@ -99,12 +105,12 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub ValidFormSaysSoWhenTheServiceIsUnreachable()
-        Using form As New RegisterMailCenter, closer As New ModalCloser
+        Using form As New RegisterMailCenter, answerer As New DialogAnswerer
             form.Show()
             PointAt(form, "zenrorio_mem")
             Fill(form, name, name & "@mail.example")
             Assert.False(form.ValidForm())
-            Assert.StartsWith("Cannot connect to server!", closer.Seen.Single())
+            Assert.StartsWith("Cannot connect to server!", answerer.Messages.Single())
         End Using
     End Sub
 
@@ -127,11 +133,11 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub LoginSaysSoWhenTheServiceIsUnreachable()
-        Using login As New BT_Login, closer As New ModalCloser
+        Using login As New BT_Login, answerer As New DialogAnswerer
             login.Show()
             PointAt(login, "csmf")
             login.LoginValidate(name, "secret1")
-            Assert.StartsWith("Connection Time out!", closer.Seen.Single())
+            Assert.StartsWith("Connection Time out!", answerer.Messages.Single())
             Assert.Equal("Connection Timeout.", login.lblLoginStatus.Text)
             Assert.False(login.MCLogin)
         End Using
@@ -140,11 +146,11 @@ Public Class ServiceTests
     <Fact>
     Public Sub ActivationIsRefusedAndTheCopyStaysATrial()
         Dim trial = reg.RegNum
-        Using dialog As New LicenceKeyDialog, closer As New ModalCloser
+        Using dialog As New LicenceKeyDialog, answerer As New DialogAnswerer
             dialog.Show()
             dialog.TextBox1.Text = "ABCD-1234-EFGH"
             dialog.OK_Button.PerformClick()
-            Assert.Equal({"invalid key"}, closer.Seen)
+            Assert.Equal({"invalid key"}, answerer.Messages)
             Assert.Equal("Enter Software Licence Key", dialog.Label1.Text)
         End Using
         Assert.Equal(trial, reg.RegNum)
@@ -156,11 +162,11 @@ Public Class ServiceTests
     <InlineData("already used", "Trial Version already registered")>
     <InlineData("blocked key", "blocked")>
     Public Sub RefusalWordsPickTheMessage(ByVal reply As String, ByVal shown As String)
-        Using service As New RegNumberReply(reply), dialog As New LicenceKeyDialog, closer As New ModalCloser
+        Using service As New RegNumberReply(reply), dialog As New LicenceKeyDialog, answerer As New DialogAnswerer
             dialog.Show()
             PointAt(dialog, "mckey", RegNumberReply.Address)
             dialog.OK_Button.PerformClick()
-            Assert.Equal({shown}, closer.Seen)
+            Assert.Equal({shown}, answerer.Messages)
         End Using
     End Sub
 
