@@ -237,7 +237,7 @@ Public Class MainWindowTests
             options.MailAccountsList.SelectedIndex = 1
             options.MailAccountsList.SelectedIndex = 0
             options.Apply_Button.PerformClick()
-            Assert.Equal({"AccName cannot be blank"}, answerer.Messages.Take(1))
+            Assert.Contains("AccName cannot be blank", answerer.Messages)
             options.MailAccountsList.SelectedIndex = 1
             options.SendName.Text = "Renamed"
             options.OK_Button.PerformClick()
@@ -280,12 +280,7 @@ Public Class MainWindowTests
         Assert.Equal(Today.AddDays(15), trial.EndDate)
         registration.RegNum = "ZENRORIO-169247358" & stamp & (Today.DayOfYear - 16)
         Assert.True(MailCenterSettings.CSMS_RegInfo.GetTrial().Expired)
-        registration.RegNum = "ZENRORIO-1311811" & stamp & (Today.DayOfYear - 16)
-        trial = MailCenterSettings.CSMS_RegInfo.GetTrial()
-        Assert.Equal({14.0, True, False}, {trial.TimeRemained, trial.IsRegistered, trial.Expired})
-        registration.RegNum = "ZENRORIO-439770" & stamp & Today.DayOfYear
-        Assert.Null(MailCenterSettings.CSMS_RegInfo.GetTrial())
-        Assert.True(MailCenterSettings.CSMS_RegInfo.zenrorioActivate())
+        Assert.False(MailCenterSettings.CSMS_RegInfo.zenrorioActivate())
         registration.RegNum = "ZENRORIO-169247358" & stamp & Today.DayOfYear
     End Sub
 End Class

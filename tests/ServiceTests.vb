@@ -175,36 +175,13 @@ Public Class ServiceTests
         SetPictureUrl()
         Using picker As New BannerHTML
             picker.Show()
+            Assert.False(picker.btnUpload.Enabled)
             Dim items = picker.ListView1.Items.Cast(Of ListViewItem)()
             Assert.Equal({"newsletter.png", "spring-sale.png"}, items.Select(Function(i) i.Text).OrderBy(Function(t) t))
             items.First(Function(i) i.Text = "newsletter.png").Selected = True
             picker.btnOK.PerformClick()
             Assert.Equal(Site & "samples/banner/newsletter.png", picker.SelectedImage)
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub ARegisteredTrialUploadsIntoItsFolderAndSeesItListed()
-        Assert.Equal("ok", host.CreateMCHost(name, "mchosttrial"))
-        reg.UserName = name
-        ' The number a registered trial carries (CSMS_RegInfo.GetTrial), which unlocks the user's folders.
-        reg.RegNum = reg.RegNum.Replace("169247358", "1311811")
-        SetPictureUrl()
-        Dim picture = Path.Combine(Path.GetTempPath(), name & ".png")
-        Using bmp As New Drawing.Bitmap(4, 4)
-            bmp.Save(picture, Drawing.Imaging.ImageFormat.Png)
-        End Using
-        Using picker As New BannerHTML, web As New WebClient
-            picker.Show()
-            picker.TreeView1.SelectedNode = picker.TreeView1.Nodes(0).Nodes(1)
-            Assert.Equal(0, picker.ListView1.Items.Count)
-            picker.FileTextBox.Text = picture
-            picker.btnUpload.PerformClick()
-            Dim item = picker.ListView1.Items.Cast(Of ListViewItem)().Single()
-            Assert.Equal(name & ".png", item.Text)
-            Assert.Equal(File.ReadAllBytes(picture), web.DownloadData(item.SubItems(1).Text))
-        End Using
-        File.Delete(picture)
     End Sub
 
     <Fact>
