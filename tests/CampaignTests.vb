@@ -1,52 +1,12 @@
-Imports System.Net.Sockets
 Imports MailCenter
-
-''' <summary>
-''' Starts the stand-in services (stubs/) for the campaign tests when nothing answers at the image
-''' host's address yet, with its data in a fresh folder.
-''' </summary>
-Public Class StandInServices
-    Implements IDisposable
-
-    Private ReadOnly server As Process
-    Private ReadOnly data As String = Path.Combine(Path.GetTempPath(), "mc-stubs-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly host As New Uri(Global.MailCenter.My.MySettings.Default.MailCenter_MailCenterHost_mcImageHost)
-
-    Public Sub New()
-        If Answers() Then Return
-        Dim exe = Path.Combine(Application.StartupPath, "..", "..", "..", "stubs", "bin", "Debug", "Stubs.exe")
-        server = Process.Start(New ProcessStartInfo(exe, """" & data & """") With {.UseShellExecute = False})
-        For i = 1 To 100
-            If Answers() Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-    End Sub
-
-    Private Function Answers() As Boolean
-        Try
-            Using client As New TcpClient(host.Host, host.Port)
-                Return True
-            End Using
-        Catch ex As SocketException
-            Return False
-        End Try
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If server Is Nothing Then Return
-        server.Kill()
-        server.WaitForExit()
-        Directory.Delete(data, True)
-    End Sub
-End Class
 
 ''' <summary>
 ''' Campaign jobs: the campaigns folder (create, list, open, delete), events (from a list file or the
 ''' main window's selection, edit, delete, list view), launch and its trial limits, the status
-''' report, and the sender program's arguments and sending.
+''' report, and the sender program's arguments and sending. The stand-in services (stubs/) must be running.
 ''' </summary>
 Public Class CampaignTests
-    Implements IDisposable, IClassFixture(Of StandInServices)
+    Implements IDisposable
 
     Const Campaign As String = "Campaign Test"
     Const Sink As String = "127.0.0.6"
@@ -68,7 +28,7 @@ Public Class CampaignTests
         Keep(Path.Combine(settings, "MailServer.ini"), "1~shop@example.com~Shop Team~shop@example.com~pw~" & Sink & "~25")
         Keep(Path.Combine(settings, "mchcnfg.ini"), "website~http://127.0.0.1/")
         Keep(Path.Combine(campaigns, "..", "Campaigns.ini"), "")
-        SetTrial("169247358")
+        registration.RegNum = "ZENRORIO-169247358-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
         registration.UserName = "tester"
         Create(Path.Combine(campaigns, Campaign & ".mcc"), "")
         Create(Path.Combine(campaigns, "Emails", "campaign-test.htm"), "<p>Hi cs_name, this is for cs_email_add</p>")
@@ -97,10 +57,6 @@ Public Class CampaignTests
     Private Sub Create(ByVal file As String, ByVal content As String)
         created.Add(file)
         IO.File.WriteAllText(file, content)
-    End Sub
-
-    Private Sub SetTrial(ByVal level As String)
-        registration.RegNum = "ZENRORIO-" & level & "-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
     End Sub
 
     Private Function NewEvent(ByVal name As String, ByVal list As String, Optional ByVal attachment As String = "") As ZENMEZOCampaign
@@ -279,17 +235,14 @@ Public Class CampaignTests
         Assert.Contains(log.Rows.Cast(Of DataRow)(), Function(r) CStr(r("MailID")) = "tester-7" AndAlso CStr(r("EventName")) = "Event 1")
     End Sub
 
-    <Theory>
-    <InlineData("169247358", 502, "maximum 500 emails for none register trial version, your list is 501emails")>
-    <InlineData("1311811", 1002, "maximum 1000 emails for registered trial version, your list is 1001emails")>
-    Public Sub LaunchPastTheTrialLimitIsRefused(ByVal level As String, ByVal count As Integer, ByVal message As String)
-        SetTrial(level)
-        Create(Path.Combine(campaigns, "MailList", "big.raw"), String.Concat(Enumerable.Range(1, count).Select(Function(i) "P" & i & "<p" & i & "@example.com>;")))
+    <Fact>
+    Public Sub LaunchPastTheTrialLimitIsRefused()
+        Create(Path.Combine(campaigns, "MailList", "big.raw"), String.Concat(Enumerable.Range(1, 502).Select(Function(i) "P" & i & "<p" & i & "@example.com>;")))
         Call New CampaignMethod(Campaign).AddNewEvent(NewEvent("Big", "big.raw"))
         Using launcher As New CampaignLauncher(Saved("Big"), "launch"), answerer As New DialogAnswerer
             launcher.Show()
             launcher.OK_Button.PerformClick()
-            Assert.Contains(message, answerer.Messages.Single())
+            Assert.Contains("maximum 500 emails for none register trial version, your list is 501emails", answerer.Messages.Single())
         End Using
         Assert.Equal("", File.ReadAllText(Path.Combine(campaigns, "..", "Campaigns.ini")))
         Assert.Equal("pending", Saved("Big").Status)

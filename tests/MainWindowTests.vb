@@ -50,4 +50,240 @@ Public Class MainWindowTests
         Assert.Equal("bad", window.BlockMailClients.Rows(1).Cells(2).Value)
         Assert.Equal("Add = 2 Err = 1 Bad = 1 rep = 1 Total = 5", window.mcstatus.Text)
     End Sub
+
+    <Fact>
+    Public Sub RawListAndCombineSortEntriesWithTheirTags()
+        File.WriteAllLines(Path.Combine(data, "filteredMail.bmf"), {"blocked@example.com"})
+        window.LoadRaw(WriteFile("a.raw", "Ann <ann@example.com>;bare@example.com;nonsense;bare@example.com;Blocked <blocked@example.com>;Last <last@example.com>"))
+        Assert.Equal({"ann@example.com", "bare@example.com"}, Addresses(window.MailingClients))
+        Assert.Equal({"---", "ok"}, window.MailingClients.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
+        Assert.Equal({"err", "rep", "bad"}, window.BlockMailClients.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
+        Assert.Equal("Add = 2 Err = 1 Bad = 1 Rep = 1 Total = 4", window.mcstatus.Text)
+        window.ToolStripComboBox1.SelectedIndex = 2
+        Assert.Equal({"bare@example.com"}, window.BlockMailClients.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+        Using answerer As New DialogAnswerer With {.FileName = WriteFile("b.txt", "Dee~dee@example.com~x~1")}
+            window.CombineListToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal({"ann@example.com", "bare@example.com", "dee@example.com"}, Addresses(window.MailingClients))
+        Dim dropped As New DataObject(DataFormats.FileDrop, New String() {WriteFile("c.bmc", "Fay~fay@example.com~x~1"), WriteFile("d.csv", "Gus~gus@example.com~x~1")})
+        window.GetType().GetMethod("Panel1_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {window.MailingClients, New DragEventArgs(dropped, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+        Assert.Equal("fay@example.com", Addresses(window.MailingClients).Last())
+    End Sub
+
+    <Fact>
+    Public Sub MissingListIsCreatedEmpty()
+        Dim missing = Path.Combine(work, "new.bmc")
+        window.csfilename = missing
+        window.XOpenMailFile()
+        Assert.True(File.Exists(missing))
+        Assert.Equal(0, window.MailingClients.Rows.Count)
+    End Sub
+
+    <Theory>
+    <InlineData("list.raw", "Ann<ann@example.com>;Bob<bob@example.com>;")>
+    <InlineData("list.bmc", "Ann~ann@example.com~new")>
+    <InlineData("list.txt", "Ann~ann@example.com~new")>
+    Public Sub SaveAsWritesTheFormatOfItsExtension(ByVal name As String, ByVal firstLine As String)
+        window.MailingClients.Rows.Add("Ann", "ann@example.com", "new")
+        window.MailingClients.Rows.Add("Bob", "bob@example.com", "new")
+        Dim target = Path.Combine(work, name)
+        Using answerer As New DialogAnswerer With {.FileName = target}
+            window.SaveAsToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal(firstLine, File.ReadAllLines(target)(0))
+        window.MailingClients.Rows.Clear()
+        window.XOpenMailFile()
+        Assert.Equal({"ann@example.com", "bob@example.com"}, Addresses(window.MailingClients))
+    End Sub
+
+    <Fact>
+    Public Sub AddContactChecksTheAddress()
+        Using answerer As New DialogAnswerer
+            window.cntct_email.Text = ""
+            window.btnAddtocntct.PerformClick()
+            window.cntct_email.Text = "wrong"
+            window.btnAddtocntct.PerformClick()
+            window.cntct_name.Text = "Eve"
+            window.cntct_email.Text = " eve@example.com "
+            window.btnAddtocntct.PerformClick()
+            window.cntct_email.Text = "eve@example.com"
+            window.btnAddtocntct.PerformClick()
+            Assert.Equal({"Email Address format error", "this Email address already in your list"}, answerer.Messages)
+        End Using
+        Assert.Equal(1, window.MailingClients.Rows.Count)
+        Assert.Equal({"Eve", "eve@example.com", "new"}, {window.MailingClients.Rows(0).Cells(0).Value, window.MailingClients.Rows(0).Cells(1).Value, window.MailingClients.Rows(0).Cells(2).Value})
+    End Sub
+
+    <Fact>
+    Public Sub RowsMoveBetweenGridsAndFindSelectsMatches()
+        window.MailingClients.Rows.Add("Ann", "ann@example.com", "new")
+        window.MailingClients.Rows.Add("Bob", "bob@other.org", "new")
+        window.MailingClients.ClearSelection()
+        window.MailingClients.Rows(1).Selected = True
+        window.RemoveFromListToolStripMenuItem.PerformClick()
+        Assert.Equal({"bob@other.org"}, Addresses(window.BlockMailClients))
+        window.searchtext.Text = "other"
+        window.btnFind.PerformClick()
+        Assert.Empty(window.MailingClients.SelectedCells)
+        Assert.Equal("bob@other.org", window.BlockMailClients.SelectedCells(0).Value)
+        window.BlockMailClients.Rows(0).Selected = True
+        window.AddToMailingListToolStripMenuItem.PerformClick()
+        Assert.Equal({"ann@example.com", "bob@other.org"}, Addresses(window.MailingClients))
+        window.SelectAllToolStripMenuItem.PerformClick()
+        Assert.Equal(2, window.MailingClients.SelectedRows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TrashKeepsDeletedRejectsUntilEmptied()
+        window.BlockMailClients.Rows.Add("Ann", "ann@example.com", "err", "d")
+        window.BlockMailClients.Rows.Add("Bob", "bob@example.com", "err", "d")
+        window.BlockMailClients.SelectAll()
+        window.btnDelete.PerformClick()
+        Assert.Equal({"Ann~ann@example.com~err", "Bob~bob@example.com~err"}, File.ReadAllLines(Path.Combine(data, "trashbin.txt")).OrderBy(Function(l) l))
+        window.btnTrashcan.PerformClick()
+        Assert.Equal({"ann@example.com", "bob@example.com"}, Addresses(window.BlockMailClients).OrderBy(Function(a) a))
+        window.btnEmptyBin.PerformClick()
+        Assert.Equal(0, window.BlockMailClients.Rows.Count)
+        Assert.Equal(0, New FileInfo(Path.Combine(data, "trashbin.txt")).Length)
+    End Sub
+
+    <Fact>
+    Public Sub FilterAddsMergesChecksAndExports()
+        Dim filter = Path.Combine(data, "filteredMail.bmf")
+        File.WriteAllLines(filter, {"old@example.com"})
+        window.BlockMailClients.Rows.Add("Old", "old@example.com", "bad", "d")
+        window.BlockMailClients.Rows.Add("New", "new@example.com", "err", "d")
+        window.BlockMailClients.SelectAll()
+        window.btnAddToFilter.PerformClick()
+        Assert.Equal("1 of 2 added successfully", window.mcstatus.Text)
+        Assert.Equal({"old@example.com", "new@example.com"}, File.ReadAllLines(filter))
+        Using answerer As New DialogAnswerer With {.FileName = WriteFile("more.bmf", "new@example.com", "more@example.com")}
+            window.ChangeMailListToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal("1 of 2 added successfully", window.mcstatus.Text)
+        Assert.Equal({"old@example.com", "new@example.com", "more@example.com"}, File.ReadAllLines(filter))
+        window.MailingClients.Rows.Add("More", "more@example.com", "new")
+        window.MailingClients.Rows.Add("Fine", "fine@example.com", "new")
+        window.CheckListToolStripMenuItem.PerformClick()
+        Assert.Equal({"more@example.com"}, window.MailingClients.SelectedCells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray())
+        window.ViewFilteredMailListToolStripMenuItem.PerformClick()
+        window.BlockMailClients.Rows.RemoveAt(0)
+        window.UpdateListToolStripMenuItem.PerformClick()
+        Assert.Equal({"new@example.com", "more@example.com"}, File.ReadAllLines(filter))
+        Dim exported = Path.Combine(work, "export.bmf")
+        Using answerer As New DialogAnswerer With {.FileName = exported}
+            window.ExportFilterToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal(File.ReadAllLines(filter), File.ReadAllLines(exported))
+    End Sub
+
+    <Fact>
+    Public Sub ReturnToSenderReadsFailedRecipients()
+        Dim bounces = Path.Combine(work, "bounces")
+        Directory.CreateDirectory(bounces)
+        File.WriteAllLines(Path.Combine(bounces, "1.eml"), {"From: mailer", "X-Failed-Recipients: gone@example.com", "X-Failed-Recipients: second@example.com"})
+        File.WriteAllLines(Path.Combine(bounces, "2.eml"), {"From: mailer", "Subject: hello"})
+        window.BlockMailClients.Rows.Add("Old", "old@example.com", "bad", "d")
+        Using answerer As New DialogAnswerer With {.FolderPath = bounces}
+            window.ReturnToSenderToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal({"gone@example.com"}, Addresses(window.BlockMailClients))
+        Assert.Equal({" gone", "bad"}, {window.BlockMailClients.Rows(0).Cells(0).Value, window.BlockMailClients.Rows(0).Cells(2).Value})
+    End Sub
+
+    <Fact>
+    Public Sub HelpAndAboutOpen()
+        window.UserGuideToolStripMenuItem.PerformClick()
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is Global.MailCenter.ZALTEREXHelp)
+        Dim shown As String = Nothing
+        Using answerer As New DialogAnswerer With {.FormHandler = Sub(f)
+                                                                       shown = f.GetType().Name
+                                                                       f.Close()
+                                                                   End Sub}
+            window.AboutToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal("AboutBox1", shown)
+        Global.MailCenter.My.MyProject.Forms.ZALTEREXHelp.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TrialStartShowsDaysLeftAndBuyItem()
+        Assert.Equal("The Mailing Center Trial", window.NotifyIcon1.BalloonTipTitle)
+        Assert.Contains("You have 15 days to activate", window.NotifyIcon1.BalloonTipText)
+        Assert.Contains(window.MenuStrip1.Items.Cast(Of ToolStripItem), Function(i) i.Text = "Buy ZENMEZO Mail Center")
+        Dim shown As New List(Of String)
+        Using answerer As New DialogAnswerer With {.FormHandler = Sub(f)
+                                                                       shown.Add(f.GetType().Name)
+                                                                       f.DialogResult = DialogResult.Cancel
+                                                                   End Sub}
+            window.GetType().GetMethod("NotifyIcon1_BalloonTipClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {Nothing, EventArgs.Empty})
+            window.LogoutToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal({"LicenceKeyDialog", "BT_Login"}, shown)
+        Assert.Equal("Login", window.LogoutToolStripMenuItem.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OptionsAddEditAndDeleteAccounts()
+        Dim accounts = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter\MailServer.ini"
+        File.Delete(accounts)
+        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+            options.Show()
+            options.MailAccountsList.SelectedIndex = 0
+            options.AccName.Text = "me@example.com"
+            options.SendName.Text = "Me"
+            options.ACEmail.Text = "login"
+            options.acPassword.Text = "secret"
+            options.SMPTServer.Text = "127.0.0.1"
+            options.Apply_Button.PerformClick()
+            Assert.Equal({"1~me@example.com~Me~login~secret~127.0.0.1~25"}, File.ReadAllLines(accounts))
+            options.MailAccountsList.SelectedIndex = 1
+            options.MailAccountsList.SelectedIndex = 0
+            options.Apply_Button.PerformClick()
+            Assert.Contains("AccName cannot be blank", answerer.Messages)
+            options.MailAccountsList.SelectedIndex = 1
+            options.SendName.Text = "Renamed"
+            options.OK_Button.PerformClick()
+            Assert.Equal({"1~me@example.com~Renamed~login~secret~127.0.0.1~25"}, File.ReadAllLines(accounts))
+        End Using
+        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+            options.Show()
+            options.MailAccountsList.SelectedIndex = 0
+            options.MailAccountsList.SelectedIndex = 1
+            options.btnDelete.PerformClick()
+            Assert.Empty(File.ReadAllLines(accounts))
+        End Using
+        File.Delete(accounts)
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunStoresATrialRegistrationNumber()
+        Dim registration As New zenroRioReg
+        registration.RegNum = ""
+        Dim application As New Global.MailCenter.My.MyApplication
+        Dim config As New ZENRORIO_Config
+        config.Installed = "1"
+        application.GetType().GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(application,
+            {Nothing, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}))})
+        Dim expected = "ZENRORIO-169247358-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
+        Assert.Equal(expected, registration.RegNum)
+        application.GetType().GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(application,
+            {Nothing, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}))})
+        Assert.Equal(expected, registration.RegNum)
+    End Sub
+
+    <Fact>
+    Public Sub TrialFiguresFollowTheRegistrationNumber()
+        Dim registration As New zenroRioReg
+        Dim stamp = "-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-"
+        registration.RegNum = "ZENRORIO-169247358" & stamp & (Today.DayOfYear - 5)
+        Dim trial = MailCenterSettings.CSMS_RegInfo.GetTrial()
+        Assert.Equal({5.0, 10.0}, {trial.Duration, trial.TimeRemained})
+        Assert.False(trial.Expired)
+        Assert.Equal(Today.AddDays(15), trial.EndDate)
+        registration.RegNum = "ZENRORIO-169247358" & stamp & (Today.DayOfYear - 16)
+        Assert.True(MailCenterSettings.CSMS_RegInfo.GetTrial().Expired)
+        Assert.False(MailCenterSettings.CSMS_RegInfo.zenrorioActivate())
+        registration.RegNum = "ZENRORIO-169247358" & stamp & Today.DayOfYear
+    End Sub
 End Class
