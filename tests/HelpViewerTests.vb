@@ -7,6 +7,7 @@ Public Class HelpViewerTests
             help.Show()
             Dim toc = help.TreeView1.Nodes(0).Nodes(1)
             Assert.Equal("Table Of Contents", toc.Text)
+            Assert.Contains(New helpbookXML().readtoc(), CStr(GetType(Mail_Center_Help.ZALTEREXHelp).GetField("HLPtoc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(help)))
             Assert.Equal("Mailing Lists", toc.Nodes(0).Text)
             Assert.Equal("Opening a list", toc.Nodes(0).Nodes(0).Text)
             help.TreeView1.SelectedNode = toc.Nodes(0).Nodes(0)

@@ -40,14 +40,14 @@ Public Class MainWindowTests
     <Fact>
     Public Sub OpenTildeListSortsEachEntry()
         File.WriteAllLines(Path.Combine(data, "filteredMail.bmf"), {"blocked@example.com"})
-        Dim list = WriteFile("clients.bmc", "Ann~ann@example.com~x~1", "Bob~not-an-address~x~2",
+        Dim list = WriteFile("clients.bmc", "Ann~ann@example.com~x~1", "Bob~not-an-address~x~2~five",
                              "Ann again~ann@example.com~x~3", "Blocked~blocked@example.com~x~4", "no tilde here", "Cy~cy@example.org~x~5")
         Using answerer As New DialogAnswerer With {.FileName = list}
             window.OpenToolStripMenuItem.PerformClick()
         End Using
         Assert.Equal({"ann@example.com", "cy@example.org"}, Addresses(window.MailingClients))
         Assert.Equal({"not-an-address", "blocked@example.com"}, Addresses(window.BlockMailClients))
-        Assert.Equal("bad", window.BlockMailClients.Rows(1).Cells(2).Value)
+        Assert.Equal({"err", "bad"}, {window.BlockMailClients.Rows(0).Cells(2).Value, window.BlockMailClients.Rows(1).Cells(2).Value})
         Assert.Equal("Add = 2 Err = 1 Bad = 1 rep = 1 Total = 5", window.mcstatus.Text)
     End Sub
 
@@ -273,17 +273,43 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CommandLineFileOpensInItsWindow()
+        Dim application As New Global.MailCenter.My.MyApplication
+        Dim config As New ZENRORIO_Config
+        config.Installed = "1"
+        Dim start = Sub(arg As String) application.GetType().GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(application,
+            {Nothing, New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({arg}))})
+        Dim forms = Global.MailCenter.My.MyProject.Forms
+        Dim list = WriteFile("two.bmc", "Ann~ann@example.com~new", "Bob~bob@example.com~new")
+        start(list)
+        Assert.Equal({"ann@example.com", "bob@example.com"}, Addresses(forms.MailCenter.MailingClients))
+        Assert.Equal("Mail Center - " & list, forms.MailCenter.Text)
+        forms.MailCenter.SaveToolStripMenuItem.PerformClick()
+        Assert.Equal(2, File.ReadAllLines(list).Length)
+        start(WriteFile("list.raw", "Cy <cy@example.com>;"))
+        Assert.Equal({"cy@example.com"}, Addresses(forms.MailCenter.MailingClients))
+        Dim mail = WriteFile("mail.htm", "<html>hello</html>")
+        start(mail)
+        Assert.Equal(mail, forms.mailallclients.MailFileName)
+        forms.mailallclients.Close()
+        forms.MailCenter.NotifyIcon1.Visible = False
+        forms.MailCenter.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub TrialFiguresFollowTheRegistrationNumber()
         Dim registration As New zenroRioReg
-        Dim stamp = "-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-"
-        registration.RegNum = "ZENRORIO-169247358" & stamp & (Today.DayOfYear - 5)
+        Dim begun = Function(d As Date) "ZENRORIO-169247358-" & Right(d.Year, 2) & "-" & d.Month & "-" & d.Day & "-" & d.DayOfYear
+        registration.RegNum = begun(Today.AddDays(-5))
         Dim trial = MailCenterSettings.CSMS_RegInfo.GetTrial()
         Assert.Equal({5.0, 10.0}, {trial.Duration, trial.TimeRemained})
         Assert.False(trial.Expired)
-        Assert.Equal(Today.AddDays(15), trial.EndDate)
-        registration.RegNum = "ZENRORIO-169247358" & stamp & (Today.DayOfYear - 16)
+        Assert.Equal(Today.AddDays(10), trial.EndDate)
+        registration.RegNum = begun(Today.AddDays(-16))
+        Assert.True(MailCenterSettings.CSMS_RegInfo.GetTrial().Expired)
+        registration.RegNum = begun(Today.AddYears(-1).AddDays(-5))
         Assert.True(MailCenterSettings.CSMS_RegInfo.GetTrial().Expired)
         Assert.False(MailCenterSettings.CSMS_RegInfo.zenrorioActivate())
-        registration.RegNum = "ZENRORIO-169247358" & stamp & Today.DayOfYear
+        registration.RegNum = begun(Today)
     End Sub
 End Class

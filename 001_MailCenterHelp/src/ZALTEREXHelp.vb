@@ -162,6 +162,8 @@ Partial Public Class ZALTEREXHelp
         ' Nodes(1) is the "toc" node, so this depends on the order of the nodes added in
         ' ReadTocTree.
         TreeView1.Nodes(0).Nodes(1).Expand()
+        HLPtoc = xml2html.Replace("{texthere}", helpbook.readtoc)
+        WebBrowser1.DocumentText = HLPtoc
 
     End Sub
     Public Sub ReadTocTree()
@@ -218,10 +220,12 @@ Partial Public Class ZALTEREXHelp
     End Sub
 
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        ' Level 1 nodes fall to Case Else and leave the page unchanged.
+        ' Level 1 shows the contents page for "Table Of Contents"; Introduction leaves the page unchanged.
         Select Case TreeView1.SelectedNode.Level
             Case 0
                 SelectManual()
+            Case 1
+                If TreeView1.SelectedNode.Name = "toc" Then WebBrowser1.DocumentText = HLPtoc
             Case 2
                 SelectIntro(TreeView1.SelectedNode.Text)
             Case 3

@@ -476,8 +476,8 @@ Partial Public Class MailCenter
                                 End If
 
                             Else
-                                Dim errexstring As String() = New String() {contactsplit(0), contactsplit(1), contactsplit(2), contactsplit(3)}
-                                BlockMailClients.Rows.Add(contactsplit)
+                                Dim errexstring As String() = New String() {contactsplit(0), contactsplit(1), "err", contactsplit(3)}
+                                BlockMailClients.Rows.Add(errexstring)
                                 errctr += 1
                             End If
 

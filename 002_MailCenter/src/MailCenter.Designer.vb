@@ -308,6 +308,7 @@ Partial Class MailCenter
         '
         'MailingClients
         '
+        Me.MailingClients.AllowDrop = True
         Me.MailingClients.AllowUserToAddRows = False
         Me.MailingClients.AllowUserToDeleteRows = False
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -604,7 +605,6 @@ Partial Class MailCenter
         '
         'StatusStrip1
         '
-        Me.StatusStrip1.BackColor = System.Drawing.Color.Transparent
         Me.StatusStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mcstatus, Me.mcPgBar, Me.ConnectStatus})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 555)
@@ -637,7 +637,6 @@ Partial Class MailCenter
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.BackColor = System.Drawing.Color.Transparent
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EditToolStripMenuItem, Me.MailSenderToolStripMenuItem1, Me.MyCampaignToolStripMenuItem, Me.MailFilterToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"

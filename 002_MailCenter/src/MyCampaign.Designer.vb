@@ -124,7 +124,6 @@ Partial Class MyCampaign
         '
         'StatusStrip1
         '
-        Me.StatusStrip1.BackColor = System.Drawing.Color.Transparent
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmpStatusLabel})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 334)
         Me.StatusStrip1.Name = "StatusStrip1"

@@ -45,14 +45,10 @@ Module CSMS_RegInfo
                 trialsettings.IsRegistered = True
         End Select
 
-        Try
-            trialsettings.StartDate = CDate(RegInfo(4) & "/" & RegInfo(3) & "/20" & RegInfo(2))
-        Catch ex As Exception
-            trialsettings.StartDate = CDate(RegInfo(3) & "/" & RegInfo(4) & "/20" & RegInfo(2))
-        End Try
+        trialsettings.StartDate = DateSerial("20" & RegInfo(2), RegInfo(3), RegInfo(4))
         trialsettings.RegNumber = RegInfo(1)
         trialsettings.EndDate = DateAdd(DateInterval.Day, days, trialsettings.StartDate)
-        trialsettings.Duration = Today.DayOfYear - RegInfo(5)
+        trialsettings.Duration = DateDiff(DateInterval.Day, trialsettings.StartDate, Today)
         trialsettings.TimeRemained = days - trialsettings.Duration
         If trialsettings.Duration > days Then trialsettings.Expired = True
         Return trialsettings

@@ -50,13 +50,14 @@ Namespace My
             ' Exit For means only the first argument is opened. The extension test ignores case.
             For Each arg In e.CommandLine
                 Dim ext = System.IO.Path.GetExtension(arg)
-                If LCase(ext) = ".mcf" Or LCase(ext) = ".raw" Then
+                If LCase(ext) = ".mcf" Or LCase(ext) = ".htm" Then
                     mailallclients.Show()
                     mailallclients.MailFileName = arg
                     mailallclients.PopulateMail()
                 Else
                     MailCenter.Show()
                     MailCenter.csfilename = arg
+                    MailCenter.XOpenMailFile()
                 End If
                 Exit For
             Next
