@@ -25,7 +25,7 @@ Public Class CampaignTests
             Directory.CreateDirectory(Path.Combine(campaigns, folder))
         Next
         Directory.CreateDirectory(settings)
-        Keep(Path.Combine(settings, "MailServer.ini"), "1~shop@example.com~Shop Team~shop@example.com~pw~" & Sink & "~25")
+        Keep(Path.Combine(settings, "MailServer.ini"), "1~shop@example.com~Shop Team~shop@example.com~pw~" & Sink & "~2527")
         Keep(Path.Combine(settings, "mchcnfg.ini"), "website~http://127.0.0.1/")
         Keep(Path.Combine(campaigns, "..", "Campaigns.ini"), "")
         registration.RegNum = "ZENRORIO-169247358-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
@@ -290,7 +290,7 @@ Public Class CampaignTests
 
     <Fact>
     Public Sub SenderSendsTheEventToEveryAddressOfItsList()
-        Using smtp As New SmtpSink(Sink), sender = MailSender.FromArguments({"Campaign+Test", "Event+1"})
+        Using smtp As New SmtpSink(Sink, 2527), sender = MailSender.FromArguments({"Campaign+Test", "Event+1"})
             sender.Show()
             Dim buttons = sender.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.OfType(Of Button)()
             buttons.Single(Function(b) b.Text = "&Go").PerformClick()

@@ -5,7 +5,7 @@ Imports MailCenter.MailCenterSettings
 
 ''' <summary>
 ''' The mail composer mailallclients, its tag dialogs and sending through MailSender to an SmtpSink
-''' on 127.0.0.51. Account 0 sends there, account 1 to 127.0.0.59, where nothing listens.
+''' on port 2527 of 127.0.0.51. Account 0 sends there, account 1 to 127.0.0.59, where nothing listens.
 ''' </summary>
 Public Class ComposerTests
     Implements IDisposable
@@ -16,7 +16,7 @@ Public Class ComposerTests
 
     Public Sub New()
         For Each host In {"127.0.0.51", "127.0.0.59"}
-            MC_EmailAccount.AddNewAccount(New mcAccounts With {.SendEmail = "shop@x.test", .SendName = "Shop", .LoginID = "shop@x.test", .Password = "pw", .SMTP_Server = host, .Port = "25"})
+            MC_EmailAccount.AddNewAccount(New mcAccounts With {.SendEmail = "shop@x.test", .SendName = "Shop", .LoginID = "shop@x.test", .Password = "pw", .SMTP_Server = host, .Port = "2527"})
         Next
         With forms.MailCenter.MailingClients
             .Rows.Add("Ann", "ann@x.test", "")
@@ -223,7 +223,7 @@ Public Class ComposerTests
         composer.MailBody.Text = "<p>Dear cs_name at cs_email_add</p>"
         composer.SendToList.SelectedIndex = 1
         composer.ccs.Text = "Dee<dee@x.test>;"
-        Using sink As New SmtpSink("127.0.0.51")
+        Using sink As New SmtpSink("127.0.0.51", 2527)
             Dim output = Send()
             Assert.Contains("1-Ann<ann@x.test> Sent ok", output)
             Assert.Contains("2-Cy<cy@x.test> Sent ok", output)
@@ -239,7 +239,7 @@ Public Class ComposerTests
         composer.MailBody.Text = "<p>Dear cs_name</p>"
         composer.SendToList.SelectedIndex = 0
         composer.ccs.Text = "a@x.test;b@x.test"
-        Using sink As New SmtpSink("127.0.0.51")
+        Using sink As New SmtpSink("127.0.0.51", 2527)
             Assert.Contains("1-a@x.test;b@x.test Sent ok", Send())
             Assert.Equal(1, sink.Messages.Count)
             Assert.Contains("Dear cs_name", sink.Messages(0))
@@ -251,7 +251,7 @@ Public Class ComposerTests
     Public Sub CancelStopsAfterTheMessageBeingSent()
         composer.MailBody.Text = "<p>News</p>"
         composer.SendToList.SelectedIndex = 2
-        Using sink As New SmtpSink("127.0.0.51")
+        Using sink As New SmtpSink("127.0.0.51", 2527)
             Dim output = Send(cancel:=True)
             Assert.Contains("1-Ann<ann@x.test> Sent ok", output)
             Assert.DoesNotContain("2-", output)

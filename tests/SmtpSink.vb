@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' Test helper: a small SMTP receiver on port 25 of a loopback address that keeps every message it is sent.
+''' Test helper: a small SMTP receiver on a port of a loopback address that keeps every message it is sent.
 ''' </summary>
 Public Class SmtpSink
     Implements IDisposable
@@ -10,8 +10,8 @@ Public Class SmtpSink
     Private ReadOnly listener As TcpListener
     Public ReadOnly Messages As New List(Of String)
 
-    Public Sub New(Optional ByVal address As String = "127.0.0.1")
-        listener = New TcpListener(IPAddress.Parse(address), 25)
+    Public Sub New(ByVal address As String, ByVal port As Integer)
+        listener = New TcpListener(IPAddress.Parse(address), port)
         listener.Start()
         Dim t As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
         t.Start()

@@ -245,12 +245,12 @@ Public Class OptionsPanelDialog
         _mchost.ImageUrl = PictureUrl.Text
     End Sub
 
-    Private Sub AccName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles AccName.LostFocus, SendName.LostFocus, ACEmail.LostFocus, acPassword.LostFocus, SMPTServer.LostFocus
+    Private Sub AccName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles AccName.LostFocus, SendName.LostFocus, ACEmail.LostFocus, acPassword.LostFocus, SMPTServer.LostFocus, smtpPort.LostFocus
         ' In add mode, Apply was already enabled when "new account" was selected.
         If editaccount Then Apply_Button.Enabled = True
     End Sub
 
-    Private Sub AccName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AccName.TextChanged, SendName.TextChanged, ACEmail.TextChanged, acPassword.TextChanged, SMPTServer.TextChanged
+    Private Sub AccName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AccName.TextChanged, SendName.TextChanged, ACEmail.TextChanged, acPassword.TextChanged, SMPTServer.TextChanged, smtpPort.TextChanged
         If MailAccountsList.SelectedIndex = 0 Then
             addacount = True
             editaccount = False

@@ -3,6 +3,7 @@ Public Class mcSMTPHost
     Public Property EmailAddress As String
     Public Property SMTP_Server As String
     Public Property Password As String
+    Public Property Port As String
 End Class
 Public Class mcAccounts
     Public Property ID As Integer
@@ -42,6 +43,7 @@ Module MC_EmailAccount
         mailaccount.EmailAddress = EmailAccnts.Rows(acc)(3)
         mailaccount.Password = EmailAccnts.Rows(acc)(4)
         mailaccount.SMTP_Server = EmailAccnts.Rows(acc)(5)
+        mailaccount.Port = EmailAccnts.Rows(acc)(6)
         Return mailaccount
     End Function
 
