@@ -3,7 +3,7 @@ Imports MailCenter
 ''' <summary>
 ''' Campaign jobs: the campaigns folder (create, list, open, delete), events (from a list file or the
 ''' main window's selection, edit, delete, list view), launch and its trial limits, the status
-''' report, and the sender program's arguments and sending. The stand-in services (stubs/) must be running.
+''' report, the status window's unsubscribe list and mail filter, and the sender program's arguments and sending. The stand-in services (stubs/) must be running.
 ''' </summary>
 Public Class CampaignTests
     Implements IDisposable
@@ -257,6 +257,22 @@ Public Class CampaignTests
                 Assert.Contains(report.ListView1.Items.Cast(Of ListViewItem)(), Function(i) i.Text = "tester-42" AndAlso i.SubItems(3).Text = "Report event")
             End Using
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnsubscribedAddressAlreadyInTheFilterIsNotAddedAgain()
+        Dim filter = Path.Combine(Application.StartupPath, "data", "filteredMail.bmf")
+        Keep(filter, "old@example.com" & vbLf & "gone@example.com")
+        Using box As New CampaignBox, answerer As New DialogAnswerer
+            box.Show()
+            box.UnsubscribeEmailsToolStripMenuItem.PerformClick()
+            Assert.True(box.MdiChildren(1).Visible)
+            Dim grid = box.MdiChildren(1).Controls.OfType(Of DataGridView)().Single()
+            grid.Rows.Clear()
+            grid.Rows.Add("tester-1", "Shop Team", "gone@example.com", "", "")
+            box.AddtoMailFilter.PerformClick()
+        End Using
+        Assert.Equal({"old@example.com", "gone@example.com"}, File.ReadAllLines(filter))
     End Sub
 
     <Fact>

@@ -156,7 +156,7 @@ Public Class CampaignBox
         ChildForm.Show()
     End Sub
 
-    Private Sub btnUnsubscribe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnsubscribe.Click
+    Private Sub btnUnsubscribe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnsubscribe.Click, UnsubscribeEmailsToolStripMenuItem.Click
         Dim myActiveMdiChild As Form
         myActiveMdiChild = Me.ActiveMdiChild
         ' Close() reports UserClosing, so if the active child is the Campaign form it is hidden
@@ -299,7 +299,7 @@ Public Class CampaignBox
         Dim canmove As Boolean
         For Each row As DataGridViewRow In myGrid.Rows
             canmove = False
-            For ep As Integer = 0 To UBound(allemail, 1) - 1
+            For ep As Integer = 0 To UBound(allemail, 1)
                 If allemail(ep) = row.Cells(2).Value Then
                     canmove = True
                     Exit For
