@@ -3,7 +3,7 @@ Imports MailCenter
 ''' <summary>
 ''' Campaign jobs: the campaigns folder (create, list, open, delete), events (from a list file or the
 ''' main window's selection, edit, delete, list view), launch and its trial limits, the status
-''' report, and the sender program's arguments and sending. The stand-in services (stubs/) must be running.
+''' report, the status window's unsubscribe list and mail filter, and the sender program's arguments and sending. The stand-in services (stubs/) must be running.
 ''' </summary>
 Public Class CampaignTests
     Implements IDisposable
@@ -25,7 +25,7 @@ Public Class CampaignTests
             Directory.CreateDirectory(Path.Combine(campaigns, folder))
         Next
         Directory.CreateDirectory(settings)
-        Keep(Path.Combine(settings, "MailServer.ini"), "1~shop@example.com~Shop Team~shop@example.com~pw~" & Sink & "~25")
+        Keep(Path.Combine(settings, "MailServer.ini"), "1~shop@example.com~Shop Team~shop@example.com~pw~" & Sink & "~2527")
         Keep(Path.Combine(settings, "mchcnfg.ini"), "website~http://127.0.0.1/")
         Keep(Path.Combine(campaigns, "..", "Campaigns.ini"), "")
         registration.RegNum = "ZENRORIO-169247358-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
@@ -260,6 +260,22 @@ Public Class CampaignTests
     End Sub
 
     <Fact>
+    Public Sub UnsubscribedAddressAlreadyInTheFilterIsNotAddedAgain()
+        Dim filter = Path.Combine(Application.StartupPath, "data", "filteredMail.bmf")
+        Keep(filter, "old@example.com" & vbLf & "gone@example.com")
+        Using box As New CampaignBox, answerer As New DialogAnswerer
+            box.Show()
+            box.UnsubscribeEmailsToolStripMenuItem.PerformClick()
+            Assert.True(box.MdiChildren(1).Visible)
+            Dim grid = box.MdiChildren(1).Controls.OfType(Of DataGridView)().Single()
+            grid.Rows.Clear()
+            grid.Rows.Add("tester-1", "Shop Team", "gone@example.com", "", "")
+            box.AddtoMailFilter.PerformClick()
+        End Using
+        Assert.Equal({"old@example.com", "gone@example.com"}, File.ReadAllLines(filter))
+    End Sub
+
+    <Fact>
     Public Sub CampaignMethodKeepsEventsByName()
         Dim events As New CampaignMethod(Campaign)
         Dim second = NewEvent("Event 2", "other.raw", "a.pdf")
@@ -290,7 +306,7 @@ Public Class CampaignTests
 
     <Fact>
     Public Sub SenderSendsTheEventToEveryAddressOfItsList()
-        Using smtp As New SmtpSink(Sink), sender = MailSender.FromArguments({"Campaign+Test", "Event+1"})
+        Using smtp As New SmtpSink(Sink, 2527), sender = MailSender.FromArguments({"Campaign+Test", "Event+1"})
             sender.Show()
             Dim buttons = sender.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.OfType(Of Button)()
             buttons.Single(Function(b) b.Text = "&Go").PerformClick()
