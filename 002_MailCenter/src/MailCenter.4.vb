@@ -34,7 +34,7 @@ Partial Public Class MailCenter
                         Exit Do
                     End If
                     em = Split(line, ";")
-                    cnt = UBound(em) - 1
+                    cnt = UBound(em)
                     For i = 0 To UBound(em) - 1
                         If InStr(em(i), "<") > 0 Then
                             eml = Split(Replace(em(i), ">", ""), "<")

@@ -279,6 +279,7 @@ Partial Class MailCenter
         '
         Me.cntct_name.Name = "cntct_name"
         Me.cntct_name.Size = New System.Drawing.Size(100, 28)
+        Me.cntct_name.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'lblemail
         '
@@ -290,6 +291,7 @@ Partial Class MailCenter
         '
         Me.cntct_email.Name = "cntct_email"
         Me.cntct_email.Size = New System.Drawing.Size(120, 28)
+        Me.cntct_email.TextBox.MinimumSize = New System.Drawing.Size(120, 0)
         '
         'ToolStripSeparator7
         '
@@ -927,6 +929,7 @@ Partial Class MailCenter
         '
         Me.searchtext.Name = "searchtext"
         Me.searchtext.Size = New System.Drawing.Size(200, 25)
+        Me.searchtext.TextBox.MinimumSize = New System.Drawing.Size(200, 0)
         '
         'btnFind
         '

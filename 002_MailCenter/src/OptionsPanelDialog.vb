@@ -10,11 +10,13 @@ Public Class OptionsPanelDialog
     Dim addacount As Boolean
     Dim editaccount As Boolean
     ''' <summary>
-    ''' Selecting an account fires TextChanged, which loads its fields and sets the mode flags. The
-    ''' resets at the end of Load run after that, so the dialog opens with Apply off and no pending
-    ''' add or edit.
+    ''' The dialog is reused, so Apply goes off before the account is selected: TextChanged then
+    ''' does not ask to apply what an earlier opening left pending. Selecting an account loads its
+    ''' fields and sets the mode flags; the resets at the end of Load run after that, so the dialog
+    ''' opens with Apply off and no pending add or edit.
     ''' </summary>
     Private Sub OptionsPanelDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Apply_Button.Enabled = False
         loadEmlAccnt()
         If MC_EmailAccount.MailServersDT().Rows.Count > 0 Then
             ' Index 0 is the "new account" entry, so index 1 is the first saved account. It exists
