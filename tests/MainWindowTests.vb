@@ -58,7 +58,7 @@ Public Class MainWindowTests
         Assert.Equal({"ann@example.com", "bare@example.com"}, Addresses(window.MailingClients))
         Assert.Equal({"---", "ok"}, window.MailingClients.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
         Assert.Equal({"err", "rep", "bad"}, window.BlockMailClients.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
-        Assert.Equal("Add = 2 Err = 1 Bad = 1 Rep = 1 Total = 4", window.mcstatus.Text)
+        Assert.Equal("Add = 2 Err = 1 Bad = 1 Rep = 1 Total = 5", window.mcstatus.Text)
         window.ToolStripComboBox1.SelectedIndex = 2
         Assert.Equal({"bare@example.com"}, window.BlockMailClients.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
         Using answerer As New DialogAnswerer With {.FileName = WriteFile("b.txt", "Dee~dee@example.com~x~1")}
@@ -68,6 +68,26 @@ Public Class MainWindowTests
         Dim dropped As New DataObject(DataFormats.FileDrop, New String() {WriteFile("c.bmc", "Fay~fay@example.com~x~1"), WriteFile("d.csv", "Gus~gus@example.com~x~1")})
         window.GetType().GetMethod("Panel1_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {window.MailingClients, New DragEventArgs(dropped, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
         Assert.Equal("fay@example.com", Addresses(window.MailingClients).Last())
+    End Sub
+
+    <Fact>
+    Public Sub AddNewContactsStoresEachContactAndListsTheBook()
+        File.Delete(Path.Combine(data, "ContactBook.accdb"))
+        For Each name In {"Carl", "Dora"}
+            Using answerer As New DialogAnswerer With {.FormHandler = Sub(f)
+                                                                           Dim book = CType(f, ContactBookForm)
+                                                                           book.ContactNameTextBox.Text = name
+                                                                           book.EmailAddressTextBox.Text = name.ToLower() & "@example.com"
+                                                                           book.CountryTextBox.Text = "UK"
+                                                                           book.OK_Button.PerformClick()
+                                                                       End Sub}
+                window.AddNewContactsToolStripMenuItem.PerformClick()
+            End Using
+        Next
+        Assert.Equal({"carl@example.com", "carl@example.com", "dora@example.com"}, Addresses(window.MailingClients))
+        Assert.Equal({"Carl", "cnt"}, {window.MailingClients.Rows(0).Cells(0).Value, window.MailingClients.Rows(0).Cells(2).Value})
+        Dim stored As New DataSet
+        Assert.Equal("UK", New MailCenterClients.MailCenterDS().MCDB(stored).Tables("ContactBook").Rows.Find(2)("Country"))
     End Sub
 
     <Fact>
@@ -253,6 +273,29 @@ Public Class MainWindowTests
             options.btnDelete.PerformClick()
             Assert.Empty(File.ReadAllLines(accounts))
         End Using
+        ' Settings > Options reuses one dialog: an account added with OK, then the dialog reopened.
+        Dim opened = 0
+        Using answerer As New DialogAnswerer With {.FormHandler = Sub(f)
+                                                                       Dim options = CType(f, OptionsPanelDialog)
+                                                                       opened += 1
+                                                                       If opened = 1 Then
+                                                                           options.MailAccountsList.SelectedIndex = 0
+                                                                           options.AccName.Text = "me@example.com"
+                                                                           options.SendName.Text = "Me"
+                                                                           options.ACEmail.Text = "login"
+                                                                           options.acPassword.Text = "secret"
+                                                                           options.SMPTServer.Text = "127.0.0.1"
+                                                                           options.OK_Button.PerformClick()
+                                                                       Else
+                                                                           options.Cancel_Button.PerformClick()
+                                                                       End If
+                                                                   End Sub}
+            window.OptionsToolStripMenuItem.PerformClick()
+            window.OptionsToolStripMenuItem.PerformClick()
+            Assert.Empty(answerer.Messages)
+            Assert.Equal(2, opened)
+        End Using
+        Assert.Single(File.ReadAllLines(accounts))
         File.Delete(accounts)
     End Sub
 
