@@ -247,14 +247,17 @@ Public Class MainWindowTests
     Public Sub OptionsAddEditAndDeleteAccounts()
         Dim accounts = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter\MailServer.ini"
         File.Delete(accounts)
+        Dim addAccount = Sub(options As OptionsPanelDialog)
+                             options.MailAccountsList.SelectedIndex = 0
+                             options.AccName.Text = "me@example.com"
+                             options.SendName.Text = "Me"
+                             options.ACEmail.Text = "login"
+                             options.acPassword.Text = "secret"
+                             options.SMPTServer.Text = "127.0.0.1"
+                         End Sub
         Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
             options.Show()
-            options.MailAccountsList.SelectedIndex = 0
-            options.AccName.Text = "me@example.com"
-            options.SendName.Text = "Me"
-            options.ACEmail.Text = "login"
-            options.acPassword.Text = "secret"
-            options.SMPTServer.Text = "127.0.0.1"
+            addAccount(options)
             options.Apply_Button.PerformClick()
             Assert.Equal({"1~me@example.com~Me~login~secret~127.0.0.1~25"}, File.ReadAllLines(accounts))
             options.MailAccountsList.SelectedIndex = 1
@@ -279,12 +282,7 @@ Public Class MainWindowTests
                                                                        Dim options = CType(f, OptionsPanelDialog)
                                                                        opened += 1
                                                                        If opened = 1 Then
-                                                                           options.MailAccountsList.SelectedIndex = 0
-                                                                           options.AccName.Text = "me@example.com"
-                                                                           options.SendName.Text = "Me"
-                                                                           options.ACEmail.Text = "login"
-                                                                           options.acPassword.Text = "secret"
-                                                                           options.SMPTServer.Text = "127.0.0.1"
+                                                                           addAccount(options)
                                                                            options.OK_Button.PerformClick()
                                                                        Else
                                                                            options.Cancel_Button.PerformClick()
