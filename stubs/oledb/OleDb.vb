@@ -11,23 +11,23 @@ Namespace Global.System.Data.OleDb
         Friend ReadOnly Inner As SqliteConnection
 
         ''' <summary>
-        ''' Takes the Data Source of an OLE DB connection string and makes the ContactBook table when the
-        ''' file lacks it.
+        ''' Takes the Data Source of an OLE DB connection string.
         ''' </summary>
         Public Sub New(ByVal connectionString As String)
             Dim source As String = connectionString.Substring(connectionString.IndexOf("Data Source=") + 12).Split(";"c)(0)
             ' SQLite is native code, which MONO_IOMAP does not reach.
             Inner = New SqliteConnection("Data Source=" & source.Replace("\", "/"))
+        End Sub
+
+        ''' <summary>
+        ''' Opens the file and makes the ContactBook table when the file lacks it.
+        ''' </summary>
+        Public Sub Open()
             Inner.Open()
             Using create As New SqliteCommand("CREATE TABLE IF NOT EXISTS ContactBook (ContactID INTEGER PRIMARY KEY AUTOINCREMENT, " &
                                               "ContactName TEXT, EmailAddress TEXT, Street TEXT, City TEXT, Province TEXT, Country TEXT)", Inner)
                 create.ExecuteNonQuery()
             End Using
-            Inner.Close()
-        End Sub
-
-        Public Sub Open()
-            Inner.Open()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -37,22 +37,16 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbCommand
         Friend ReadOnly Inner As SqliteCommand
-        Private _connection As OleDbConnection
+        Public ReadOnly Property Connection As OleDbConnection
 
         Public Sub New(ByVal queryString As String, ByVal connection As OleDbConnection)
             Inner = New SqliteCommand(queryString, connection.Inner)
-            _connection = connection
+            Me.Connection = connection
         End Sub
 
         Friend Sub New(ByVal command As SqliteCommand)
             Inner = command
         End Sub
-
-        Public ReadOnly Property Connection() As OleDbConnection
-            Get
-                Return _connection
-            End Get
-        End Property
 
         Public Function ExecuteReader(ByVal behavior As CommandBehavior) As OleDbDataReader
             Return New OleDbDataReader(Inner.ExecuteReader(behavior))
