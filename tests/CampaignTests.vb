@@ -113,10 +113,13 @@ Public Class CampaignTests
     <Fact>
     Public Sub DeletedCampaignLeavesTheFolder()
         Create(Path.Combine(campaigns, "Campaign Test Old.mcc"), "")
+        Create(Path.Combine(campaigns, "Campaign Test 1.5.mcc"), "")
         Using folder = ShownFolder(), answerer As New DialogAnswerer
             SelectItem(folder.ListView1, "Campaign Test Old")
+            SelectItem(folder.ListView1, "Campaign Test 1.5")
             folder.btnDelete.PerformClick()
             Assert.False(File.Exists(Path.Combine(campaigns, "Campaign Test Old.mcc")))
+            Assert.False(File.Exists(Path.Combine(campaigns, "Campaign Test 1.5.mcc")))
             Assert.DoesNotContain("Campaign Test Old", folder.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
         End Using
     End Sub
@@ -256,6 +259,8 @@ Public Class CampaignTests
             Using report = OpenForm(Of LogStatusFolder)()
                 Assert.Contains(report.ListView1.Items.Cast(Of ListViewItem)(), Function(i) i.Text = "tester-42" AndAlso i.SubItems(3).Text = "Report event")
             End Using
+            folder.StatusFolder("tester-42")
+            Assert.Equal(View.Details, folder.ListView1.View)
         End Using
     End Sub
 

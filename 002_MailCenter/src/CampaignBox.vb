@@ -16,6 +16,7 @@ Public Class CampaignBox
     End Sub
 
     Private Sub Campaign_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If e.RowIndex < 0 Then Exit Sub
         If MailCenterSettings.CSMS_RegInfo.zenrorioActivate = True Then
 
             Dim dg As DataGridView = sender

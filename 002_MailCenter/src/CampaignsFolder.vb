@@ -36,8 +36,8 @@ Public Class CampaignsFolder
         Next
         ListView1.View = View.Details
         Dim tbl As DataTable = MCHost.GetLogStatus(rgi.UserName)
-        ' Any row failure, including a Nothing table, ends the loop quietly; rows added before it
-        ' stay in the list.
+        ' Any row failure, including a Nothing table, ends the loop with a message; rows added
+        ' before it stay in the list.
         Try
             For Each row As DataRow In tbl.Rows
 
@@ -50,7 +50,7 @@ Public Class CampaignsFolder
                 ListView1.Items.Add(Itm)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub StatusFolder(ByVal MailID As String)
@@ -66,7 +66,7 @@ Public Class CampaignsFolder
         For Each item1 In cols
             ListView1.Columns.Add(item1)
         Next
-        ListView1.View = View.LargeIcon
+        ListView1.View = View.Details
         Dim tbl As DataTable = MCHost.GetMailStatus(rgi.UserName, MailID)
         Try
             For Each row As DataRow In tbl.Rows
@@ -80,7 +80,7 @@ Public Class CampaignsFolder
                 ListView1.Items.Add(Itm)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -109,11 +109,11 @@ Public Class CampaignsFolder
                 ' first, e.g. "...\Campaigns\Summer.mcc" gives biz(0) = "Summer.mcc".
                 biz = rrr.Split(IO.Path.DirectorySeparatorChar)
                 System.Array.Reverse(biz)
-                ' The item text is the file name up to its first dot, so "Summer.mcc" shows as
-                ' "Summer".
-                Dim gaz() As String = biz(0).Split(".")
-                item = New ListViewItem(gaz(0), 0)
-                item.ToolTipText = (gaz(0) & " Campaigns")
+                ' The item text is the file name without its extension, so "Summer.mcc" shows as
+                ' "Summer" and "Spring 2.0.mcc" as "Spring 2.0".
+                Dim gaz As String = IO.Path.GetFileNameWithoutExtension(biz(0))
+                item = New ListViewItem(gaz, 0)
+                item.ToolTipText = (gaz & " Campaigns")
                 ' The sub-item keeps the full file name with its extension.
                 item.SubItems.Add(biz(0))
                 ListView1.Items.Add(item)

@@ -53,8 +53,8 @@ Public Class MyCampaign
             ' event. Image index 0 is the only icon in the list.
             Dim lt As New ListViewItem(CStr(dr(0)), 0)
             ' Columns 1 and 2 show only the file name, 6 is replaced by a remote read count, and
-            ' every other column is copied as text. If GetMailStatus returns Nothing, no sub-item
-            ' is added and the later columns shift one place left.
+            ' every other column is copied as text. If GetMailStatus returns Nothing, column 6 is
+            ' copied as well.
             For a As Integer = 1 To myEvents.Columns.Count - 1
                 If a < 3 Then
                     lt.SubItems.Add(IO.Path.GetFileName(CStr(dr(a))))
@@ -64,6 +64,8 @@ Public Class MyCampaign
                     Dim mtbl As DataTable = mcHost.GetMailStatus(rgi.UserName, CStr(dr(10)))
                     If mtbl IsNot Nothing Then
                         lt.SubItems.Add(CStr(mtbl.Rows.Count))
+                    Else
+                        lt.SubItems.Add(CStr(dr(a)))
                     End If
                 Else
                     lt.SubItems.Add(CStr(dr(a)))
@@ -88,6 +90,7 @@ Public Class MyCampaign
             ' This replaces the count that PopListview just wrote.
             cmpStatusLabel.Text = cline.cmpname.Text & " event created successfully"
         End If
+        cline.Dispose()
     End Sub
 
     Private Sub LargeIconsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LargeIconsToolStripMenuItem.Click
@@ -122,24 +125,27 @@ Public Class MyCampaign
                 Me.PopListview()
                 cmpStatusLabel.Text = "Edit Event ok"
             End If
+            cline.Dispose()
         Next
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         Dim msg As MsgBoxResult = MsgBox("Event will be pernamently deleted!" & vbLf & "Do you want to Continue?", MsgBoxStyle.YesNo, "ZENMEZO Mail Center Campaign")
         If msg = MsgBoxResult.Yes Then
+            Dim deleted As Integer = 0
             For Each item As ListViewItem In ListView1.SelectedItems
                 ' Any reply other than "ok" is shown to the user, and the loop goes on to the next
                 ' item.
                 Dim ms As String = cmpf.DeleteEvent(item.Text)
                 If ms <> "ok" Then
                     MsgBox(ms)
+                Else
+                    deleted += 1
                 End If
             Next
 
-            ' The count is read before PopListview, because clearing the items also empties the
-            ' selection.
-            Dim cmssg As String = ListView1.SelectedItems.Count & " event deleted"
+            ' Only the events whose reply was "ok" are counted.
+            Dim cmssg As String = deleted & " event deleted"
             Me.PopListview()
             cmpStatusLabel.Text = cmssg
         End If
@@ -154,6 +160,7 @@ Public Class MyCampaign
             Dim campaign As ZENMEZOCampaign = cmpf.GetEvent(item.Text)
             Dim cline As New CampaignLauncher(campaign, "launch")
             Dim drs As DialogResult = cline.ShowDialog()
+            cline.Dispose()
         Next
     End Sub
 
