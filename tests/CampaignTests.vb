@@ -149,6 +149,21 @@ Public Class CampaignTests
     End Sub
 
     <Fact>
+    Public Sub NewEventWithNoListNeitherCountsNorLaunches()
+        Using launcher As New CampaignLauncher(New ZENMEZOCampaign With {.CampaignName = Campaign}, "new"), closer As New Timer With {.Interval = 150}
+            launcher.Show()
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Cancel)
+            closer.Start()
+            launcher.ComboBox1.SelectedIndex = 0
+            closer.Stop()
+            Using answerer As New DialogAnswerer
+                launcher.OK_Button.PerformClick()
+                Assert.Equal("No mail list selected! Campaign will not launch!", answerer.Messages.Single())
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EventFromTheMainWindowSelectionWritesItsListFile()
         created.Add(Path.Combine(campaigns, "MailList", "Picked.raw"))
         Create(Path.Combine(work, "clients.bmc"), "Ann~ann@example.com~ok~1" & vbLf & "Bob~bob@example.com~ok~2" & vbLf & "Cy~cy@example.org~ok~3")
@@ -287,10 +302,19 @@ Public Class CampaignTests
         second.Subject = "Changed"
         Assert.Equal("ok", events.UpdateEvent(second))
         Assert.Equal("Changed", Saved("Event 2").Subject)
+        second.Subject = "Spring ~ Summer"
+        Assert.NotEqual("ok", events.UpdateEvent(second))
+        Assert.Equal("Changed", Saved("Event 2").Subject)
         Assert.Equal("not found", events.UpdateEvent(NewEvent("No such", "x.raw")))
         Assert.Equal("ok", events.DeleteEvent("Event 2"))
         Assert.Equal("not found", events.DeleteEvent("Event 2"))
         Assert.Equal({"Event 1"}, events.getCampaignEvents().Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+        Dim mcc = Path.Combine(campaigns, Campaign & ".mcc")
+        File.WriteAllText(mcc, "Old~a.htm~a.raw~2026-12-01~10:00:00~pending~0~1~Shop~Spring ~ Summer~tester-3~0~0~True~~" & vbLf & File.ReadAllText(mcc))
+        Using answerer As New DialogAnswerer
+            Assert.NotEqual("ok", events.AddNewEvent(NewEvent("Event 3", "x.raw")))
+        End Using
+        Assert.Contains("Event 1~", File.ReadAllText(mcc))
     End Sub
 
     <Fact>
@@ -320,6 +344,25 @@ Public Class CampaignTests
             Assert.Contains("Hi Ann, this is for ann@example.com", smtp.Messages(0))
             Assert.Contains("Hi bob, this is for bob@example.com", smtp.Messages(1))
             Assert.All(smtp.Messages, Sub(m) Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("NOTE-CONTENT")), m))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SenderReportsAnAddressItCannotSendTo()
+        Create(Path.Combine(campaigns, "MailList", "quoted.raw"), "Ann ""Annie"" Lee<ann@example.com>;")
+        Call New CampaignMethod(Campaign).AddNewEvent(NewEvent("Quoted", "quoted.raw"))
+        Using sender = MailSender.FromArguments({"Campaign+Test", "Quoted"})
+            sender.Show()
+            Dim go = sender.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.OfType(Of Button)().Single(Function(b) b.Text = "&Go")
+            go.PerformClick()
+            Dim until = Now.AddSeconds(30)
+            Do While Not go.Enabled AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop
+            Dim output = sender.Controls.OfType(Of TextBox)().Single().Text
+            Assert.DoesNotContain("**Completed List**", output)
+            Assert.Contains("**An invalid character was found in the mail header", output)
         End Using
     End Sub
 End Class

@@ -392,11 +392,15 @@ Public Class CampaignLauncher
 
     ''' <summary>
     ''' MailList must already be loaded before launch, by the list source combo, browsing, or
-    ''' editing an existing event.
+    ''' editing an existing event; without it the launch stops with a message.
     ''' </summary>
     Public Sub sendmails()
         Dim trl As TrialVersion = CSMS_RegInfo.GetTrial
 
+        If MailList Is Nothing Then
+            MsgBox("No mail list selected! Campaign will not launch!", MsgBoxStyle.Information, "ZENMEZO Mail Center")
+            Exit Sub
+        End If
         Dim numClient As Integer = MailList.Rows.Count
         ' Activated copies skip the size limits entirely.
         If Not CSMS_RegInfo.zenrorioActivate Then
@@ -511,7 +515,7 @@ Public Class CampaignLauncher
             Case 2
                 MailList = GetSelected()
         End Select
-        Label3.Text = "Email List: " & MailList.Rows.Count & " Clients listed"
+        If MailList IsNot Nothing Then Label3.Text = "Email List: " & MailList.Rows.Count & " Clients listed"
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click

@@ -161,13 +161,19 @@ Public Class CampaignMethod
             End Using
         Catch e As Exception
             ' A missing file lands here too, so a new campaign shows this message and gets back an
-            ' empty table.
+            ' empty table. Any other failure marks the table, so UpdateEvents does not save the part
+            ' that was read over the file.
             MsgBox("Campaign file error" & e.Message, vbOKOnly + vbDefaultButton1, "Mail Center Campaign")
+            If File.Exists(filePath) Then DT.ExtendedProperties("error") = e.Message
         End Try
         Return DT
     End Function
     Public Function UpdateEvents(ByVal EventDT As DataTable) As String
         Dim ff As String
+        If EventDT.ExtendedProperties.Contains("error") Then Return "Campaign file error" & EventDT.ExtendedProperties("error")
+        For Each rw As DataRow In EventDT.Rows
+            If String.Join("", rw.ItemArray).Contains("~") Then Return "Event " & rw(0) & ": no field may contain ""~"""
+        Next
         ' Creates the folder first so the FileStream below does not fail on a missing path.
         If Not Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\") Then
             Dim di As DirectoryInfo = Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\")

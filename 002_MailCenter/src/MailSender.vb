@@ -163,7 +163,7 @@ Friend Class MailSender
 
         sftxt = sftxt & "Clients List: " & UBound(MailList, 2) & " email will be sent." & vbNewLine
 
-        TotalTime = UBound(MailList, 2) * 1000 * 0.001 / 60
+        TotalTime = UBound(MailList, 2) * 3000 * 0.001 / 60
         sftxt = sftxt & "Estimated Time: " & TotalTime & " minutes." & vbNewLine
         outputTextBox.Text = sftxt
 
@@ -304,7 +304,7 @@ Friend Class MailSender
 
         If TypeOf (e.Error) Is SmtpException Then
             outputTextBox.AppendText(Environment.NewLine & "**" & e.Error.Message & "**")
-        ElseIf TypeOf (e.Error) Is SmtpFailedRecipientException Then
+        ElseIf e.Error IsNot Nothing Then
             outputTextBox.AppendText(Environment.NewLine & "**" & e.Error.Message & "**")
         Else
             outputTextBox.AppendText(Environment.NewLine & "**Completed List**")
