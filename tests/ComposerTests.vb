@@ -72,6 +72,16 @@ Public Class ComposerTests
         composer.btnNew.PerformClick()
         Assert.Contains("<p class=""title"">Dear cs_name,</p>", composer.MailBody.Text)
         Assert.Equal({"", ".page", ".title", ".text"}, composer.GetCssClass())
+        Dim listed = -1
+        WhenOpen(Of CreateNewMail)(Function(d)
+                                       d.ListBox1.SelectedIndex = 1
+                                       d.ListBox1.SelectedIndex = 6
+                                       listed = d.ListView1.Items.Count
+                                       d.Cancel_Button.PerformClick()
+                                       Return True
+                                   End Function)
+        composer.btnNew.PerformClick()
+        Assert.Equal(0, listed)
     End Sub
 
     <Fact>
@@ -118,6 +128,33 @@ Public Class ComposerTests
     End Sub
 
     <Fact>
+    Public Sub TagDialogsReadAndKeepEveryAttributeOfTheTagTheyEdit()
+        Dim td = "<td class=""a b""  nowrap colspan=""2"" style=''>x</td>"
+        Assert.Equal("<td class=""a b"" width=""50"" nowrap colspan=""2"">x</td>", Edit(Of TagProperty)(composer.btnTag, td, 0, td.Length,
+            Function(d)
+                d.tgwidth.Text = "50"
+                Return d.OK_Button
+            End Function))
+        Dim form = "<form class=""a b""  action=""/f?x=1"" enctype=""multipart/form-data"" novalidate><p>x</p></form>"
+        Assert.Equal("<form class=""a b"" method=""post"" action=""/f?x=1"" enctype=""multipart/form-data"" novalidate><p>x</p></form>", Edit(Of FormTagProperty)(composer.btnForm, form, 0, form.Length,
+            Function(d)
+                d.FormMethod.Text = "post"
+                Return d.OK_Button
+            End Function))
+        Dim input = "<input type=""checkbox"" checked  size=""3"" title=""a b"">"
+        Assert.Equal("<input name=""n"" type=""checkbox"" checked=""checked"" size=""3"" title=""a b""/>", Edit(Of InputTagProperty)(composer.btnInput, input, 0, input.Length,
+            Function(d)
+                d.iname.Text = "n"
+                Return d.OK_Button
+            End Function))
+        Assert.Equal("<input name=""n"" />", Edit(Of InputTagProperty)(composer.btnInput, "<input>", 0, 7,
+            Function(d)
+                d.iname.Text = "n"
+                Return d.OK_Button
+            End Function))
+    End Sub
+
+    <Fact>
     Public Sub TableDialogInsertsATableNumberedAfterTheIdsInUse()
         Dim body = Edit(Of TableDialog)(composer.btnTable, "<td id=""Td_1"">[Insert1]</td>|", 28, 0,
             Function(d)
@@ -155,6 +192,7 @@ Public Class ComposerTests
         forms.MailPreview.Close()
         Dim footer = IO.File.ReadAllText(Application.StartupPath & "/data/footer.htm")
         Assert.Equal("<body>Hi" & footer & vbCr & "</body>", New templateCollection().SelectTemplate(0, "<body>Hi</body>"))
+        Assert.Contains("csmail.aspx?mailuid=ann%40x.test&subject=Tom%27s%20%26%20Co'", New templateCollection().CitySmalltrack("Ann<ann@x.test>", "", "Tom's & Co"))
     End Sub
 
     <Fact>

@@ -95,10 +95,12 @@ Public Class CreateNewMail
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        ' Index 6, Online Templates, does not reload the list here, but the reset below still
-        ' runs.
+        ' Index 6, Online Templates, has no folder: its list is emptied, and the reset below
+        ' still runs.
         If ListBox1.SelectedIndex < 6 Then
             Call TemplatesListView(ListBox1.SelectedItem)
+        Else
+            ListView1.Items.Clear()
         End If
         TmplName.Text = String.Empty
         btnPreview.Visible = False

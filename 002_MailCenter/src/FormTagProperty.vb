@@ -2,7 +2,7 @@ Public Class FormTagProperty
 
     ' open FormTagProperty Dialog with <form ... settings
     Private opentag As String = String.Empty, TagProperty() As String
-    Dim PropString As String = String.Empty, _StyleString As String
+    Dim PropString As String = String.Empty, _StyleString As String, OtherProps As String = String.Empty
     ' the defined form tag to be returned
     Private _Formtag As String = String.Empty
 
@@ -44,12 +44,12 @@ Public Class FormTagProperty
                 ' StylePos is 0-based but Mid is 1-based, so StylePos + 8 is the first character
                 ' after the opening quote. Example: "<form style='a:b'>" gives StylePos 6, start
                 ' 14, closing quote at index 16, length 16 - 13 = 3, so "a:b".
-                _StyleString = Mid(opentag, StylePos + 8, opentag.IndexOf("'", StylePos + 9) - (StylePos + 7))
+                _StyleString = Mid(opentag, StylePos + 8, opentag.IndexOf("'", StylePos + 7) - (StylePos + 7))
 
             Else
                 StylePos = opentag.IndexOf("style=""")
                 If StylePos > -1 Then
-                    _StyleString = Mid(opentag, StylePos + 8, opentag.IndexOf("""", StylePos + 9) - (StylePos + 7))
+                    _StyleString = Mid(opentag, StylePos + 8, opentag.IndexOf("""", StylePos + 7) - (StylePos + 7))
 
                 End If
             End If
@@ -66,14 +66,15 @@ Public Class FormTagProperty
                 ' Replace leaves the text unchanged.
                 PropString = PropString.Replace(">", "") : PropString = Replace(PropString, _StyleString, "")
                 PropString = PropString.Trim(" "c)
-                Dim props() As String = PropString.Split(" "c), propname As String, pvalue As String
+                ' Only spaces outside quotes separate the pairs, so class='a b' stays one.
+                Dim props() As String = System.Text.RegularExpressions.Regex.Split(PropString, "\s+(?=(?:[^'""]|'[^']*'|""[^""]*"")*$)"), propname As String, pvalue As String
 
                 Dim propPair() As String
                 For pup As Integer = 0 To props.Length - 1
-                    propPair = props(pup).Split("="c)
-                    ' Every space-separated token must contain "=", or propPair(1) throws.
-                    ' Anything after a second "=" in a value is lost.
-                    pvalue = propPair(1).Replace("'", "")
+                    propPair = props(pup).Split("=".ToCharArray, 2)
+                    ' A bare attribute such as novalidate has no "=" and reads as its own name.
+                    ' A value keeps any further "=", as in action='/f?a=1'.
+                    pvalue = propPair(UBound(propPair)).Replace("'", "")
                     pvalue = pvalue.Replace("""", "")
                     propname = Trim(propPair(0))
                     If propname = "class" Then
@@ -98,6 +99,8 @@ Public Class FormTagProperty
                     ElseIf propname = "style" Then
 
                         tbStyle.Text = _StyleString
+                    Else
+                        OtherProps = OtherProps & " " & props(pup)
                     End If
                 Next
             End If
@@ -143,8 +146,8 @@ Public Class FormTagProperty
         If opentag.StartsWith("<form") Then ' open existing form for editing
 
             ' This single Nothing slot marks an empty list for SetTagProperty. The tag is rebuilt
-            ' only from the dialog fields, so other attributes of the old tag are dropped. If
-            ' every field is empty, the tag becomes "<form >".
+            ' from the dialog fields and then the old tag's attributes that have no field. If
+            ' every field is empty and there are no others, the tag becomes "<form >".
             Dim tagProps(0) As String
             If tgclass.Text.Length > 0 Then
                 tagProps = SetTagProperty(tagProps, "class", tgclass.Text)
@@ -173,7 +176,7 @@ Public Class FormTagProperty
             Next
 
             ' The replace count of 1 limits the change to the opening tag, the prefix of _Formtag.
-            formstart = formstart & ">"
+            formstart = formstart & OtherProps & ">"
             ' now replace formstart in opentag
             _Formtag = Replace(_Formtag, opentag, formstart, 1, 1)
             ' set TagProperty;
@@ -235,6 +238,7 @@ Public Class FormTagProperty
         If dlgresult = Windows.Forms.DialogResult.OK Then
             tbStyle.Text = dlg.StyleString
         End If
+        dlg.Dispose()
 
     End Sub
 End Class

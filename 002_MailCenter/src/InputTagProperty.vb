@@ -35,15 +35,15 @@ Public Class InputTagProperty
                 ' "style='". For "<input style='a:b'>", st is 7, the value starts at position 15
                 ' and the closing quote is at index 17, so the length is 17 - 14 = 3, giving
                 ' "a:b".
-                _StyleString = Mid(opentag, st + 8, opentag.IndexOf("'", st + 9) - (st + 7))
+                _StyleString = Mid(opentag, st + 8, opentag.IndexOf("'", st + 7) - (st + 7))
             Else
                 st = opentag.IndexOf("style=""")
                 If st > -1 Then
-                    _StyleString = Mid(opentag, st + 8, opentag.IndexOf("""", st + 9) - (st + 7))
+                    _StyleString = Mid(opentag, st + 8, opentag.IndexOf("""", st + 7) - (st + 7))
                 End If
             End If
             Dim eotag As Integer = opentag.IndexOf(" ")
-            Me.Text = Mid(opentag, 1, eotag) & "> property"
+            Me.Text = Mid(opentag, 1, opentag.IndexOfAny(" />".ToCharArray)) & "> property"
             If eotag > 0 Then
                 Dim tgatr As String = Mid(opentag, eotag + 1)
                 tgatr = tgatr.Replace("/>", "")
@@ -53,19 +53,18 @@ Public Class InputTagProperty
                 ' which takes the value from _StyleString.
                 tgatr = Replace(tgatr, _StyleString, "")
                 tgatr = tgatr.Trim(" ")
-                ' The split assumes single spaces between attributes and no spaces inside values.
-                ' Each token is then read as name=value.
-                Dim tgatrayy() As String = tgatr.Split(" ")
+                ' Only spaces outside quotes separate the attributes. Each token is then read as
+                ' name=value, a bare one such as checked as its own name.
+                Dim tgatrayy() As String = System.Text.RegularExpressions.Regex.Split(tgatr, "\s+(?=(?:[^'""]|'[^']*'|""[^""]*"")*$)")
                 Dim pname As String()
                 Dim pvalue As String
                 For t As Integer = 0 To tgatrayy.Length - 1
-                    pname = tgatrayy(t).Split("=")
-                    ' Only the text between the first and second "=" is kept, so value="a=b"
-                    ' yields "a". Both quote kinds are removed.
-                    pvalue = pname(1).Replace("'", "")
+                    pname = tgatrayy(t).Split("=".ToCharArray, 2)
+                    ' The value runs to the end of the token, so value="a=b" yields "a=b". Both
+                    ' quote kinds are removed.
+                    pvalue = pname(UBound(pname)).Replace("'", "")
                     pvalue = pvalue.Replace("""", "")
-                    ' Names are matched case-sensitively here, unlike GetTblAttr, which lowercases
-                    ' them.
+                    ' Names are matched case-sensitively, as GetTblAttr matches them.
                     Select Case Trim(pname(0))
                         Case "id"
                             inptagID.Text = pvalue
@@ -85,8 +84,8 @@ Public Class InputTagProperty
                             tbStyle.Text = _StyleString
                     End Select
                 Next
-                ' Event handlers and title have no field on this form, so they are kept aside and
-                ' appended back on OK.
+                ' The attributes with no field on this form are kept aside and appended back on
+                ' OK.
                 InpAttr = GetTblAttr(tgatrayy)
                 WebBrowser1.DocumentText = BuildInputTag()
             End If
@@ -94,23 +93,20 @@ Public Class InputTagProperty
     End Sub
 
     ''' <summary>
-    ''' This returns Nothing when no token matches, so callers must check for it. Matching tokens
-    ''' are kept verbatim, in their original order.
+    ''' This returns Nothing when every token has a field, so callers must check for it. The
+    ''' other tokens are kept verbatim, in their original order.
     ''' </summary>
     Function GetTblAttr(ByVal attr() As String) As String()
         Dim cta As Integer = 0
         Dim attObj As String() = Nothing
-        Dim utmpa() As String = {"onclick", "onmouseover", "onmouseout", "onmousedown", "onmouseup", "title"}
+        Dim utmpa() As String = {"id", "name", "type", "value", "checked", "class", "align", "style"}
         For cod = 0 To attr.Length - 1
             Dim ab As String() = attr(cod).Split("=")
-            For s As Integer = 0 To UBound(utmpa)
-                If utmpa(s) = LCase(ab(0)) Then
-                    ReDim Preserve attObj(cta)
-                    attObj(cta) = attr(cod)
-                    cta += 1
-                    Exit For
-                End If
-            Next
+            If Array.IndexOf(utmpa, Trim(ab(0))) < 0 Then
+                ReDim Preserve attObj(cta)
+                attObj(cta) = attr(cod)
+                cta += 1
+            End If
         Next
         Return attObj
     End Function
@@ -127,8 +123,8 @@ Public Class InputTagProperty
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         ' This branch rebuilds a tag parsed in Load. The Else branch builds a new one from the
-        ' fields alone.
-        If Not String.IsNullOrEmpty(opentag) AndAlso opentag.StartsWith("<input") Then
+        ' fields alone, also for a tag with no attributes.
+        If Not String.IsNullOrEmpty(opentag) AndAlso opentag.StartsWith("<input") AndAlso opentag.IndexOf(" ") > 0 Then
             Dim eotag As Integer = opentag.IndexOf(" ")
             If eotag > 0 Then
                 Dim tg As String()
@@ -232,6 +228,7 @@ Public Class InputTagProperty
             tbStyle.Text = sd.StyleString
             WebBrowser1.DocumentText = BuildInputTag()
         End If
+        sd.Dispose()
     End Sub
 
     ''' <summary>

@@ -110,21 +110,18 @@ Public Class TagProperty
         Dim ve, ve2 As Integer
         Dim resAttr() As String = Nothing
         Dim acol(), ntattr() As String
-        ' The names are matched against the lower-cased attribute name, but the attribute text is
-        ' kept as written. The function returns Nothing when nothing matches, which is why the
-        ' caller tests tgAttr for Nothing.
-        ntattr = New String() {"onclick", "onmouseover", "onmouseout", "onmousedown", "onmouseup", "title"}
+        ' The names are those the dialog has fields for, matched as the Load reads them; every
+        ' other attribute is kept as written. The function returns Nothing when none is left,
+        ' which is why the caller tests tgAttr for Nothing.
+        ntattr = New String() {"id", "class", "align", "valign", "width", "height", "bgcolor", "border", "style"}
         ve2 = 0
         For ve = 0 To attr.Length() - 1
             acol = attr(ve).Split("=")
-            For ip As Integer = 0 To UBound(ntattr)
-                If ntattr(ip) = LCase(acol(0)) Then
-                    ReDim Preserve resAttr(ve2)
-                    resAttr(ve2) = attr(ve)
-                    ve2 = ve2 + 1
-                    Exit For
-                End If
-            Next
+            If Array.IndexOf(ntattr, Trim(acol(0))) < 0 Then
+                ReDim Preserve resAttr(ve2)
+                resAttr(ve2) = attr(ve)
+                ve2 = ve2 + 1
+            End If
         Next
         Return resAttr
     End Function
@@ -194,11 +191,11 @@ Public Class TagProperty
             ' Mid is 1-based while i is a 0-based index, so the value starts at i + 8, just after
             ' the 7 characters "style='". For "<td style='a:b'>", i is 4 and the closing quote is
             ' at 14, so the length is 14 - 11 = 3 and the result is "a:b".
-            _StyleString = Mid(opentag, i + 8, opentag.IndexOf("'", i + 9) - (i + 7))
+            _StyleString = Mid(opentag, i + 8, opentag.IndexOf("'", i + 7) - (i + 7))
         Else
             i = opentag.IndexOf("style=" & """")
             If i > -1 Then
-                _StyleString = Mid(opentag, i + 8, opentag.IndexOf("""", i + 9) - (i + 7))
+                _StyleString = Mid(opentag, i + 8, opentag.IndexOf("""", i + 7) - (i + 7))
             End If
         End If
         '取得表格屬性
@@ -218,10 +215,12 @@ Public Class TagProperty
             ' the "style" case below.
             optstr = Replace(optstr, _StyleString, "")
             optstr = optstr.Trim(" ")
-            acol = optstr.Split(" ")
+            ' Only spaces outside quotes separate the attributes, so class='a b' stays one.
+            acol = System.Text.RegularExpressions.Regex.Split(optstr, "\s+(?=(?:[^'""]|'[^']*'|""[^""]*"")*$)")
             For ve = 0 To acol.Length() - 1
-                atwp = acol(ve).Split("=")
-                atwv = atwp(1).Replace("'", "")
+                ' A bare attribute such as nowrap has no "=" and reads as its own name.
+                atwp = acol(ve).Split("=".ToCharArray, 2)
+                atwv = atwp(UBound(atwp)).Replace("'", "")
                 atwv = atwv.Replace("""", "")
                 Select Case Trim(atwp(0))
                     Case "id"
@@ -244,8 +243,8 @@ Public Class TagProperty
                         Me.tbStyle.Text = _StyleString
                 End Select
             Next
-            ' Only event and title attributes are kept aside here. Other attributes the dialog has
-            ' no field for are not carried into the rebuilt tag.
+            ' The attributes the dialog has no field for are kept aside and carried into the
+            ' rebuilt tag.
             tgAttr = GetTblAttr(acol) '分析事件和自訂屬性
         End If
     End Sub
@@ -273,5 +272,6 @@ Public Class TagProperty
         If sres = Windows.Forms.DialogResult.OK Then
             tbStyle.Text = sfrm.StyleString
         End If
+        sfrm.Dispose()
     End Sub
 End Class

@@ -41,7 +41,7 @@ Public Class templateCollection
         "<td align='center' class='mybtn'><a href='http://dralaria.com/servicepackages/default.aspx'>Our Services</a></td></tr></table></td></tr><tr>" & _
         "<td valign='top' style='border: 1px solid #FF0000; height:300px'>"
         temphtml += mbdy
-        temphtml += "</td></tr></table></body></html>"""
+        temphtml += "</td></tr></table></body></html>"
         Return temphtml
     End Function
     Function CitySmall(ByVal banner As String, ByVal mbdy As String) As String
@@ -67,10 +67,10 @@ Public Class templateCollection
         Dim temphtml As String = ""
         temphtml += "<html xmlns='http://www.w3.org/1999/xhtml'><head><title>Dralaria.com Enterprise</title>"
         temphtml += "<style type='text/css'>.style1{width: 573px;}.style2{width: 573px;height:65px;}.style3{width: 644px;}.style4{width: 644px;height: 433px;}</style></head>"
-        ' The address and subject go into the image query string unencoded, so characters such as
-        ' "&" or spaces alter the request.
+        ' The address and subject are escaped for the image query string, so characters such as
+        ' "&", "'" or spaces stay part of their values.
         temphtml += "<body><table class='style1'><tr><td class='style3'><img alt='Dralaria Enterprise' " & _
-        "class='style2' src='http://dralaria.com/csweb/csmail.aspx?mailuid=" & emailadd & "&subject=" & sbj & "' /></td></tr><tr>" & _
+        "class='style2' src='http://dralaria.com/csweb/csmail.aspx?mailuid=" & Uri.EscapeDataString(emailadd) & "&subject=" & Uri.EscapeDataString(sbj) & "' /></td></tr><tr>" & _
         "<td class='style3'><hr style='color: Green' /></td></tr>"
         temphtml += "<tr><td class='style4' valign='top'>"
         temphtml += mbdy
