@@ -54,17 +54,17 @@ Public Class MainWindowTests
     <Fact>
     Public Sub RawListAndCombineSortEntriesWithTheirTags()
         File.WriteAllLines(Path.Combine(data, "filteredMail.bmf"), {"blocked@example.com"})
-        window.LoadRaw(WriteFile("a.raw", "Ann <ann@example.com>;bare@example.com;nonsense;bare@example.com;Blocked <blocked@example.com>;Last <last@example.com>"))
-        Assert.Equal({"ann@example.com", "bare@example.com"}, Addresses(window.MailingClients))
-        Assert.Equal({"---", "ok"}, window.MailingClients.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
+        window.LoadRaw(WriteFile("a.raw", "Ann <ann@example.com>;bare@example.com;nonsense;bare@example.com;Blocked <blocked@example.com>;Last <last@example.com>", "solo@example.com"))
+        Assert.Equal({"ann@example.com", "bare@example.com", "last@example.com", "solo@example.com"}, Addresses(window.MailingClients))
+        Assert.Equal({"---", "ok", "---", "ok"}, window.MailingClients.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
         Assert.Equal({"err", "rep", "bad"}, window.BlockMailClients.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
-        Assert.Equal("Add = 2 Err = 1 Bad = 1 Rep = 1 Total = 5", window.mcstatus.Text)
+        Assert.Equal("Add = 4 Err = 1 Bad = 1 Rep = 1 Total = 7", window.mcstatus.Text)
         window.ToolStripComboBox1.SelectedIndex = 2
         Assert.Equal({"bare@example.com"}, window.BlockMailClients.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
         Using answerer As New DialogAnswerer With {.FileName = WriteFile("b.txt", "Dee~dee@example.com~x~1")}
             window.CombineListToolStripMenuItem.PerformClick()
         End Using
-        Assert.Equal({"ann@example.com", "bare@example.com", "dee@example.com"}, Addresses(window.MailingClients))
+        Assert.Equal({"ann@example.com", "bare@example.com", "last@example.com", "solo@example.com", "dee@example.com"}, Addresses(window.MailingClients))
         Dim dropped As New DataObject(DataFormats.FileDrop, New String() {WriteFile("c.bmc", "Fay~fay@example.com~x~1"), WriteFile("d.csv", "Gus~gus@example.com~x~1")})
         window.GetType().GetMethod("Panel1_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {window.MailingClients, New DragEventArgs(dropped, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
         Assert.Equal("fay@example.com", Addresses(window.MailingClients).Last())
@@ -88,6 +88,9 @@ Public Class MainWindowTests
         Assert.Equal({"Carl", "cnt"}, {window.MailingClients.Rows(0).Cells(0).Value, window.MailingClients.Rows(0).Cells(2).Value})
         Dim stored As New DataSet
         Assert.Equal("UK", New MailCenterClients.MailCenterDS().MCDB(stored).Tables("ContactBook").Rows.Find(2)("Country"))
+        stored.Tables("ContactBook").Rows.Find(2)("Country") = "FR"
+        Assert.Equal("ok", New MailCenterClients.MailCenterDS().updateRecord(stored, 2))
+        Assert.Equal("FR", New MailCenterClients.MailCenterDS().MCDB(New DataSet).Tables("ContactBook").Rows.Find(2)("Country"))
     End Sub
 
     <Fact>
@@ -103,6 +106,7 @@ Public Class MainWindowTests
     <InlineData("list.raw", "Ann<ann@example.com>;Bob<bob@example.com>;")>
     <InlineData("list.bmc", "Ann~ann@example.com~new")>
     <InlineData("list.txt", "Ann~ann@example.com~new")>
+    <InlineData("list.lst", "Ann<ann@example.com>;Bob<bob@example.com>;")>
     Public Sub SaveAsWritesTheFormatOfItsExtension(ByVal name As String, ByVal firstLine As String)
         window.MailingClients.Rows.Add("Ann", "ann@example.com", "new")
         window.MailingClients.Rows.Add("Bob", "bob@example.com", "new")
@@ -114,6 +118,16 @@ Public Class MainWindowTests
         window.MailingClients.Rows.Clear()
         window.XOpenMailFile()
         Assert.Equal({"ann@example.com", "bob@example.com"}, Addresses(window.MailingClients))
+        window.SaveToolStripMenuItem.PerformClick()
+        Assert.Equal(firstLine, File.ReadAllLines(target)(0))
+    End Sub
+
+    <Fact>
+    Public Sub CampaignListReaderTakesTheListsTheWindowTakes()
+        Dim reader As New EmailFileMethod
+        Dim addressesOf = Function(t As DataTable) t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(1))).ToArray()
+        Assert.Equal({"ann@example.com", "bob@example.com"}, addressesOf(reader.GetMailListFile(WriteFile("saved.bmc", "Ann~ann@example.com~new", "Bob~bob@example.com~new"))))
+        Assert.Equal({"ann@example.com", "bob@example.com", "cy@example.com"}, addressesOf(reader.GetMailListFile(WriteFile("open.raw", "Ann <ann@example.com>;bob@example.com", "cy@example.com"))))
     End Sub
 
     <Fact>
@@ -190,7 +204,7 @@ Public Class MainWindowTests
         window.BlockMailClients.Rows.RemoveAt(0)
         window.UpdateListToolStripMenuItem.PerformClick()
         Assert.Equal({"new@example.com", "more@example.com"}, File.ReadAllLines(filter))
-        Dim exported = Path.Combine(work, "export.bmf")
+        Dim exported = WriteFile("export.bmf", "stale@example.com")
         Using answerer As New DialogAnswerer With {.FileName = exported}
             window.ExportFilterToolStripMenuItem.PerformClick()
         End Using

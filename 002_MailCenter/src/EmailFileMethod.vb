@@ -27,8 +27,7 @@ Public Class EmailFileMethod
     End Function
 
     ''' <summary>
-    ''' Entries are split on ';' and the text after the last ';' is never read, so every entry,
-    ''' including the last, must end with ';'.
+    ''' Entries are split on ';'; the last entry of a line may end with ';' or not.
     ''' </summary>
     Public Function LoadRaw(ByVal filename As String) As DataTable
         Dim MailTable As DataTable = New DataTable  ' mailing list
@@ -54,6 +53,8 @@ Public Class EmailFileMethod
                         Exit Do
                     End If
                     arrData = (Split(MyLine, ";"))
+                    ' A last entry with no closing ';' gets the empty slot that one would give.
+                    If Trim(arrData(UBound(arrData))) <> "" Then ReDim Preserve arrData(UBound(arrData) + 1)
 
 
                     For x = 0 To UBound(arrData) - 1
@@ -137,10 +138,10 @@ Public Class EmailFileMethod
                     If MyLine Is Nothing Then
                         Exit Do
                     End If
-                    ' Each line must hold at least four '~' fields: Name~Email~Status~Date. A
-                    ' shorter line throws, and the empty Catch returns only the rows read before
-                    ' it.
+                    ' Lines hold '~' fields Name~Email~Status~Date. Saved lists hold three fields
+                    ' a line; the fourth, the date, may be missing.
                     arrData = (Split(MyLine, "~"))
+                    If UBound(arrData) < 3 Then ReDim Preserve arrData(3)
                     arrData(1) = Trim(arrData(1))
                     If IsValidEmail(arrData(1)) = True Then
                         If isBadEmail(arrData(1)) = False Then

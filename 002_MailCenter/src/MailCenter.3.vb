@@ -356,6 +356,8 @@ Partial Public Class MailCenter
     End Sub
     Public Sub UpdateMailList()
         Dim extens As String = System.IO.Path.GetExtension(csfilename)
+        ' myclients reads every extension but .bmc and .txt as raw, so such a list is written as raw.
+        If LCase(extens) <> ".bmc" And LCase(extens) <> ".txt" Then extens = ".raw"
         ' FileMode.Create truncates the list file before anything is written, so the saved file
         ' holds exactly the current grid.
         Dim objfilestream As New System.IO.FileStream(csfilename, IO.FileMode.Create, IO.FileAccess.Write)
@@ -390,6 +392,7 @@ Partial Public Class MailCenter
     End Sub
     Public Sub NewMailList()
         Dim extens As String = System.IO.Path.GetExtension(csfilename)
+        If LCase(extens) <> ".bmc" And LCase(extens) <> ".txt" Then extens = ".raw"
         Dim objfilestream As New System.IO.FileStream(csfilename, IO.FileMode.Create, IO.FileAccess.Write)
         Dim objstreamwriter As New System.IO.StreamWriter(objfilestream)
         Dim lrow As DataGridViewRow

@@ -34,7 +34,9 @@ Partial Public Class MailCenter
                         Exit Do
                     End If
                     em = Split(line, ";")
-                    cnt = UBound(em)
+                    ' A last entry with no closing ';' gets the empty slot that one would give.
+                    If Trim(em(UBound(em))) <> "" Then ReDim Preserve em(UBound(em) + 1)
+                    cnt += UBound(em)
                     For i = 0 To UBound(em) - 1
                         If InStr(em(i), "<") > 0 Then
                             eml = Split(Replace(em(i), ">", ""), "<")

@@ -140,9 +140,8 @@ Partial Public Class MailCenter
         Dim exportFilename As String = SaveFileDialog1.FileName
 
         Try
-            ' CopyFile is called without overwrite, so an existing target raises an exception
-            ' shown in the message box, even after the dialog's overwrite prompt.
-            FileIO.FileSystem.CopyFile(befilename, exportFilename)
+            ' The dialog has asked before an existing target is replaced, so the copy overwrites it.
+            FileIO.FileSystem.CopyFile(befilename, exportFilename, True)
             mcstatus.Text = "Export successfully"
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -30,6 +30,10 @@ Namespace Global.System.Data.OleDb
             End Using
         End Sub
 
+        Public Sub Close()
+            Inner.Close()
+        End Sub
+
         Public Sub Dispose() Implements IDisposable.Dispose
             Inner.Dispose()
         End Sub
@@ -84,6 +88,12 @@ Namespace Global.System.Data.OleDb
         Public WriteOnly Property InsertCommand() As OleDbCommand
             Set(ByVal value As OleDbCommand)
                 Inner.InsertCommand = value.Inner
+            End Set
+        End Property
+
+        Public WriteOnly Property FillLoadOption() As LoadOption
+            Set(ByVal value As LoadOption)
+                Inner.FillLoadOption = value
             End Set
         End Property
 

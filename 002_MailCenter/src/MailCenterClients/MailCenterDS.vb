@@ -72,12 +72,14 @@ Public Class MailCenterDS
 
     Public Function updateRecord(ByVal smds As DataSet, ByVal oid As Integer) As String
         Dim mcSDA As OleDbDataAdapter = _
-        New OleDbDataAdapter("SELECT ContactName, EmailAddress, Street, City, Province, Country FROM ContactBook " & _
+        New OleDbDataAdapter("SELECT ContactID, ContactName, EmailAddress, Street, City, Province, Country FROM ContactBook " & _
             "WHERE ContactBook.ContactID = " & oid, ConnectionString)
 
         Dim mcSCB As OleDbCommandBuilder = New OleDbCommandBuilder(mcSDA)
 
-        ' Fill sits outside the Try, so an error here is thrown rather than returned as text.
+        ' Fill sits outside the Try, so an error here is thrown rather than returned as text. It
+        ' refreshes only the original values of an edited row, so the edits are what Update writes.
+        mcSDA.FillLoadOption = LoadOption.PreserveChanges
         mcSDA.Fill(smds, "ContactBook")
 
         Try
@@ -108,7 +110,8 @@ Public Class MailCenterDS
             Return myCommand.ExecuteReader(CommandBehavior.CloseConnection)
 
         Catch ex As Exception
-            Throw ex
+            myCommand.Connection.Close()
+            Throw
 
         End Try
     End Function
@@ -131,7 +134,8 @@ Public Class MailCenterDS
     Function mcAdapter(ByVal mds As DataSet) As OleDbDataAdapter
         Dim mcSDA As OleDbDataAdapter = New OleDbDataAdapter
 
-        Using mconn = New OleDbConnection(ConnectionString())
+        Dim mconn = New OleDbConnection(ConnectionString())
+        Try
             mconn.Open()
             Dim cmnd As OleDbCommand = New OleDbCommand("SELECT * FROM ContactBook;", mconn)
 
@@ -139,7 +143,10 @@ Public Class MailCenterDS
             mcSDA.Fill(mds, "ContactBook")
 
 
-        End Using
+        Finally
+            ' Closed, not disposed: disposing would clear the connection string the command keeps.
+            mconn.Close()
+        End Try
 
         ' The select command's connection is already closed here. A later Fill opens and closes it
         ' by itself.
