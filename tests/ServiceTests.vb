@@ -77,14 +77,35 @@ Public Class ServiceTests
             form.Show()
             Fill(form, name, name & "@mail.example")
             form.Submit.PerformClick()
-            ' The trial's licence dialog ("Use trial"), then CreateMCHost's answer.
+            ' The trial's licence dialog ("Use trial"), and no box once the host is made.
             Assert.Equal({"LicenceKeyDialog"}, dialogs)
-            Assert.Equal({"ok"}, answerer.Messages)
+            Assert.Empty(answerer.Messages)
             Assert.Equal(DialogResult.OK, form.DialogResult)
         End Using
         Assert.Equal(name, reg.UserName)
         Assert.True(members.LoginValidate(name, "secret1"))
         Assert.Equal("Lee", members.GetMember(name).LastName)
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationSaysSoAndComesBackWhenTheHostIsUnreachable()
+        ' An activated copy, which opens no licence dialog.
+        reg.RegNum = "ZENRORIO-439770-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
+        Dim settings = Global.MailCenter.My.MySettings.Default
+        Dim hostUrl = settings.MailCenter_MailCenterHost_mcImageHost
+        settings("MailCenter_MailCenterHost_mcImageHost") = Nowhere
+        Try
+            Using form As New RegisterMailCenter, answerer As New DialogAnswerer
+                form.Show()
+                Fill(form, name, name & "@mail.example")
+                form.Submit.PerformClick()
+                Assert.Single(answerer.Messages)
+                Assert.False(form.SplitContainer1.Panel2Collapsed)
+                Assert.Equal(DialogResult.None, form.DialogResult)
+            End Using
+        Finally
+            settings("MailCenter_MailCenterHost_mcImageHost") = hostUrl
+        End Try
     End Sub
 
     <Fact>
@@ -129,6 +150,21 @@ Public Class ServiceTests
             Assert.True(login.MCLogin)
             Assert.Equal("Ann", login.OnlineUser.FirstName)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub UncheckingRememberMeIsKeptAtTheNextLogin()
+        members.AddNewMember(Member())
+        For Each remember In {True, False}
+            Using login As New BT_Login
+                login.Show()
+                login.UsernameTextBox.Text = name
+                login.PasswordTextBox.Text = "secret1"
+                login.rememberme.Checked = remember
+                login.OK.PerformClick()
+            End Using
+            Assert.Equal(remember, New MailUser().Remember)
+        Next
     End Sub
 
     <Fact>
@@ -182,6 +218,68 @@ Public Class ServiceTests
             picker.btnOK.PerformClick()
             Assert.Equal(Site & "samples/banner/newsletter.png", picker.SelectedImage)
         End Using
+    End Sub
+
+    Shared Sub DoubleClick(ByVal list As ListView)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub ADoubleClickPicksABannerOfTheFirstList()
+        SetPictureUrl()
+        Using picker As New BannerHTML
+            picker.Show()
+            picker.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "newsletter.png").Selected = True
+            DoubleClick(picker.ListView1)
+            Assert.Equal(Site & "samples/banner/newsletter.png", picker.SelectedImage)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFolderEntryIsNoPictureAndADoubleClickOpensIt()
+        SetPictureUrl()
+        Using picker As New BannerHTML
+            picker.Show()
+            picker.TreeView1.SelectedNode = picker.TreeView1.Nodes(0)
+            picker.ListView1.Items(0).Selected = True
+            picker.btnOK.PerformClick()
+            Assert.Null(picker.SelectedImage)
+            DoubleClick(picker.ListView1)
+            Assert.Equal("Banner", picker.TreeView1.SelectedNode.Text)
+            picker.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "newsletter.png").Selected = True
+            DoubleClick(picker.ListView1)
+            Assert.Equal(Site & "samples/banner/newsletter.png", picker.SelectedImage)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ARegisteredTrialUploadsToAFolderItPicked()
+        reg.RegNum = "ZENRORIO-1311811-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
+        Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
+        port.Start() : Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, IPEndPoint).Port & "/" : port.Stop()
+        MailCenterSettings.EmailHostSettings.UpdateMailHost(New MailCenterSettings.mcMailHost With {.WebSite = Site, .ImageUrl = url})
+        Dim file = Path.GetTempFileName()
+        Using host As New HttpListener, picker As New BannerHTML, answerer As New DialogAnswerer
+            host.Prefixes.Add(url)
+            host.Start()
+            ' The host answers after a second, as one far away may.
+            Dim received = Threading.Tasks.Task.Run(Function()
+                                                        Dim ctx = host.GetContext()
+                                                        ctx.Request.InputStream.CopyTo(Stream.Null)
+                                                        Threading.Thread.Sleep(1000)
+                                                        ctx.Response.Close()
+                                                        Return ctx.Request.Url.Query
+                                                    End Function)
+            picker.Show()
+            picker.FileTextBox.Text = file
+            picker.btnUpload.PerformClick()
+            Assert.StartsWith("Cannot upload picture to this folder.", answerer.Messages.Single())
+            picker.TreeView1.SelectedNode = picker.TreeView1.Nodes(0).Nodes(1)
+            picker.btnUpload.PerformClick()
+            Assert.Single(answerer.Messages)
+            Assert.EndsWith("&folder=Banner", received.Result)
+        End Using
+        IO.File.Delete(file)
     End Sub
 
     <Fact>

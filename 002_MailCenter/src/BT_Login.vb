@@ -11,6 +11,8 @@ Public Class BT_Login
         AddHandler LoginProgress, AddressOf PrgrssBar
         AddHandler CheckIfValid, AddressOf IsValidUser
         _mclogin = False
+        Me.rememberme.Checked = mu.Remember
+        Me.keeplogin.Checked = mu.Autologin
         If mu.Autologin = True Then
             Me.Label1.Text = String.Empty
             Me.UsernameTextBox.Text = mu.UserName
@@ -21,8 +23,6 @@ Public Class BT_Login
             Me.UsernameTextBox.Text = mu.UserName
             Me.PasswordTextBox.Text = mu.PassID
         End If
-        Me.rememberme.Checked = mu.Remember
-        Me.keeplogin.Checked = mu.Autologin
 
         Me.pgbar.Visible = False
         Me.lblLoginStatus.Text = "Type Email and Password"
@@ -74,17 +74,14 @@ Public Class BT_Login
         If vld = True Then
             mu.UserName = Me.UsernameTextBox.Text
             mu.PassID = Me.PasswordTextBox.Text
-            If Me.rememberme.Checked = True Or Me.keeplogin.Checked = True Then
-                mu.Remember = Me.rememberme.Checked
-            End If
-            If Me.keeplogin.Checked = True Then
-                mu.Autologin = Me.keeplogin.Checked
-            End If
+            mu.Remember = Me.rememberme.Checked
+            mu.Autologin = Me.keeplogin.Checked
             _online = csmf.GetMember(Me.UsernameTextBox.Text)
             _mclogin = True
             mcr.UserName = mu.UserName
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
+            Exit Sub
         End If
 
         Me.Label1.Text = "Wrong Username or Password"

@@ -104,7 +104,7 @@ Public Class BannerHTML
     End Property
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        If Me.ListView1.SelectedIndices.Count > 0 Then
+        If Me.ListView1.SelectedIndices.Count > 0 AndAlso Me.ListView1.SelectedItems(0).SubItems.Count > 1 Then
             Dim path As String
             ' The second column holds the picture location, which is returned to the caller.
             path = Me.ListView1.SelectedItems(0).SubItems(1).Text
@@ -126,10 +126,10 @@ Public Class BannerHTML
 
     Private Sub btnUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpload.Click
 
-        ' Root nodes are not upload targets. The sample root returns silently, and the other root
-        ' asks for a subfolder.
-        If Me.TreeView1.SelectedNode.Level = 0 Then
-            If Me.TreeView1.SelectedNode.Text = "Sample Pictures" Then
+        ' Root nodes are not upload targets. The sample root returns silently, and the other root,
+        ' or no folder selected, asks for a subfolder.
+        If Me.TreeView1.SelectedNode Is Nothing OrElse Me.TreeView1.SelectedNode.Level = 0 Then
+            If Me.TreeView1.SelectedNode IsNot Nothing AndAlso Me.TreeView1.SelectedNode.Text = "Sample Pictures" Then
                 Exit Sub
             Else
                 MsgBox("Cannot upload picture to this folder. Select another folder and try again", MsgBoxStyle.OkOnly, "CS Mail Center")
@@ -150,11 +150,11 @@ Public Class BannerHTML
             ' separator.
             vpath = vpath & "upload.aspx?uname=" & mycsMCReg.UserName & "&folder=" & Me.TreeView1.SelectedNode.Text
             ' Empty user name and password, no progress window (Mono's VB runtime fails to
-            ' build it) and a 500 ms connection timeout.
+            ' build it) and the default 100 s connection timeout.
             My.Computer.Network.UploadFile(Me.FileTextBox.Text, _
                         vpath, _
                         "", _
-                        "", False, 500)
+                        "", False, 100000)
             Dim dt As DataTable
             If CSMS_RegInfo.zenrorioActivate Then
                 ' After a successful upload, the folder that received the file is reloaded so the
@@ -172,7 +172,7 @@ Public Class BannerHTML
     End Sub
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
 
-        If Me.TreeView1.SelectedNode.Level > 0 Then
+        If Me.TreeView1.SelectedNode IsNot Nothing AndAlso Me.TreeView1.SelectedNode.Level > 0 Then
             Dim confirm As MsgBoxResult = MsgBox("The file  will be deleted from the Server!" & Chr(13) & "Are you sure?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Dralaria Mailcenter")
             If confirm = MsgBoxResult.Yes Then
                 If CSMS_RegInfo.zenrorioActivate Then
@@ -228,7 +228,7 @@ Public Class BannerHTML
         Me.btnDelete.Enabled = tsk
     End Sub
     Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
-        If Me.TreeView1.SelectedNode.Level > 0 Then
+        If Me.TreeView1.SelectedNode Is Nothing OrElse Me.TreeView1.SelectedNode.Level > 0 Then
             If Me.ListView1.SelectedIndices.Count > 0 Then
                 Dim path As String
                 path = Me.ListView1.SelectedItems(0).SubItems(1).Text
@@ -239,7 +239,7 @@ Public Class BannerHTML
             Exit Sub
         Else
             ' At root level a double-click opens the clicked folder by its text, following the
-            ' same rules as AfterSelect. The tree selection does not move.
+            ' same rules as AfterSelect, and the tree then selects that folder.
             Dim key As String = Me.ListView1.SelectedItems(0).Text
             Dim typ As String = Me.TreeView1.SelectedNode.Text
             Dim parts() As String = typ.Split(" "c)
@@ -259,6 +259,7 @@ Public Class BannerHTML
                 SetUpLoad(False)
                 Exit Sub
             End If
+            Me.TreeView1.SelectedNode = Me.TreeView1.SelectedNode.Nodes(Me.ListView1.SelectedItems(0).Index)
             PopListView(dt)
         End If
     End Sub

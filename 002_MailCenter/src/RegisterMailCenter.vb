@@ -22,11 +22,11 @@ Public Class RegisterMailCenter
         End If
         If mcr.Address IsNot Nothing Then
             ' Address is stored as "unit-street~city~province~zip~country" (built in
-            ' Submit_Click), so five parts are expected. A dash in the first part is read as the
-            ' unit/street separator.
+            ' Submit_Click), so five parts are expected. The first dash in the first part is read as
+            ' the unit/street separator.
             Dim add() As String = mcr.Address.Split("~"c)
             If add(0).Contains("-") Then
-                Dim aptstr() As String = add(0).Split("-"c)
+                Dim aptstr() As String = add(0).Split({"-"c}, 2)
                 Apt.Text = aptstr(0)
                 StreetName.Text = aptstr(1)
             Else
@@ -93,7 +93,7 @@ Public Class RegisterMailCenter
     Private Sub Submit_Click(sender As System.Object, e As System.EventArgs) Handles Submit.Click
         If ValidForm() = False Then Exit Sub
         ' Switch to the progress panel while the server calls run. Height 472 restores the full
-        ' form, as in Load and the failure branch below.
+        ' form, as in Load and the failure branches below.
         SplitContainer1.Panel1Collapsed = False
         SplitContainer1.Panel2Collapsed = True
         Me.Height = 115
@@ -131,9 +131,14 @@ Public Class RegisterMailCenter
         sAdd &= "~" & city.Text & "~" & province.Text & "~" & zipcode.Text & "~" & country.Text
 
         mcr.Address = sAdd
-        ' Only the exact string "ok" counts as success. Any other reply is treated as a server
-        ' error and the form is restored.
-        Dim madd As String = zenrorio_mem.AddNewMember(memc)
+        ' Only the exact string "ok" counts as success. Any other reply, or no reply, is treated
+        ' as a server error and the form is restored.
+        Dim madd As String
+        Try
+            madd = zenrorio_mem.AddNewMember(memc)
+        Catch ex As Exception
+            madd = ex.Message
+        End Try
         If madd = "ok" Then
             Dim mchost As New MailCenterHost.mcImageHost
             Dim servr As String = "host"
@@ -157,12 +162,20 @@ Public Class RegisterMailCenter
 
             End If
             ' Host is "host" for an activated install and "mchosttrial" otherwise.
-            madd = mchost.CreateMCHost(UserName.Text, servr)
+            Try
+                madd = mchost.CreateMCHost(UserName.Text, servr)
+            Catch ex As Exception
+                madd = ex.Message
+            End Try
             If madd = "ok" Then
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
+                Exit Sub
             End If
             MsgBox(madd, MsgBoxStyle.OkOnly, "ZENMEZO Mail Center Registration")
+            SplitContainer1.Panel1Collapsed = True
+            SplitContainer1.Panel2Collapsed = False
+            Me.Height = 472
         Else
             MsgBox("Server Error try again later", MsgBoxStyle.OkOnly, "ZENMEZO Mail Center Registration")
             SplitContainer1.Panel1Collapsed = True

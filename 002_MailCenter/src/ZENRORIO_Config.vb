@@ -90,6 +90,7 @@ Public Class ZENRORIO_Config
             ' Passing False means no error when the value does not exist.
             regRunkey.DeleteValue("ZENMEZOMailCenter", False)
         End If
+        regRunkey.Close()
         Return
     End Sub
 End Class
