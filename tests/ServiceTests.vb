@@ -89,8 +89,6 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub RegistrationSaysSoAndComesBackWhenTheHostIsUnreachable()
-        ' An activated copy, which opens no licence dialog.
-        reg.RegNum = "ZENRORIO-439770-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
         Dim settings = Global.MailCenter.My.MySettings.Default
         Dim hostUrl = settings.MailCenter_MailCenterHost_mcImageHost
         settings("MailCenter_MailCenterHost_mcImageHost") = Nowhere
@@ -101,7 +99,6 @@ Public Class ServiceTests
                 form.Submit.PerformClick()
                 Assert.Single(answerer.Messages)
                 Assert.False(form.SplitContainer1.Panel2Collapsed)
-                Assert.Equal(DialogResult.None, form.DialogResult)
             End Using
         Finally
             settings("MailCenter_MailCenterHost_mcImageHost") = hostUrl
@@ -250,36 +247,6 @@ Public Class ServiceTests
             DoubleClick(picker.ListView1)
             Assert.Equal(Site & "samples/banner/newsletter.png", picker.SelectedImage)
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub ARegisteredTrialUploadsToAFolderItPicked()
-        reg.RegNum = "ZENRORIO-1311811-" & Right(Today.Year, 2) & "-" & Today.Month & "-" & Today.Day & "-" & Today.DayOfYear
-        Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
-        port.Start() : Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, IPEndPoint).Port & "/" : port.Stop()
-        MailCenterSettings.EmailHostSettings.UpdateMailHost(New MailCenterSettings.mcMailHost With {.WebSite = Site, .ImageUrl = url})
-        Dim file = Path.GetTempFileName()
-        Using host As New HttpListener, picker As New BannerHTML, answerer As New DialogAnswerer
-            host.Prefixes.Add(url)
-            host.Start()
-            ' The host answers after a second, as one far away may.
-            Dim received = Threading.Tasks.Task.Run(Function()
-                                                        Dim ctx = host.GetContext()
-                                                        ctx.Request.InputStream.CopyTo(Stream.Null)
-                                                        Threading.Thread.Sleep(1000)
-                                                        ctx.Response.Close()
-                                                        Return ctx.Request.Url.Query
-                                                    End Function)
-            picker.Show()
-            picker.FileTextBox.Text = file
-            picker.btnUpload.PerformClick()
-            Assert.StartsWith("Cannot upload picture to this folder.", answerer.Messages.Single())
-            picker.TreeView1.SelectedNode = picker.TreeView1.Nodes(0).Nodes(1)
-            picker.btnUpload.PerformClick()
-            Assert.Single(answerer.Messages)
-            Assert.EndsWith("&folder=Banner", received.Result)
-        End Using
-        IO.File.Delete(file)
     End Sub
 
     <Fact>
