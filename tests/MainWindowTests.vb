@@ -264,12 +264,14 @@ Public Class MainWindowTests
             options.MailAccountsList.SelectedIndex = 0
             options.Apply_Button.PerformClick()
             Assert.Contains("AccName cannot be blank", answerer.Messages)
+            ' The blank new account is still pending: leaving it asks, and No drops it.
+            answerer.MessageAnswer = DialogResult.No
             options.MailAccountsList.SelectedIndex = 1
             options.SendName.Text = "Renamed"
             options.OK_Button.PerformClick()
             Assert.Equal({"1~me@example.com~Renamed~login~secret~127.0.0.1~25"}, File.ReadAllLines(accounts))
         End Using
-        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+        Using answerer As New DialogAnswerer With {.MessageAnswer = DialogResult.No}, options As New OptionsPanelDialog
             options.Show()
             options.MailAccountsList.SelectedIndex = 0
             options.MailAccountsList.SelectedIndex = 1
@@ -295,6 +297,78 @@ Public Class MainWindowTests
         End Using
         Assert.Single(File.ReadAllLines(accounts))
         File.Delete(accounts)
+    End Sub
+
+    <Fact>
+    Public Sub OptionsKeepsWhatIsTypedAndEveryAccount()
+        Dim accounts = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter\MailServer.ini"
+        Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter")
+        File.WriteAllLines(accounts, {"1~a@example.com~A~la~pa~127.0.0.1~25", "2~b@example.com~B~lb~pb~127.0.0.1~25"})
+        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+            options.Show()
+            ' OK, or Yes to the apply prompt, with a field left blank says so and keeps the edit.
+            options.SMPTServer.Text = ""
+            options.OK_Button.PerformClick()
+            Assert.True(options.Visible)
+            options.Apply_Button.Enabled = True ' as leaving the field does
+            options.MailAccountsList.SelectedIndex = 2
+            Assert.Equal(2, answerer.Messages.FindAll(Function(m) m = "SMPTServer cannot be blank").Count)
+            Assert.Equal("a@example.com", options.AccName.Text)
+            ' Yes to the apply prompt saves the edit and shows the account chosen.
+            options.SMPTServer.Text = "127.0.0.1"
+            options.SendName.Text = "A2"
+            options.MailAccountsList.SelectedIndex = 1
+            Assert.Equal("1~a@example.com~A2~la~pa~127.0.0.1~25", File.ReadAllLines(accounts)(0))
+            Assert.Equal({"1-a@example.com", "A2"}, {options.MailAccountsList.Text, options.SendName.Text})
+            ' A change of the port alone is saved.
+            options.smtpPort.Text = "2526"
+            options.OK_Button.PerformClick()
+        End Using
+        Assert.Equal("1~a@example.com~A2~la~pa~127.0.0.1~2526", File.ReadAllLines(accounts)(0))
+        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+            options.Show()
+            ' Delete removes the account shown on opening.
+            options.btnDelete.PerformClick()
+            Assert.Equal({"2~b@example.com~B~lb~pb~127.0.0.1~25"}, File.ReadAllLines(accounts))
+            ' A password with "~" reads back whole, and the accounts after it stay.
+            options.MailAccountsList.SelectedIndex = 0
+            options.AccName.Text = "c@example.com"
+            options.SendName.Text = "C"
+            options.ACEmail.Text = "lc"
+            options.acPassword.Text = "se~cret"
+            options.SMPTServer.Text = "127.0.0.1"
+            options.Apply_Button.PerformClick()
+            ' Apply leaves "new account" selected, so the next account typed is added as well.
+            options.AccName.Text = "d@example.com"
+            options.SendName.Text = "D"
+            options.ACEmail.Text = "ld"
+            options.acPassword.Text = "pd"
+            options.SMPTServer.Text = "127.0.0.1"
+            options.OK_Button.PerformClick()
+        End Using
+        Using answerer As New DialogAnswerer, options As New OptionsPanelDialog
+            options.Show()
+            options.MailAccountsList.SelectedIndex = 2
+            Assert.Equal("se~cret", options.acPassword.Text)
+            options.MailAccountsList.SelectedIndex = 1
+            options.SendName.Text = "B2"
+            options.OK_Button.PerformClick()
+        End Using
+        Assert.Equal({"2~b@example.com~B2~lb~pb~127.0.0.1~25", "3~c@example.com~C~lc~se~cret~127.0.0.1~25", "4~d@example.com~D~ld~pd~127.0.0.1~25"}, File.ReadAllLines(accounts))
+        File.Delete(accounts)
+    End Sub
+
+    <Fact>
+    Public Sub CampaignBoxKeepsTheCampaignHistory()
+        Dim history = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "ZENMEZO MailCenter", "Campaigns.ini")
+        Directory.CreateDirectory(Path.GetDirectoryName(history))
+        Dim sent = {"tester~7~Save 10% ~ today~2~1/5/2026~10:00:00", "tester~8~News~2~1/6/2026~10:00:00"}
+        File.WriteAllLines(history, sent)
+        Using answerer As New DialogAnswerer, box As New CampaignBox
+            box.Show()
+        End Using
+        Assert.Equal(sent, File.ReadAllLines(history))
+        File.Delete(history)
     End Sub
 
     <Fact>

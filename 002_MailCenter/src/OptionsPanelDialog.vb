@@ -24,7 +24,7 @@ Public Class OptionsPanelDialog
             MailAccountsList.SelectedIndex = SelectedServer
         End If
 
-        actid.Text = ""
+        If MailAccountsList.SelectedIndex < 1 Then actid.Text = ""
         Dim tv As TrialVersion = CSMS_RegInfo.GetTrial
 
         ' A trial with a Duration under 16 may not switch to the hosted image account.
@@ -71,6 +71,7 @@ Public Class OptionsPanelDialog
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        If (editaccount Or addacount) AndAlso Not ValidAccount() Then Return
         If editaccount Then
             Edit_Click()
         ElseIf addacount Then
@@ -92,19 +93,19 @@ Public Class OptionsPanelDialog
 
     Private Sub MailAccountsList_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MailAccountsList.TextChanged
         ' The prompt shows only while Apply is enabled. Yes saves before the fields are replaced;
-        ' Cancel leaves the fields as they were.
+        ' Cancel, or Yes with a blank field, leaves the fields as they were.
         If editaccount And Apply_Button.Enabled Then
             Dim cserror As MsgBoxResult = MsgBox("Changes will be be lost!" & Chr(13) & "Apply changes?", MsgBoxStyle.YesNoCancel, "Email account setting")
-            If cserror = vbYes Then
+            If cserror = vbYes AndAlso ValidAccount() Then
                 Edit_Click()
-            ElseIf cserror = vbCancel Then
+            ElseIf cserror <> vbNo Then
                 Return
             End If
         ElseIf addacount And Apply_Button.Enabled Then
             Dim cserror As MsgBoxResult = MsgBox("Changes will be be lost!" & Chr(13) & "Apply changes?", MsgBoxStyle.YesNoCancel, "Email account setting")
-            If cserror = vbYes Then
+            If cserror = vbYes AndAlso ValidAccount() Then
                 Add_Click()
-            ElseIf cserror = vbCancel Then
+            ElseIf cserror <> vbNo Then
                 Return
             End If
         End If
@@ -146,7 +147,11 @@ Public Class OptionsPanelDialog
         If ValidAccount() Then
             fillaccount()
             MC_EmailAccount.AddNewAccount(Account)
+            Dim chosen As Integer = MailAccountsList.SelectedIndex
             loadEmlAccnt()
+            ' The reload drops the selection. It is selected again with Apply off, as the change is saved.
+            Apply_Button.Enabled = False
+            MailAccountsList.SelectedIndex = chosen
         End If
     End Sub
     Private Sub fillaccount()
@@ -178,7 +183,10 @@ Public Class OptionsPanelDialog
         If ValidAccount() Then
             fillaccount()
             MC_EmailAccount.UpdateMailServers(Account)
+            Dim chosen As Integer = MailAccountsList.SelectedIndex
             loadEmlAccnt()
+            Apply_Button.Enabled = False
+            MailAccountsList.SelectedIndex = chosen
         End If
     End Sub
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
@@ -196,6 +204,7 @@ Public Class OptionsPanelDialog
 #End Region
 
     Private Sub Apply_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Apply_Button.Click
+        If (editaccount Or addacount) AndAlso Not ValidAccount() Then Return
         If editaccount Then
             Edit_Click()
         ElseIf addacount Then

@@ -52,7 +52,7 @@ Module EmailHostSettings
             myFilePath = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter\mchcnfg.ini"
 
             Dim fs As System.IO.FileStream = _
-               New System.IO.FileStream(myFilePath, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+               New System.IO.FileStream(myFilePath, IO.FileMode.Create, IO.FileAccess.Write)
             Dim sw As System.IO.StreamWriter = _
                New System.IO.StreamWriter(fs)
 

@@ -100,6 +100,8 @@ Module MC_EmailAccount
                     myRow.BeginEdit()
                     str = TextLine
                     ArryStr = str.Split("~")
+                    ' A password may hold "~": the fields between the login and the last two (host and port) are joined again.
+                    If ArryStr.Length > 7 Then ArryStr = {ArryStr(0), ArryStr(1), ArryStr(2), ArryStr(3), String.Join("~", ArryStr, 4, ArryStr.Length - 6), ArryStr(ArryStr.Length - 2), ArryStr(ArryStr.Length - 1)}
                     For i = 0 To ArryStr.Length - 1
                         myRow.Item(i) = ArryStr(i)
                     Next
@@ -254,6 +256,8 @@ Module MC_EmailAccount
                     If Campaign Is Nothing Then Exit Do
 
                     SplitCampign = Split(Campaign, "~")
+                    ' A subject may hold "~": the fields between the mail ID and the last three (count, date, time) are joined again.
+                    If SplitCampign.Length > 6 Then SplitCampign = {SplitCampign(0), SplitCampign(1), String.Join("~", SplitCampign, 2, SplitCampign.Length - 5), SplitCampign(SplitCampign.Length - 3), SplitCampign(SplitCampign.Length - 2), SplitCampign(SplitCampign.Length - 1)}
                     ReDim Preserve myCampaigns(5, UBound(myCampaigns, 2) + 1)
                     For line = 0 To SplitCampign.Length - 1
                         myCampaigns(line, UBound(myCampaigns, 2)) = SplitCampign(line)
@@ -267,7 +271,7 @@ Module MC_EmailAccount
             End If
             myfile = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns.ini"
             Dim fs As System.IO.FileStream = _
-               New System.IO.FileStream(myfile, IO.FileMode.Create, IO.FileAccess.Write)
+               New System.IO.FileStream(myfile, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
             fs.Close()
             fs = Nothing
         End Try
