@@ -148,6 +148,22 @@ Public Class ComposerTests
         Assert.Equal("Click <a id=""Hlink_1""  href=""http://x.test/""  style=""color: blue;font-weight: bold"" >here</a>", body)
     End Sub
 
+    ''' <summary>
+    ''' OK on an existing tag writes back what it held, but for an empty style and a valueless attribute.
+    ''' </summary>
+    <Fact>
+    Public Sub TagDialogsEditAnExistingTagKeepingItsAttributes()
+        For Each link In {"<a href=""http://x.test/?a=1"">here</a>", "<a href=""x"" title=""my link"" download>t</a>", "<a href=""x"" style="""">t</a>"}
+            Assert.Equal(link.Replace(" download", "").Replace(" style=""""", ""), Edit(Of LinkDialog)(composer.btnLink, link, 0, link.Length, Function(d) d.OK_Button))
+        Next
+        For Each img In {"<img src=""a.png"" alt=""x"" title=""my pic"" ismap/>", "<img src=""a.png"" alt=""100"" width=""100""/>"}
+            Assert.Equal(img.Replace(" ismap", ""), Edit(Of PictureDialog)(composer.btnPicture, img, 0, img.Length, Function(d) d.Button1))
+        Next
+        For Each table In {"<table ><tr><td>x</td></tr></table>", "<table id=""t"" title=""my table""><tr><td>x</td></tr></table>", "<table id=""t"" bgcolor=""red""><tr><td>x</td></tr></table>", "<table id=""t"" style=""""><tr><td>x</td></tr></table>"}
+            Assert.Equal(table.Replace(" style=""""", ""), Edit(Of TableDialog)(composer.btnTable, table, 0, table.Length, Function(d) d.Button1))
+        Next
+    End Sub
+
     <Fact>
     Public Sub PreviewOpensOnTheMailWithTheFooterBeforeTheBodyEnd()
         composer.btnPreview.PerformClick()

@@ -36,11 +36,11 @@ Public Class LinkDialog
                 ' x1 is zero-based and "style='" is 7 characters, so the value starts at one-based
                 ' x1 + 8 and runs to the closing quote. For <a style='color:red'>, x1 = 3 and the
                 ' value is "color:red".
-                _StyleString = Mid(_opentag, x1 + 8, _opentag.IndexOf("'", x1 + 9) - (x1 + 7))
+                _StyleString = Mid(_opentag, x1 + 8, _opentag.IndexOf("'", x1 + 7) - (x1 + 7))
             Else
                 x1 = _opentag.IndexOf("style=""")
                 If x1 > -1 Then
-                    _StyleString = Mid(_opentag, x1 + 8, _opentag.IndexOf("""", x1 + 9) - (x1 + 7))
+                    _StyleString = Mid(_opentag, x1 + 8, _opentag.IndexOf("""", x1 + 7) - (x1 + 7))
                 End If
             End If
 
@@ -50,17 +50,17 @@ Public Class LinkDialog
                 PropString = PropString.Replace(">", "")
                 ' Removing the style value leaves style='' behind, so the style case below reads
                 ' _StyleString, not the token.
-                PropString = Replace(PropString, _StyleString, "")
+                PropString = PropString.Replace("style=""" & _StyleString & """", "style=""""").Replace("style='" & _StyleString & "'", "style=''")
                 PropString = PropString.Trim(" ")
-                ' Attributes are read as space-separated name=value tokens, so every token must
-                ' contain "=" for propitem(1) to exist.
-                propval = PropString.Split(" ")
+                ' Attributes are read as tokens split at spaces outside quotes; a token without "="
+                ' has an empty value.
+                propval = System.Text.RegularExpressions.Regex.Split(PropString, " +(?=(?:[^""']|""[^""]*""|'[^']*')*$)")
 
 
                 For x As Integer = 0 To propval.Length - 1
 
-                    propitem = propval(x).Split("=")
-                    Dim av As String = propitem(1).Replace("'", "")
+                    propitem = propval(x).Split({"="c}, 2)
+                    Dim av As String = If(propitem.Length > 1, propitem(1), "").Replace("'", "")
                     av = av.Replace("""", "")
                     Select Case Trim(propitem(0))
                         Case "class"
@@ -266,7 +266,7 @@ Public Class LinkDialog
             If murl.Length > 0 Then
 
                 If murl.Contains("//") Then
-                    Dim strURL() As String = murl.Split("/")
+                    Dim strURL() As String = murl.Split({"//"}, 2, StringSplitOptions.None)
                     hlinkUrl.Text = aType.Text & "//"
                     If strURL.Length > 1 Then
                         hlinkUrl.Text = hlinkUrl.Text & strURL(1)
@@ -284,7 +284,7 @@ Public Class LinkDialog
 
         Else
             If murl.Length > 0 Then
-                Dim m1() As String = murl.Split("/")
+                Dim m1() As String = murl.Split({"//"}, 2, StringSplitOptions.None)
                 If m1.Length > 1 Then
                     hlinkUrl.Text = m1(1)
                 End If

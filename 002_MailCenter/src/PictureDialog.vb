@@ -8,6 +8,7 @@ Public Class PictureDialog
     Dim tgname As String
 
     Private Sub PictureDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Button2.CausesValidation = False
         'Load the classes in combo
         Dim cls As String() = mailallclients.GetCssClass
         ' Starts at 1, so cls(0) is never listed. Only the first dot of each class name is
@@ -34,21 +35,20 @@ Public Class PictureDialog
                     PropString = Mid(opentag, sp + 1)
                     PropString = PropString.Replace("/>", "")
                     PropString = PropString.Replace(">", "")
-                    ' Removes the style, alt and src values before splitting on spaces, so spaces
-                    ' inside those values cannot produce stray tokens. Their names stay behind
-                    ' with empty quotes.
-                    PropString = Replace(PropString, _StyleString, "")
-                    PropString = Replace(PropString, AltText, "")
-                    PropString = Replace(PropString, ImgUrl, "")
+                    ' Removes the style, alt and src values from their own attributes before
+                    ' splitting. Their names stay behind with empty quotes.
+                    PropString = PropString.Replace("style=""" + _StyleString + """", "style=""""").Replace("style='" + _StyleString + "'", "style=''")
+                    PropString = PropString.Replace("alt=""" + AltText + """", "alt=""""").Replace("alt='" + AltText + "'", "alt=''")
+                    PropString = PropString.Replace("src=""" + ImgUrl + """", "src=""""").Replace("src='" + ImgUrl + "'", "src=''")
                     PropString = PropString.Trim(" "c)
                     Dim Properties() As String
-                    ' Each non-empty token is expected to be name=value, because PropArr(1) is
-                    ' read below.
-                    Properties = PropString.Split(" "c)
+                    ' Split at spaces outside quotes. Only tokens of the form name=value are read,
+                    ' because PropArr(1) is read below.
+                    Properties = System.Text.RegularExpressions.Regex.Split(PropString, " +(?=(?:[^""']|""[^""]*""|'[^']*')*$)")
                     Dim PropArr() As String
                     Dim strpropval As String
                     For i = 0 To UBound(Properties)
-                        If (Properties(i).Length > 0) Then
+                        If (Properties(i).Contains("=")) Then
                             PropArr = Properties(i).Split("="c)
                             strpropval = PropArr(1).Replace("'", "")
                             strpropval = strpropval.Replace("""", "")
@@ -110,9 +110,9 @@ Public Class PictureDialog
                     Dim endind As Integer = opentag.IndexOf("'", str - 1)
                     Dim leng As Integer = (endind + 1) - str
                     propvalue = Mid(opentag, str, leng)
-                Else
-                    ' An unquoted value finds no double quote, so IndexOf gives -1. The length
-                    ' then goes negative, Mid raises, and the Catch returns an empty string.
+                ElseIf (Mid(opentag, str - 1, 1) = """") Then
+                    ' A value with no closing double quote gives IndexOf -1. The length then
+                    ' goes negative, Mid raises, and the Catch returns an empty string.
                     Dim endind As Integer = opentag.IndexOf("""", str - 1)
                     Dim leng As Integer = (endind + 1) - str
                     propvalue = Mid(opentag, str, leng)
@@ -177,8 +177,8 @@ Public Class PictureDialog
             End If
             ' src and alt are always written, even when empty. The other attributes are written
             ' only when their field is filled.
-            prop = SetTagProperty(prop, "src", ImageUrl.Text)
-            prop = SetTagProperty(prop, "alt", ImageAlt.Text)
+            prop = SetTagProperty(prop, "src", ImageUrl.Text.Replace("""", "&quot;"))
+            prop = SetTagProperty(prop, "alt", ImageAlt.Text.Replace("""", "&quot;"))
             If (imagewidth.Text.Length > 0) Then
                 prop = SetTagProperty(prop, "width", imagewidth.Text)
             End If
@@ -216,8 +216,8 @@ Public Class PictureDialog
             If (iname.Text.Length > 0) Then
                 strretval += " name=" + """" + iname.Text + """" + " "
             End If
-            strretval += " src=" + """" + ImageUrl.Text + """"
-            strretval += " alt=" + """" + ImageAlt.Text + """"
+            strretval += " src=" + """" + ImageUrl.Text.Replace("""", "&quot;") + """"
+            strretval += " alt=" + """" + ImageAlt.Text.Replace("""", "&quot;") + """"
             If (imagewidth.Text.Length > 0) Then
                 strretval += " width=" + """" + imagewidth.Text + """"
             End If
@@ -269,7 +269,7 @@ Public Class PictureDialog
 
     Private Sub imageborder_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles imageborder.Validating
         If (imageborder.Text.Length > 0 AndAlso Not IsNumeric(imageborder.Text)) Then
-            ' Keeps focus in the border box until it is empty or numeric.
+            ' Keeps focus in the border box until it is empty or numeric; Cancel skips this check.
             e.Cancel = True
         End If
     End Sub

@@ -38,11 +38,11 @@ Public Class TableDialog
                 ' is 1-based stylepos+8 for Mid. For <table style='a:b'> stylepos is 7, the value
                 ' starts at index 14 and the closing quote is at 17, so 17-14 = 3 gives "a:b"
                 ' without the quotes.
-                _StyleString = Mid(opentag, stylepos + 8, opentag.IndexOf("'", stylepos + 9) - (stylepos + 7))
+                _StyleString = Mid(opentag, stylepos + 8, opentag.IndexOf("'", stylepos + 7) - (stylepos + 7))
             Else
                 stylepos = opentag.IndexOf("style=""")
                 If stylepos > -1 Then
-                    _StyleString = Mid(opentag, stylepos + 8, opentag.IndexOf("""", stylepos + 9) - (stylepos + 7))
+                    _StyleString = Mid(opentag, stylepos + 8, opentag.IndexOf("""", stylepos + 7) - (stylepos + 7))
                 End If
             End If
             Dim iPos As Integer
@@ -52,17 +52,17 @@ Public Class TableDialog
                 PropString = PropString.Replace(">", "")
                 ' The style value is taken out first so the spaces inside it cannot split into
                 ' false attributes. The leftover style='' token is filled from _StyleString below.
-                PropString = Replace(PropString, _StyleString, "")
+                PropString = PropString.Replace("style=""" & _StyleString & """", "style=""""").Replace("style='" & _StyleString & "'", "style=''")
                 PropString = PropString.Trim(" "c)
                 Dim sObj As String()
-                ' Tokens are split on single spaces, so every token is expected to hold an "=" for
-                ' mObj(1) to exist.
-                sObj = PropString.Split(" "c)
+                ' Tokens are split at spaces outside quotes; a token without an "=" has an empty
+                ' value.
+                sObj = System.Text.RegularExpressions.Regex.Split(PropString, " +(?=(?:[^""']|""[^""]*""|'[^']*')*$)")
                 Dim iObj As Integer
                 For iObj = 0 To sObj.Length - 1
                     Dim mObj As String()
                     mObj = sObj(iObj).Split("="c)
-                    Dim ObjValue As String = mObj(1).Replace("'", "")
+                    Dim ObjValue As String = If(mObj.Length > 1, mObj(1), "").Replace("'", "")
                     ObjValue = ObjValue.Replace("""", "")
                     Select Case Trim(mObj(0))
                         Case Is = "id"
@@ -79,6 +79,8 @@ Public Class TableDialog
                             tbheight.Text = ObjValue
                         Case Is = "border"
                             tbborder.Text = ObjValue
+                        Case Is = "bgcolor"
+                            tgbgcolor.Text = ObjValue
                         Case Is = "style"
                             tbStyle.Text = _StyleString
                     End Select
