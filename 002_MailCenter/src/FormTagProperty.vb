@@ -67,7 +67,7 @@ Public Class FormTagProperty
                 PropString = PropString.Replace(">", "") : PropString = Replace(PropString, _StyleString, "")
                 PropString = PropString.Trim(" "c)
                 ' Only spaces outside quotes separate the pairs, so class='a b' stays one.
-                Dim props() As String = System.Text.RegularExpressions.Regex.Split(PropString, "\s+(?=(?:[^'""]|'[^']*'|""[^""]*"")*$)"), propname As String, pvalue As String
+                Dim props() As String = mailallclients.SplitAttributes(PropString), propname As String, pvalue As String
 
                 Dim propPair() As String
                 For pup As Integer = 0 To props.Length - 1

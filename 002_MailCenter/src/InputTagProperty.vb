@@ -55,7 +55,7 @@ Public Class InputTagProperty
                 tgatr = tgatr.Trim(" ")
                 ' Only spaces outside quotes separate the attributes. Each token is then read as
                 ' name=value, a bare one such as checked as its own name.
-                Dim tgatrayy() As String = System.Text.RegularExpressions.Regex.Split(tgatr, "\s+(?=(?:[^'""]|'[^']*'|""[^""]*"")*$)")
+                Dim tgatrayy() As String = mailallclients.SplitAttributes(tgatr)
                 Dim pname As String()
                 Dim pvalue As String
                 For t As Integer = 0 To tgatrayy.Length - 1

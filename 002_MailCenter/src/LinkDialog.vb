@@ -54,7 +54,7 @@ Public Class LinkDialog
                 PropString = PropString.Trim(" ")
                 ' Attributes are read as tokens split at spaces outside quotes; a token without "="
                 ' has an empty value.
-                propval = System.Text.RegularExpressions.Regex.Split(PropString, " +(?=(?:[^""']|""[^""]*""|'[^']*')*$)")
+                propval = mailallclients.SplitAttributes(PropString)
 
 
                 For x As Integer = 0 To propval.Length - 1

@@ -44,7 +44,7 @@ Public Class PictureDialog
                     Dim Properties() As String
                     ' Split at spaces outside quotes. Only tokens of the form name=value are read,
                     ' because PropArr(1) is read below.
-                    Properties = System.Text.RegularExpressions.Regex.Split(PropString, " +(?=(?:[^""']|""[^""]*""|'[^']*')*$)")
+                    Properties = mailallclients.SplitAttributes(PropString)
                     Dim PropArr() As String
                     Dim strpropval As String
                     For i = 0 To UBound(Properties)

@@ -57,7 +57,7 @@ Public Class TableDialog
                 Dim sObj As String()
                 ' Tokens are split at spaces outside quotes; a token without an "=" has an empty
                 ' value.
-                sObj = System.Text.RegularExpressions.Regex.Split(PropString, " +(?=(?:[^""']|""[^""]*""|'[^']*')*$)")
+                sObj = mailallclients.SplitAttributes(PropString)
                 Dim iObj As Integer
                 For iObj = 0 To sObj.Length - 1
                     Dim mObj As String()

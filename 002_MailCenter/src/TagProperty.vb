@@ -216,7 +216,7 @@ Public Class TagProperty
             optstr = Replace(optstr, _StyleString, "")
             optstr = optstr.Trim(" ")
             ' Only spaces outside quotes separate the attributes, so class='a b' stays one.
-            acol = System.Text.RegularExpressions.Regex.Split(optstr, "\s+(?=(?:[^'""]|'[^']*'|""[^""]*"")*$)")
+            acol = mailallclients.SplitAttributes(optstr)
             For ve = 0 To acol.Length() - 1
                 ' A bare attribute such as nowrap has no "=" and reads as its own name.
                 atwp = acol(ve).Split("=".ToCharArray, 2)

@@ -92,6 +92,13 @@ Public Class mailallclients
         Return prefix & number
     End Function
 
+    ''' <summary>
+    ''' The attributes of a tag's text, split at the spaces outside quotes, so class='a b' stays one.
+    ''' </summary>
+    Public Shared Function SplitAttributes(ByVal attributes As String) As String()
+        Return Regex.Split(attributes, "\s+(?=(?:[^'""]|'[^']*'|""[^""]*"")*$)")
+    End Function
+
     ' Each tag dialog opens on the text selected in MailBody; after OK its result replaces it.
     Private Sub btnTag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTag.Click
         If Not MailBody.SelectedText.Trim.StartsWith("<") Then Exit Sub
