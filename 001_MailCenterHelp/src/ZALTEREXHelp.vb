@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Xml
 Imports System.Security.Permissions
 Public Class helpbookXML
-    Dim strDBPath As String
+    Dim xmlPath As String
     ''' <summary>
     ''' List topics for each notes titles
     ''' </summary>
@@ -11,8 +11,8 @@ Public Class helpbookXML
         Dim helpnote As String = ""
         ' Every read uses helpbook.xml in the application's startup folder, so the file must ship
         ' beside the executable.
-        strDBPath = Application.StartupPath + "\helpbook.xml"
-        Using reader As XmlReader = XmlReader.Create(strDBPath)
+        xmlPath = Application.StartupPath + "\helpbook.xml"
+        Using reader As XmlReader = XmlReader.Create(xmlPath)
             Do While reader.Read()
 
                 reader.ReadToFollowing("topic")
@@ -59,8 +59,8 @@ Public Class helpbookXML
     Public Function readtoc() As String
 
         Dim helpnote As String = "<div class='conbody'><a class=""contitletext"" href=""javascript:window.external.SelectManual();"">ZALTEREX GETTING STARTED USERS MANUAL</a><br /><br/>"
-        strDBPath = Application.StartupPath + "\helpbook.xml"
-        Using reader As XmlReader = XmlReader.Create(strDBPath)
+        xmlPath = Application.StartupPath + "\helpbook.xml"
+        Using reader As XmlReader = XmlReader.Create(xmlPath)
             Do While reader.Read()
                 reader.ReadToFollowing("topic")
                 If reader.Name = "" Then Exit Do
@@ -92,8 +92,8 @@ Public Class helpbookXML
     Public Function readtopic(ByVal topic As String) As String
 
         Dim helpnote As String = ""
-        strDBPath = Application.StartupPath + "\helpbook.xml"
-        Using reader As XmlReader = XmlReader.Create(strDBPath)
+        xmlPath = Application.StartupPath + "\helpbook.xml"
+        Using reader As XmlReader = XmlReader.Create(xmlPath)
             Do While reader.Read()
 
                 reader.ReadToFollowing("notes")
@@ -117,8 +117,8 @@ Public Class helpbookXML
 
         ' Starting with the rule means an unknown title still returns that rule and nothing else.
         Dim helpnote As String = "<hr/>"
-        strDBPath = Application.StartupPath + "\helpbook.xml"
-        Using reader As XmlReader = XmlReader.Create(strDBPath)
+        xmlPath = Application.StartupPath + "\helpbook.xml"
+        Using reader As XmlReader = XmlReader.Create(xmlPath)
             Do While reader.Read()
                 reader.ReadToFollowing("topic")
                 If reader.GetAttribute("name") = title Then
@@ -138,7 +138,6 @@ End Class
 <PermissionSet(SecurityAction.Demand, Name:="FullTrust")> _
 Partial Public Class ZALTEREXHelp
 
-    Dim reader As Xml.XmlReader
     Dim xml2html As String
     Dim HLPtoc As String
     Private Sub ZALTEREXHelp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
