@@ -168,7 +168,7 @@ Public Class ServiceTests
     Public Sub LoginSaysSoWhenTheServiceIsUnreachable()
         Using login As New BT_Login, answerer As New DialogAnswerer
             login.Show()
-            PointAt(login, "csmf")
+            PointAt(login, "memberService")
             login.LoginValidate(name, "secret1")
             Assert.StartsWith("Connection Time out!", answerer.Messages.Single())
             Assert.Equal("Connection Timeout.", login.lblLoginStatus.Text)

@@ -1,5 +1,5 @@
 Public Class BT_Login
-    Dim csmf As New MailCenterMembers.McMembersSoapClient
+    Dim memberService As New MailCenterMembers.McMembersSoapClient
     Dim _online As New ZALTEREX_User.ZENRORIO_Member
     Dim mu As New MailUser
     Dim mcr As New zenroRioReg
@@ -8,7 +8,7 @@ Public Class BT_Login
     Private Event CheckIfValid(ByVal valid As Boolean)
 
     Private Sub BT_Login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AddHandler LoginProgress, AddressOf PrgrssBar
+        AddHandler LoginProgress, AddressOf ShowLoginProgress
         AddHandler CheckIfValid, AddressOf IsValidUser
         _mclogin = False
         Me.rememberme.Checked = mu.Remember
@@ -50,9 +50,9 @@ Public Class BT_Login
     End Sub
     Public Sub LoginValidate(ByVal UserName As String, ByVal Password As String)
         RaiseEvent LoginProgress(10, "Connecting please wait")
-        Dim unvalid As Boolean = False
+        Dim valid As Boolean = False
         Try
-            unvalid = csmf.LoginValidate(UserName, Password)
+            valid = memberService.LoginValidate(UserName, Password)
             RaiseEvent LoginProgress(40, "Connecting User")
         Catch ex As Exception
             RaiseEvent LoginProgress(100, "Fail Connection Timeout.")
@@ -62,7 +62,7 @@ Public Class BT_Login
             Exit Sub
         End Try
 
-        If unvalid = True Then
+        If valid = True Then
             RaiseEvent LoginProgress(100, "Completed")
             RaiseEvent CheckIfValid(True)
             Exit Sub
@@ -76,7 +76,7 @@ Public Class BT_Login
             mu.PassID = Me.PasswordTextBox.Text
             mu.Remember = Me.rememberme.Checked
             mu.Autologin = Me.keeplogin.Checked
-            _online = csmf.GetMember(Me.UsernameTextBox.Text)
+            _online = memberService.GetMember(Me.UsernameTextBox.Text)
             _mclogin = True
             mcr.UserName = mu.UserName
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -88,7 +88,7 @@ Public Class BT_Login
 
     End Sub
 
-    Public Sub PrgrssBar(ByVal Prcnt As Integer, ByVal statmsg As String)
+    Public Sub ShowLoginProgress(ByVal Prcnt As Integer, ByVal statmsg As String)
         Me.pgbar.Value = Prcnt
         Dim msg() As String = statmsg.Split(" "c)
         Select Case msg(0)
