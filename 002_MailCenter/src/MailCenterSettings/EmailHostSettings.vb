@@ -43,7 +43,6 @@ Module EmailHostSettings
 
     Public Sub UpdateMailHost(ByVal mcmhost As mcMailHost)
         If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter") Then
-            Dim MyCsmsDir As System.IO.DirectoryInfo = _
             System.IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter")
         End If
 

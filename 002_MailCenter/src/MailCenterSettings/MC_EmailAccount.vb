@@ -89,7 +89,6 @@ Module MC_EmailAccount
         Try
             Using sr As New IO.StreamReader(myFilePath)
                 Dim TextLine As String
-                Dim str As String
                 Dim ArryStr() As String
                 Dim i As Integer
                 Dim myRow As DataRow
@@ -98,8 +97,7 @@ Module MC_EmailAccount
                     If TextLine Is Nothing Then Exit Do
                     myRow = accountsDT.NewRow()
                     myRow.BeginEdit()
-                    str = TextLine
-                    ArryStr = str.Split("~")
+                    ArryStr = TextLine.Split("~")
                     ' A password may hold "~": the fields between the login and the last two (host and port) are joined again.
                     If ArryStr.Length > 7 Then ArryStr = {ArryStr(0), ArryStr(1), ArryStr(2), ArryStr(3), String.Join("~", ArryStr, 4, ArryStr.Length - 6), ArryStr(ArryStr.Length - 2), ArryStr(ArryStr.Length - 1)}
                     For i = 0 To ArryStr.Length - 1
@@ -166,7 +164,6 @@ Module MC_EmailAccount
         Dim result As String
 
         If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter") Then
-            Dim MyCsmsDir As System.IO.DirectoryInfo = _
             System.IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\ZENMEZOMailCenter")
         End If
 
@@ -216,7 +213,6 @@ Module MC_EmailAccount
 
     Public Sub CampaignUpdate(ByVal username As String, ByVal mailID As String, ByVal subject As String, ByVal count As Integer)
         If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter") Then
-            Dim MyCsmsDir As System.IO.DirectoryInfo = _
             System.IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter")
         End If
 
@@ -250,7 +246,7 @@ Module MC_EmailAccount
             Using sr As New System.IO.StreamReader(myfile)
                 Dim Campaign As String
                 Dim SplitCampign() As String
-                Dim line As Integer
+                Dim field As Integer
                 Do
                     Campaign = sr.ReadLine
                     If Campaign Is Nothing Then Exit Do
@@ -259,14 +255,13 @@ Module MC_EmailAccount
                     ' A subject may hold "~": the fields between the mail ID and the last three (count, date, time) are joined again.
                     If SplitCampign.Length > 6 Then SplitCampign = {SplitCampign(0), SplitCampign(1), String.Join("~", SplitCampign, 2, SplitCampign.Length - 5), SplitCampign(SplitCampign.Length - 3), SplitCampign(SplitCampign.Length - 2), SplitCampign(SplitCampign.Length - 1)}
                     ReDim Preserve myCampaigns(5, UBound(myCampaigns, 2) + 1)
-                    For line = 0 To SplitCampign.Length - 1
-                        myCampaigns(line, UBound(myCampaigns, 2)) = SplitCampign(line)
+                    For field = 0 To SplitCampign.Length - 1
+                        myCampaigns(field, UBound(myCampaigns, 2)) = SplitCampign(field)
                     Next
                 Loop Until Campaign Is Nothing
             End Using
         Catch ex As Exception
             If Not System.IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter") Then
-                Dim MyCsmsDir As System.IO.DirectoryInfo = _
                 System.IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter")
             End If
             myfile = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns.ini"
