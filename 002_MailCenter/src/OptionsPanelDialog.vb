@@ -63,10 +63,10 @@ Public Class OptionsPanelDialog
     Sub loadEmlAccnt()
         MailAccountsList.Items.Clear()
         MailAccountsList.Items.Add("new account")
-        For Each ema As DataRow In MC_EmailAccount.MailServersDT().Rows
+        For Each row As DataRow In MC_EmailAccount.MailServersDT().Rows
             ' Items read "ID-name". The selection handler splits on "-" and takes part 0 as the
             ' ID. For example, "7-Office" gives ID 7.
-            MailAccountsList.Items.Add(ema("ID") & ("-" + ema.Item(1)))
+            MailAccountsList.Items.Add(row("ID") & ("-" + row.Item(1)))
         Next
     End Sub
 
@@ -95,17 +95,17 @@ Public Class OptionsPanelDialog
         ' The prompt shows only while Apply is enabled. Yes saves before the fields are replaced;
         ' Cancel, or Yes with a blank field, leaves the fields as they were.
         If editaccount And Apply_Button.Enabled Then
-            Dim cserror As MsgBoxResult = MsgBox("Changes will be be lost!" & Chr(13) & "Apply changes?", MsgBoxStyle.YesNoCancel, "Email account setting")
-            If cserror = vbYes AndAlso ValidAccount() Then
+            Dim answer As MsgBoxResult = MsgBox("Changes will be be lost!" & Chr(13) & "Apply changes?", MsgBoxStyle.YesNoCancel, "Email account setting")
+            If answer = vbYes AndAlso ValidAccount() Then
                 Edit_Click()
-            ElseIf cserror <> vbNo Then
+            ElseIf answer <> vbNo Then
                 Return
             End If
         ElseIf addacount And Apply_Button.Enabled Then
-            Dim cserror As MsgBoxResult = MsgBox("Changes will be be lost!" & Chr(13) & "Apply changes?", MsgBoxStyle.YesNoCancel, "Email account setting")
-            If cserror = vbYes AndAlso ValidAccount() Then
+            Dim answer As MsgBoxResult = MsgBox("Changes will be be lost!" & Chr(13) & "Apply changes?", MsgBoxStyle.YesNoCancel, "Email account setting")
+            If answer = vbYes AndAlso ValidAccount() Then
                 Add_Click()
-            ElseIf cserror <> vbNo Then
+            ElseIf answer <> vbNo Then
                 Return
             End If
         End If
