@@ -91,6 +91,5 @@ Public Class ZENRORIO_Config
             regRunkey.DeleteValue("ZENMEZOMailCenter", False)
         End If
         regRunkey.Close()
-        Return
     End Sub
 End Class
