@@ -66,7 +66,7 @@ Public Class MainWindowTests
         End Using
         Assert.Equal({"ann@example.com", "bare@example.com", "last@example.com", "solo@example.com", "dee@example.com"}, Addresses(window.MailingClients))
         Dim dropped As New DataObject(DataFormats.FileDrop, New String() {WriteFile("c.bmc", "Fay~fay@example.com~x~1"), WriteFile("d.csv", "Gus~gus@example.com~x~1")})
-        window.GetType().GetMethod("Panel1_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {window.MailingClients, New DragEventArgs(dropped, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+        window.GetType().GetMethod("MailingClients_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(window, {window.MailingClients, New DragEventArgs(dropped, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
         Assert.Equal("fay@example.com", Addresses(window.MailingClients).Last())
     End Sub
 

@@ -37,7 +37,7 @@ Partial Public Class MailCenter
         End If
     End Sub
 
-    Private Sub cscpanel_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles _
+    Private Sub MailCenter_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles _
         Me.FormClosing
         ' Only a user close hides the window to the tray. Closes for other reasons, such as
         ' Windows shutdown or an application exit, go ahead.
@@ -48,7 +48,7 @@ Partial Public Class MailCenter
         End If
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles _
+    Private Sub MailCenter_Load(sender As System.Object, e As System.EventArgs) Handles _
         MyBase.Load
         ' Saving stays off until the lists change. Moving rows or deleting them turns it on.
         Me.btnSave.Enabled = False
@@ -317,7 +317,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub btnAddFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles btnAddFiles.Click
         GetEmailContacts()
 
@@ -331,7 +331,7 @@ Partial Public Class MailCenter
         Handles PictureBox2.Click, AddToMailingListToolStripMenuItem.Click
         Addtolist()
     End Sub
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub btnEmptyBin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles btnEmptyBin.Click
         EmptyBin()
         ' The bin button stays disabled after emptying, even if the reset failed.

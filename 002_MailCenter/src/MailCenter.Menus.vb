@@ -301,7 +301,7 @@ Partial Public Class MailCenter
     ''' Each dropped file is routed by extension, ignoring case: .raw goes to LoadRaw, .bmc and .txt
     ''' go to getMaillist, and any other file is ignored.
     ''' </summary>
-    Private Sub Panel1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragDrop
+    Private Sub MailingClients_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragDrop
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
@@ -339,7 +339,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub Panel1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragEnter
+    Private Sub MailingClients_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragEnter
         ' Without file-drop data the effect stays None, so the drop is refused.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.All
@@ -347,7 +347,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub Panel1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragOver
+    Private Sub MailingClients_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragOver
 
         If Not (e.Data.GetDataPresent(DataFormats.FileDrop)) Then
             ' The drag content does not contain File Drop data.

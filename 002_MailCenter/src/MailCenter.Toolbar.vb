@@ -305,7 +305,7 @@ Partial Public Class MailCenter
     End Sub
 
 
-    Private Sub FullListToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles FullListToolStripMenuItem.Click
+    Private Sub FullListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FullListToolStripMenuItem.Click
         mailallclients.SendToList.SelectedIndex = 2
         mailallclients.Show()
     End Sub
@@ -379,7 +379,7 @@ Partial Public Class MailCenter
     ''' when present. A missing file or a line without a "~" stops loading with no message. Rows
     ''' read before that stay.
     ''' </summary>
-    Private Sub ToolStripButton6_Click(sender As System.Object, e As System.EventArgs) Handles btnWorkSpace.Click
+    Private Sub btnWorkSpace_Click(sender As System.Object, e As System.EventArgs) Handles btnWorkSpace.Click
         'default block list
         BlockMailClients.Rows.Clear()
 
@@ -411,7 +411,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub ToolStripButton5_Click(sender As System.Object, e As System.EventArgs) Handles btnTrashcan.Click
+    Private Sub btnTrashcan_Click(sender As System.Object, e As System.EventArgs) Handles btnTrashcan.Click
         'Load blocklist
         BlockMailClients.Rows.Clear()
         getBlocklist()
