@@ -175,13 +175,13 @@ Public Class EmailFileMethod
                ")+))([a-zA-Z]{2,4}|[0-9]{1,3})(\]?)$")
     End Function
 
-    Function isBadEmail(ByVal emal As String) As Boolean
+    Function isBadEmail(ByVal email As String) As Boolean
         ' The blocked list is read from disk again for every address checked, so edits to the file
         ' apply mid-load.
-        Dim str = getBadEmail()
+        Dim badMails = getBadEmail()
         Dim r As Integer
-        For r = 0 To UBound(str)
-            If emal = str(r) Then
+        For r = 0 To UBound(badMails)
+            If email = badMails(r) Then
                 Return True
             End If
         Next r

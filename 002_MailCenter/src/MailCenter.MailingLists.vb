@@ -473,14 +473,14 @@ Partial Public Class MailCenter
                                         rctr += 1
                                     End If
                                 Else
-                                    Dim connextstring As String() = New String() {contactsplit(0), contactsplit(1), "bad", contactsplit(3)}
-                                    BlockMailClients.Rows.Add(connextstring)
+                                    Dim badClient As String() = New String() {contactsplit(0), contactsplit(1), "bad", contactsplit(3)}
+                                    BlockMailClients.Rows.Add(badClient)
                                     badctr += 1
                                 End If
 
                             Else
-                                Dim errexstring As String() = New String() {contactsplit(0), contactsplit(1), "err", contactsplit(3)}
-                                BlockMailClients.Rows.Add(errexstring)
+                                Dim errClient As String() = New String() {contactsplit(0), contactsplit(1), "err", contactsplit(3)}
+                                BlockMailClients.Rows.Add(errClient)
                                 errctr += 1
                             End If
 

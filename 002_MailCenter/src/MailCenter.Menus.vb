@@ -10,7 +10,7 @@ Partial Public Class MailCenter
         ' ones, is then written back.
         Dim bmail As Object = getBadEmail()
         Dim bmailcounts As Integer = 0
-        Dim bemail As Boolean
+        Dim listed As Boolean
         Dim mfstream As New FileStream(befilename, FileMode.Create, FileAccess.Write)
         Dim mcwritestream As New StreamWriter(mfstream)
         Try
@@ -18,19 +18,19 @@ Partial Public Class MailCenter
 
             ' Only selected rows are used, and column 1 holds the address.
             For Each brow As DataGridViewRow In BlockMailClients.SelectedRows
-                bemail = False
+                listed = False
                 Dim k As Integer
                 For k = 0 To UBound(bmail, 1)
                     If bmail(k) = brow.Cells(1).Value Then
                         'The email already exist in the bad email list
 
-                        bemail = True
+                        listed = True
                         Exit For
 
 
                     End If
                 Next
-                If bemail = False Then
+                If listed = False Then
 
                     'if it is not in the list then add it
 
@@ -67,11 +67,11 @@ Partial Public Class MailCenter
     ''' <summary>
     ''' The stored list is fetched again on every call.
     ''' </summary>
-    Function isBadEmail(ByVal emal As String) As Boolean
-        Dim bdmal As Object = getBadEmail()
+    Function isBadEmail(ByVal email As String) As Boolean
+        Dim badMails As Object = getBadEmail()
 
-        For i As Integer = 0 To UBound(bdmal, 1)
-            If emal = bdmal(i) Then
+        For i As Integer = 0 To UBound(badMails, 1)
+            If email = badMails(i) Then
                 Return True
 
 
@@ -85,11 +85,11 @@ Partial Public Class MailCenter
     ''' Checks only the rows now shown in BlockMailClients, which can differ from the saved file
     ''' until UpdateList runs.
     ''' </summary>
-    Function isListed(ByVal emal As String) As Boolean
+    Function isListed(ByVal email As String) As Boolean
 
         For Each rows As DataGridViewRow In BlockMailClients.Rows
 
-            If rows.Cells(1).Value = emal Then
+            If rows.Cells(1).Value = email Then
                 Return True
             End If
 

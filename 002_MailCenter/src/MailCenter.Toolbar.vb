@@ -19,8 +19,8 @@ Partial Public Class MailCenter
         Try
             Using reader As StreamReader = New StreamReader(filename)
                 Dim line As String
-                Dim Iam As Integer = 0
-                Dim eerrors As Integer = 0
+                Dim added As Integer = 0
+                Dim errors As Integer = 0
                 Dim cnt As Integer = 0
                 Dim Badmails As Integer = 0
                 Dim Repeated As Integer = 0
@@ -50,7 +50,7 @@ Partial Public Class MailCenter
                                         ' while bare addresses get "ok".
                                         newClient = New String() {eml(0), eml(1), "---", Today}
                                         MailingClients.Rows.Add(newClient)
-                                        Iam += 1
+                                        added += 1
                                     Else
                                         ' Put to Repeated list
                                         Dim repClient() As String
@@ -71,7 +71,7 @@ Partial Public Class MailCenter
                                 Dim errClient() As String
                                 errClient = New String() {eml(0), eml(1), "err", Today}
                                 BlockMailClients.Rows.Add(errClient)
-                                eerrors += 1
+                                errors += 1
                             End If
                         Else
                             em(i) = Trim(em(i))
@@ -82,7 +82,7 @@ Partial Public Class MailCenter
                                         eml = Split(em(i), "@")
                                         newClient = New String() {eml(0), em(i), "ok", Today}
                                         MailingClients.Rows.Add(newClient)
-                                        Iam += 1
+                                        added += 1
                                     Else
                                         Dim names() As String
                                         names = Split(em(i), "@")
@@ -106,14 +106,14 @@ Partial Public Class MailCenter
                                 Dim errClient() As String
                                 errClient = New String() {em(i), em(i), "err", Today}
                                 BlockMailClients.Rows.Add(errClient)
-                                eerrors += 1
+                                errors += 1
                             End If
                         End If
 
                     Next
                 Loop While line IsNot Nothing
 
-                mcstatus.Text = "Add = " & Iam & " Err = " & eerrors & " Bad = " & Badmails & " Rep = " & Repeated & " Total = " & cnt
+                mcstatus.Text = "Add = " & added & " Err = " & errors & " Bad = " & Badmails & " Rep = " & Repeated & " Total = " & cnt
                 btnSave.Enabled = True
             End Using
 
