@@ -31,7 +31,7 @@ Public Class EmailFileMethod
     ''' </summary>
     Public Function LoadRaw(ByVal filename As String) As DataTable
         Dim MailTable As DataTable = New DataTable  ' mailing list
-        MailTable.TableName() = "MailingList"
+        MailTable.TableName = "MailingList"
         Dim MyDataColumns As String() = {"Name", "Email", "Status", "Date"}
         For Each columnName As String In MyDataColumns
             MailTable.Columns.Add(columnName)
@@ -52,7 +52,7 @@ Public Class EmailFileMethod
                     If MyLine Is Nothing Then
                         Exit Do
                     End If
-                    arrData = (Split(MyLine, ";"))
+                    arrData = Split(MyLine, ";")
                     ' A last entry with no closing ';' gets the empty slot that one would give.
                     If Trim(arrData(UBound(arrData))) <> "" Then ReDim Preserve arrData(UBound(arrData) + 1)
 
@@ -101,7 +101,7 @@ Public Class EmailFileMethod
                     Next x
 
 
-                Loop While Not ((MyLine) Is Nothing)
+                Loop While MyLine IsNot Nothing
                 ' Marks the loaded rows as unchanged, so they do not show up as added rows in
                 ' later change tracking.
                 MailTable.AcceptChanges()
@@ -118,7 +118,7 @@ Public Class EmailFileMethod
 
     Public Function LoadBmc(ByVal filename As String) As DataTable
         Dim MailTable As DataTable = New DataTable  ' mailing list
-        MailTable.TableName() = "MailingList"
+        MailTable.TableName = "MailingList"
         Dim MyDataColumns As String() = {"Name", "Email", "Status", "Date"}
 
         For Each columnName As String In MyDataColumns
@@ -131,7 +131,6 @@ Public Class EmailFileMethod
                 Dim MyLine As String
                 Dim arrData As String()
                 Dim newRow As DataRow
-                Dim emData() As String
 
                 Do
                     MyLine = sr.ReadLine()
@@ -140,13 +139,12 @@ Public Class EmailFileMethod
                     End If
                     ' Lines hold '~' fields Name~Email~Status~Date. Saved lists hold three fields
                     ' a line; the fourth, the date, may be missing.
-                    arrData = (Split(MyLine, "~"))
+                    arrData = Split(MyLine, "~")
                     If UBound(arrData) < 3 Then ReDim Preserve arrData(3)
                     arrData(1) = Trim(arrData(1))
                     If IsValidEmail(arrData(1)) = True Then
                         If isBadEmail(arrData(1)) = False Then
                             If EmailExist(arrData(1), MailTable) = False Then
-                                emData = {arrData(0), arrData(1), arrData(2), arrData(3)}
                                 newRow = MailTable.NewRow()
                                 newRow.BeginEdit()
                                 newRow(0) = arrData(0)
@@ -158,7 +156,7 @@ Public Class EmailFileMethod
                             End If
                         End If
                     End If
-                Loop While Not ((MyLine) Is Nothing)
+                Loop While MyLine IsNot Nothing
                 MailTable.AcceptChanges()
             End Using
 

@@ -43,7 +43,7 @@ Partial Public Class MailCenter
         ' Windows shutdown or an application exit, go ahead.
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Hide()
-            Me.showBaloonTip("Click here to access Mail Center Menu", "ZENMEZO Mail Center", 1)
+            Me.showBaloonTip("Click here to access Mail Center Menu", "ZENMEZO Mail Center", ToolTipIcon.Info)
             e.Cancel = True
         End If
     End Sub
@@ -54,8 +54,7 @@ Partial Public Class MailCenter
         Me.btnSave.Enabled = False
 
         ' The login state comes from the default instance of the BT_Login form.
-        Dim MCLogin As Boolean = My.Forms.BT_Login.MCLogin
-        If MCLogin = True Then
+        If My.Forms.BT_Login.MCLogin = True Then
 
             Me.LogoutToolStripMenuItem.Text = "Logout"
             Me.LogoutToolStripMenuItem.Image = My.Resources.door_in
@@ -103,7 +102,7 @@ Partial Public Class MailCenter
             MenuStrip1.Items.Add("Buy ZENMEZO Mail Center", My.Resources.BuyNowGreenButton, AddressOf BuyClick)
         End If
 
-        showBaloonTip(ab, aa, 1)
+        showBaloonTip(ab, aa, ToolTipIcon.Info)
         myclients()
 
 

@@ -482,7 +482,7 @@ Partial Public Class MailCenter
     End Sub
 
     Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsToolStripMenuItem.Click
-        Dim df As DialogResult = OptionsPanelDialog.ShowDialog
+        OptionsPanelDialog.ShowDialog()
     End Sub
     ''' <summary>
     ''' Rebuilds the filter grid from bounced messages saved as files in one folder. Subfolders are
@@ -500,9 +500,8 @@ Partial Public Class MailCenter
             BlockMailClients.Rows.Clear()
 
             For Each fn As String In Directory.GetFiles(fbd.SelectedPath)
-                Dim rmaillist As String = fn
                 ' Every file is read as text, whatever its type.
-                For Each line As String In File.ReadLines(rmaillist)
+                For Each line As String In File.ReadLines(fn)
                     If line.StartsWith("X-Failed-Recipients:") Then
                         Dim dmline As String() = line.Split(":")
                         If dmline.Length <= 1 Then

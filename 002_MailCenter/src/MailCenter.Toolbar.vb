@@ -426,9 +426,9 @@ Partial Public Class MailCenter
 
             Dim save As MsgBoxResult
             save = MsgBox("Changes have not been saved! Save Now?", _
-                          CType(MsgBoxStyle.OkCancel + _
+                          MsgBoxStyle.OkCancel + _
                           MsgBoxStyle.AbortRetryIgnore + _
-                          MsgBoxStyle.Question, MsgBoxStyle), "Mailing Center")
+                          MsgBoxStyle.Question, "Mailing Center")
 
             If save = MsgBoxResult.Yes Then
                 Call UpdateMailList()
