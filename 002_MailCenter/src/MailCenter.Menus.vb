@@ -190,8 +190,8 @@ Partial Public Class MailCenter
     Private Sub LogoutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoutToolStripMenuItem.Click
 
         If BT_Login.MCLogin = True Then
-            Dim mclogin As MailUser = New MailUser
-            mclogin.Autologin = False
+            Dim user As MailUser = New MailUser
+            user.Autologin = False
             LogoutToolStripMenuItem.Text = "Login"
             LogoutToolStripMenuItem.Image = My.Resources.door
 
@@ -199,8 +199,8 @@ Partial Public Class MailCenter
 
         Else
             ' The menu item switches to "Logout" only when the dialog returns OK.
-            Dim bldl As DialogResult = BT_Login.ShowDialog()
-            If bldl = Windows.Forms.DialogResult.OK Then
+            Dim result As DialogResult = BT_Login.ShowDialog()
+            If result = Windows.Forms.DialogResult.OK Then
                 LogoutToolStripMenuItem.Text = "Logout"
                 LogoutToolStripMenuItem.Image = My.Resources.door_in
             End If

@@ -183,21 +183,21 @@ Public Class MailCenterDS
     Public Function GetClientByID(ByVal cid As Integer) As MC_Contacts
 
         Dim cont As New MC_Contacts
-        Dim prd As DataRow
+        Dim contactRow As DataRow
         Dim contactbk As New DataSet
 
         contactbk = MCDB(contactbk)
 
         ' Find returns Nothing for an unknown cid, so the next line throws.
-        prd = contactbk.Tables("ContactBook").Rows.Find(cid)
+        contactRow = contactbk.Tables("ContactBook").Rows.Find(cid)
 
-        cont.ID = prd.Item(0)
-        cont.Name = prd.Item(1)
-        cont.EmailAddress = prd.Item(2)
-        cont.Street = prd.Item(3)
-        cont.City = prd.Item(4)
-        cont.Province = prd.Item(5)
-        cont.Country = prd.Item(6)
+        cont.ID = contactRow.Item(0)
+        cont.Name = contactRow.Item(1)
+        cont.EmailAddress = contactRow.Item(2)
+        cont.Street = contactRow.Item(3)
+        cont.City = contactRow.Item(4)
+        cont.Province = contactRow.Item(5)
+        cont.Country = contactRow.Item(6)
 
         Return cont
     End Function
