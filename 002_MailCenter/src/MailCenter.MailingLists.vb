@@ -37,25 +37,24 @@ Partial Public Class MailCenter
         End If
     End Sub
 
-    Private Sub cscpanel_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles _
+    Private Sub MailCenter_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles _
         Me.FormClosing
         ' Only a user close hides the window to the tray. Closes for other reasons, such as
         ' Windows shutdown or an application exit, go ahead.
         If e.CloseReason = CloseReason.UserClosing Then
             Me.Hide()
-            Me.showBaloonTip("Click here to access Mail Center Menu", "ZENMEZO Mail Center", 1)
+            Me.showBaloonTip("Click here to access Mail Center Menu", "ZENMEZO Mail Center", ToolTipIcon.Info)
             e.Cancel = True
         End If
     End Sub
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles _
+    Private Sub MailCenter_Load(sender As System.Object, e As System.EventArgs) Handles _
         MyBase.Load
         ' Saving stays off until the lists change. Moving rows or deleting them turns it on.
         Me.btnSave.Enabled = False
 
         ' The login state comes from the default instance of the BT_Login form.
-        Dim MCLogin As Boolean = My.Forms.BT_Login.MCLogin
-        If MCLogin = True Then
+        If My.Forms.BT_Login.MCLogin = True Then
 
             Me.LogoutToolStripMenuItem.Text = "Logout"
             Me.LogoutToolStripMenuItem.Image = My.Resources.door_in
@@ -103,7 +102,7 @@ Partial Public Class MailCenter
             MenuStrip1.Items.Add("Buy ZENMEZO Mail Center", My.Resources.BuyNowGreenButton, AddressOf BuyClick)
         End If
 
-        showBaloonTip(ab, aa, 1)
+        showBaloonTip(ab, aa, ToolTipIcon.Info)
         myclients()
 
 
@@ -317,7 +316,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub btnAddFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles btnAddFiles.Click
         GetEmailContacts()
 
@@ -331,7 +330,7 @@ Partial Public Class MailCenter
         Handles PictureBox2.Click, AddToMailingListToolStripMenuItem.Click
         Addtolist()
     End Sub
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub btnEmptyBin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles btnEmptyBin.Click
         EmptyBin()
         ' The bin button stays disabled after emptying, even if the reset failed.
@@ -473,14 +472,14 @@ Partial Public Class MailCenter
                                         rctr += 1
                                     End If
                                 Else
-                                    Dim connextstring As String() = New String() {contactsplit(0), contactsplit(1), "bad", contactsplit(3)}
-                                    BlockMailClients.Rows.Add(connextstring)
+                                    Dim badClient As String() = New String() {contactsplit(0), contactsplit(1), "bad", contactsplit(3)}
+                                    BlockMailClients.Rows.Add(badClient)
                                     badctr += 1
                                 End If
 
                             Else
-                                Dim errexstring As String() = New String() {contactsplit(0), contactsplit(1), "err", contactsplit(3)}
-                                BlockMailClients.Rows.Add(errexstring)
+                                Dim errClient As String() = New String() {contactsplit(0), contactsplit(1), "err", contactsplit(3)}
+                                BlockMailClients.Rows.Add(errClient)
                                 errctr += 1
                             End If
 

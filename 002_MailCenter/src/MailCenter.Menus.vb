@@ -10,7 +10,7 @@ Partial Public Class MailCenter
         ' ones, is then written back.
         Dim bmail As Object = getBadEmail()
         Dim bmailcounts As Integer = 0
-        Dim bemail As Boolean
+        Dim listed As Boolean
         Dim mfstream As New FileStream(befilename, FileMode.Create, FileAccess.Write)
         Dim mcwritestream As New StreamWriter(mfstream)
         Try
@@ -18,19 +18,19 @@ Partial Public Class MailCenter
 
             ' Only selected rows are used, and column 1 holds the address.
             For Each brow As DataGridViewRow In BlockMailClients.SelectedRows
-                bemail = False
+                listed = False
                 Dim k As Integer
                 For k = 0 To UBound(bmail, 1)
                     If bmail(k) = brow.Cells(1).Value Then
                         'The email already exist in the bad email list
 
-                        bemail = True
+                        listed = True
                         Exit For
 
 
                     End If
                 Next
-                If bemail = False Then
+                If listed = False Then
 
                     'if it is not in the list then add it
 
@@ -67,11 +67,11 @@ Partial Public Class MailCenter
     ''' <summary>
     ''' The stored list is fetched again on every call.
     ''' </summary>
-    Function isBadEmail(ByVal emal As String) As Boolean
-        Dim bdmal As Object = getBadEmail()
+    Function isBadEmail(ByVal email As String) As Boolean
+        Dim badMails As Object = getBadEmail()
 
-        For i As Integer = 0 To UBound(bdmal, 1)
-            If emal = bdmal(i) Then
+        For i As Integer = 0 To UBound(badMails, 1)
+            If email = badMails(i) Then
                 Return True
 
 
@@ -85,11 +85,11 @@ Partial Public Class MailCenter
     ''' Checks only the rows now shown in BlockMailClients, which can differ from the saved file
     ''' until UpdateList runs.
     ''' </summary>
-    Function isListed(ByVal emal As String) As Boolean
+    Function isListed(ByVal email As String) As Boolean
 
         For Each rows As DataGridViewRow In BlockMailClients.Rows
 
-            If rows.Cells(1).Value = emal Then
+            If rows.Cells(1).Value = email Then
                 Return True
             End If
 
@@ -190,8 +190,8 @@ Partial Public Class MailCenter
     Private Sub LogoutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoutToolStripMenuItem.Click
 
         If BT_Login.MCLogin = True Then
-            Dim mclogin As MailUser = New MailUser
-            mclogin.Autologin = False
+            Dim user As MailUser = New MailUser
+            user.Autologin = False
             LogoutToolStripMenuItem.Text = "Login"
             LogoutToolStripMenuItem.Image = My.Resources.door
 
@@ -199,8 +199,8 @@ Partial Public Class MailCenter
 
         Else
             ' The menu item switches to "Logout" only when the dialog returns OK.
-            Dim bldl As DialogResult = BT_Login.ShowDialog()
-            If bldl = Windows.Forms.DialogResult.OK Then
+            Dim result As DialogResult = BT_Login.ShowDialog()
+            If result = Windows.Forms.DialogResult.OK Then
                 LogoutToolStripMenuItem.Text = "Logout"
                 LogoutToolStripMenuItem.Image = My.Resources.door_in
             End If
@@ -301,7 +301,7 @@ Partial Public Class MailCenter
     ''' Each dropped file is routed by extension, ignoring case: .raw goes to LoadRaw, .bmc and .txt
     ''' go to getMaillist, and any other file is ignored.
     ''' </summary>
-    Private Sub Panel1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragDrop
+    Private Sub MailingClients_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragDrop
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
@@ -339,7 +339,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub Panel1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragEnter
+    Private Sub MailingClients_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragEnter
         ' Without file-drop data the effect stays None, so the drop is refused.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.All
@@ -347,7 +347,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub Panel1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragOver
+    Private Sub MailingClients_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MailingClients.DragOver
 
         If Not (e.Data.GetDataPresent(DataFormats.FileDrop)) Then
             ' The drag content does not contain File Drop data.
@@ -482,7 +482,7 @@ Partial Public Class MailCenter
     End Sub
 
     Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsToolStripMenuItem.Click
-        Dim df As DialogResult = OptionsPanelDialog.ShowDialog
+        OptionsPanelDialog.ShowDialog()
     End Sub
     ''' <summary>
     ''' Rebuilds the filter grid from bounced messages saved as files in one folder. Subfolders are
@@ -500,9 +500,8 @@ Partial Public Class MailCenter
             BlockMailClients.Rows.Clear()
 
             For Each fn As String In Directory.GetFiles(fbd.SelectedPath)
-                Dim rmaillist As String = fn
                 ' Every file is read as text, whatever its type.
-                For Each line As String In File.ReadLines(rmaillist)
+                For Each line As String In File.ReadLines(fn)
                     If line.StartsWith("X-Failed-Recipients:") Then
                         Dim dmline As String() = line.Split(":")
                         If dmline.Length <= 1 Then

@@ -19,8 +19,8 @@ Partial Public Class MailCenter
         Try
             Using reader As StreamReader = New StreamReader(filename)
                 Dim line As String
-                Dim Iam As Integer = 0
-                Dim eerrors As Integer = 0
+                Dim added As Integer = 0
+                Dim errors As Integer = 0
                 Dim cnt As Integer = 0
                 Dim Badmails As Integer = 0
                 Dim Repeated As Integer = 0
@@ -50,7 +50,7 @@ Partial Public Class MailCenter
                                         ' while bare addresses get "ok".
                                         newClient = New String() {eml(0), eml(1), "---", Today}
                                         MailingClients.Rows.Add(newClient)
-                                        Iam += 1
+                                        added += 1
                                     Else
                                         ' Put to Repeated list
                                         Dim repClient() As String
@@ -71,7 +71,7 @@ Partial Public Class MailCenter
                                 Dim errClient() As String
                                 errClient = New String() {eml(0), eml(1), "err", Today}
                                 BlockMailClients.Rows.Add(errClient)
-                                eerrors += 1
+                                errors += 1
                             End If
                         Else
                             em(i) = Trim(em(i))
@@ -82,7 +82,7 @@ Partial Public Class MailCenter
                                         eml = Split(em(i), "@")
                                         newClient = New String() {eml(0), em(i), "ok", Today}
                                         MailingClients.Rows.Add(newClient)
-                                        Iam += 1
+                                        added += 1
                                     Else
                                         Dim names() As String
                                         names = Split(em(i), "@")
@@ -106,14 +106,14 @@ Partial Public Class MailCenter
                                 Dim errClient() As String
                                 errClient = New String() {em(i), em(i), "err", Today}
                                 BlockMailClients.Rows.Add(errClient)
-                                eerrors += 1
+                                errors += 1
                             End If
                         End If
 
                     Next
                 Loop While line IsNot Nothing
 
-                mcstatus.Text = "Add = " & Iam & " Err = " & eerrors & " Bad = " & Badmails & " Rep = " & Repeated & " Total = " & cnt
+                mcstatus.Text = "Add = " & added & " Err = " & errors & " Bad = " & Badmails & " Rep = " & Repeated & " Total = " & cnt
                 btnSave.Enabled = True
             End Using
 
@@ -305,7 +305,7 @@ Partial Public Class MailCenter
     End Sub
 
 
-    Private Sub FullListToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles FullListToolStripMenuItem.Click
+    Private Sub FullListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FullListToolStripMenuItem.Click
         mailallclients.SendToList.SelectedIndex = 2
         mailallclients.Show()
     End Sub
@@ -379,7 +379,7 @@ Partial Public Class MailCenter
     ''' when present. A missing file or a line without a "~" stops loading with no message. Rows
     ''' read before that stay.
     ''' </summary>
-    Private Sub ToolStripButton6_Click(sender As System.Object, e As System.EventArgs) Handles btnWorkSpace.Click
+    Private Sub btnWorkSpace_Click(sender As System.Object, e As System.EventArgs) Handles btnWorkSpace.Click
         'default block list
         BlockMailClients.Rows.Clear()
 
@@ -411,7 +411,7 @@ Partial Public Class MailCenter
 
     End Sub
 
-    Private Sub ToolStripButton5_Click(sender As System.Object, e As System.EventArgs) Handles btnTrashcan.Click
+    Private Sub btnTrashcan_Click(sender As System.Object, e As System.EventArgs) Handles btnTrashcan.Click
         'Load blocklist
         BlockMailClients.Rows.Clear()
         getBlocklist()
@@ -426,9 +426,9 @@ Partial Public Class MailCenter
 
             Dim save As MsgBoxResult
             save = MsgBox("Changes have not been saved! Save Now?", _
-                          CType(MsgBoxStyle.OkCancel + _
+                          MsgBoxStyle.OkCancel + _
                           MsgBoxStyle.AbortRetryIgnore + _
-                          MsgBoxStyle.Question, MsgBoxStyle), "Mailing Center")
+                          MsgBoxStyle.Question, "Mailing Center")
 
             If save = MsgBoxResult.Yes Then
                 Call UpdateMailList()
