@@ -15,7 +15,7 @@ Public Class CampaignBox
         End If
     End Sub
 
-    Private Sub Campaign_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Campaign_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         If MailCenterSettings.CSMS_RegInfo.zenrorioActivate = True Then
 
@@ -25,7 +25,7 @@ Public Class CampaignBox
             ' the grid swapped.
             Dim dt As DataTable = MCHost.GetMailStatus(CType(dg.Rows(e.RowIndex).Cells(1).Value, String), CType(dg.Rows(e.RowIndex).Cells(0).Value, String))
             Dim MDI As New Form
-            MDI.MdiParent = CType(Me, Form)
+            MDI.MdiParent = Me
             m_ChildFormNumber += 1
             MDI.Text = "Campaign #" & dg.Rows(e.RowIndex).Cells(0).Value & " Status"
             Dim dgv As New DataGridView
@@ -67,7 +67,7 @@ Public Class CampaignBox
         Dim MDI As Form
 
         MDI = New Form
-        MDI.MdiParent = CType(Me, Form)
+        MDI.MdiParent = Me
         m_ChildFormNumber += 1
         MDI.Name = "Campaign"
         MDI.Text = "Campaign"
@@ -82,21 +82,21 @@ Public Class CampaignBox
         dgv.Columns(2).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
         dgv.ReadOnly = True
         dgv.AllowUserToAddRows = False
-        Dim arrEmail(,) As String
+        Dim campaigns(,) As String
         ' The first index selects a field (0 to 4) and the second selects a campaign.
-        arrEmail = MailCenterSettings.MC_EmailAccount.getCampaign
+        campaigns = MailCenterSettings.MC_EmailAccount.getCampaign
 
         ' Any exception ends the whole loop. Rows added before it stay, and later campaigns are
         ' not listed.
         Try
             ' The loop starts at 1, so campaign slot 0 is never listed.
-            For i As Integer = 1 To UBound(arrEmail, 2)
-                dtMailStatus = MCHost.GetMailStatus(arrEmail(0, i), arrEmail(1, i))
+            For i As Integer = 1 To UBound(campaigns, 2)
+                dtMailStatus = MCHost.GetMailStatus(campaigns(0, i), campaigns(1, i))
                 ' The Count column shows the delivered share as a percent. For example, 45 status
                 ' rows against a count of 60 gives 45 / 60 * 100 = 75. A count of 0 gives Infinity
                 ' or NaN because this is floating-point division.
-                Dim percent As Double = CType(dtMailStatus.Rows.Count / CType(arrEmail(3, i), Integer) * 100, Double)
-                dgv.Rows.Add(arrEmail(1, i), arrEmail(0, i), arrEmail(2, i), percent, arrEmail(4, i))
+                Dim percent As Double = dtMailStatus.Rows.Count / CType(campaigns(3, i), Integer) * 100
+                dgv.Rows.Add(campaigns(1, i), campaigns(0, i), campaigns(2, i), percent, campaigns(4, i))
             Next
         Catch ex As Exception
 
@@ -105,13 +105,13 @@ Public Class CampaignBox
         dgv.RowHeadersVisible = False
         dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         dgv.Dock = DockStyle.Fill
-        AddHandler dgv.CellDoubleClick, AddressOf Campaign_CellContentClick
+        AddHandler dgv.CellDoubleClick, AddressOf Campaign_CellDoubleClick
         MDI.Controls.Add(dgv)
         AddHandler MDI.FormClosing, AddressOf MDI_FormClosing
         MDI.WindowState = FormWindowState.Maximized
         MDI.Show()
         MDI = New Form
-        MDI.MdiParent = CType(Me, Form)
+        MDI.MdiParent = Me
         m_ChildFormNumber += 1
         ' The names "Campaign" and "Unsubscribe" are what MDI_FormClosing, ShowCampaigns_Click and
         ' btnUnsubscribe_Click match on.
@@ -127,7 +127,7 @@ Public Class CampaignBox
 
         Try
             Dim dtMailStatus1 As DataTable = MCHost.GetUnSubscribe(UserName)
-            For Each dr As DataRow In CType(dtMailStatus1, DataTable).Rows
+            For Each dr As DataRow In dtMailStatus1.Rows
                 dgv.Rows.Add(dr(1), dr(0), dr(2), dr(4), dr(5))
             Next
         Catch ex As Exception
@@ -148,7 +148,7 @@ Public Class CampaignBox
         Dim ChildForm As Form
 
         ChildForm = New Form
-        ChildForm.MdiParent = CType(Me, Form)
+        ChildForm.MdiParent = Me
         m_ChildFormNumber += 1
         ' The counter also counts the two children created in Load and every detail window, so the
         ' first new window after start-up is "Window 3".
@@ -177,7 +177,7 @@ Public Class CampaignBox
                 dg.Rows.Clear()
                 Try
                     Dim dtMailStatus1 As DataTable = MCHost.GetUnSubscribe(Me.UserName)
-                    For Each dr As DataRow In CType(dtMailStatus1, DataTable).Rows
+                    For Each dr As DataRow In dtMailStatus1.Rows
                         dg.Rows.Add(dr(1), dr(0), dr(2), dr(4), dr(5))
                     Next
                 Catch ex As Exception
@@ -219,7 +219,7 @@ Public Class CampaignBox
         End If
     End Sub
 
-    Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 #End Region
@@ -297,16 +297,16 @@ Public Class CampaignBox
         ' appended, and cont counts them.
         Dim allemail As Object = My.Forms.MailCenter.getBadEmail
         Dim cont As Integer = 0
-        Dim canmove As Boolean
+        Dim listed As Boolean
         For Each row As DataGridViewRow In myGrid.Rows
-            canmove = False
+            listed = False
             For ep As Integer = 0 To UBound(allemail, 1)
                 If allemail(ep) = row.Cells(2).Value Then
-                    canmove = True
+                    listed = True
                     Exit For
                 End If
             Next
-            If canmove = False Then
+            If listed = False Then
                 ' The array grows by one slot each time and keeps its existing entries.
                 ReDim Preserve allemail(UBound(allemail, 1) + 1)
                 allemail(UBound(allemail, 1)) = row.Cells(2).Value
