@@ -111,9 +111,9 @@ Public Class CampaignMethod
         End If
         Return "not found"
     End Function
-    Public Function DeleteEvent(ByVal cmpe As String) As String
+    Public Function DeleteEvent(ByVal eventName As String) As String
         Dim CmpEvent As DataTable = getCampaignEvents()
-        Dim rw As DataRow = CmpEvent.Rows.Find(cmpe)
+        Dim rw As DataRow = CmpEvent.Rows.Find(eventName)
         If Not rw Is Nothing Then
             CmpEvent.Rows.Remove(rw)
             CmpEvent.AcceptChanges()
@@ -148,11 +148,11 @@ Public Class CampaignMethod
                     End If
                     ' A "~" inside a field shifts every later field; a line with more than 16
                     ' parts throws and stops loading.
-                    Dim dt2() As String = Split(ln, "~")
+                    Dim fields() As String = Split(ln, "~")
                     Dim rw As DataRow = DT.NewRow
                     rw.BeginEdit()
-                    For i As Integer = 0 To dt2.Length - 1
-                        rw(i) = dt2(i)
+                    For i As Integer = 0 To fields.Length - 1
+                        rw(i) = fields(i)
                     Next
                     rw.EndEdit()
                     DT.Rows.Add(rw)
@@ -169,14 +169,14 @@ Public Class CampaignMethod
         Return DT
     End Function
     Public Function UpdateEvents(ByVal EventDT As DataTable) As String
-        Dim ff As String
+        Dim result As String
         If EventDT.ExtendedProperties.Contains("error") Then Return "Campaign file error" & EventDT.ExtendedProperties("error")
         For Each rw As DataRow In EventDT.Rows
             If String.Join("", rw.ItemArray).Contains("~") Then Return "Event " & rw(0) & ": no field may contain ""~"""
         Next
         ' Creates the folder first so the FileStream below does not fail on a missing path.
         If Not Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\") Then
-            Dim di As DirectoryInfo = Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\")
+            Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\")
         End If
         Try
             Dim file As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\" & EventDT.TableName & ".mcc"
@@ -193,10 +193,10 @@ Public Class CampaignMethod
             Sw.Close()
             Sw = Nothing
             fs = Nothing
-            ff = "ok"
+            result = "ok"
         Catch ex As Exception
-            ff = ex.Message
+            result = ex.Message
         End Try
-        Return ff
+        Return result
     End Function
 End Class
