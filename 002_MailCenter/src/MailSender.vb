@@ -102,13 +102,13 @@ Friend Class MailSender
         ' create and add the go Button to the FlowLayoutPanel.
         Me.goButton = New System.Windows.Forms.Button
         Me.goButton.Text = "&Go"
-        AddHandler goButton.Click, AddressOf button1_Click
+        AddHandler goButton.Click, AddressOf goButton_Click
         buttons.Controls.Add(Me.goButton)
 
         ' Create and add the cancel Button to the Panel.
         Me.stopButton = New System.Windows.Forms.Button
         Me.stopButton.Text = "&Close"
-        AddHandler stopButton.Click, AddressOf button2_Click
+        AddHandler stopButton.Click, AddressOf stopButton_Click
 
         buttons.Controls.Add(Me.stopButton)
 
@@ -122,9 +122,9 @@ Friend Class MailSender
         ' required event handlers.
         Me.backgroundWorker = New System.ComponentModel.BackgroundWorker
         backgroundWorker.WorkerReportsProgress = True
-        AddHandler backgroundWorker.DoWork, AddressOf backgroundWorker1_DoWork
-        AddHandler backgroundWorker.RunWorkerCompleted, AddressOf backgroundWorker1_RunWorkerCompleted
-        AddHandler backgroundWorker.ProgressChanged, AddressOf backgroundWorker1_ProgressChanged
+        AddHandler backgroundWorker.DoWork, AddressOf backgroundWorker_DoWork
+        AddHandler backgroundWorker.RunWorkerCompleted, AddressOf backgroundWorker_RunWorkerCompleted
+        AddHandler backgroundWorker.ProgressChanged, AddressOf backgroundWorker_ProgressChanged
         Me.Icon = My.Resources.favicon
         Me.StartPosition = FormStartPosition.CenterParent
 
@@ -171,7 +171,7 @@ Friend Class MailSender
     '================================================================================
     '=== Sends an email message. ====================================================
     '================================================================================
-    Private Sub backgroundWorker1_DoWork(ByVal sender As Object, _
+    Private Sub backgroundWorker_DoWork(ByVal sender As Object, _
        ByVal e As System.ComponentModel.DoWorkEventArgs)
         ' Do some time-consuming work on this thread.
         Dim e_list = e.Argument
@@ -216,8 +216,7 @@ Friend Class MailSender
 
                 If fnls.Length > 1 Then
                     mailBody = Replace(e_list(1, 0), "cs_name", fnls(0))
-                    Dim e_add As String = fnls(1).Replace(">", "")
-                    mailBody = Replace(mailBody, "cs_email_add", e_add)
+                    mailBody = Replace(mailBody, "cs_email_add", fnls(1).Replace(">", ""))
                 Else
                     Dim strnew
                     strnew = e_list(1, i).Split("@")
@@ -268,21 +267,21 @@ Friend Class MailSender
         backgroundWorker.ReportProgress(100, "Complete!")
     End Sub
 
-    Delegate Sub AppendTextDelegate(ByVal emlst As String)
+    Delegate Sub AppendTextDelegate(ByVal line As String)
 
-    Private Sub AppendText(ByVal emlst As String)
+    Private Sub AppendText(ByVal line As String)
         If Me.outputTextBox.InvokeRequired Then
             outputTextBox.Invoke( _
                 New MailSender.AppendTextDelegate( _
                     AddressOf AppendText), _
-                New Object() {emlst})
+                New Object() {line})
         Else
-            outputTextBox.AppendText(emlst & Environment.NewLine)
+            outputTextBox.AppendText(line & Environment.NewLine)
         End If
     End Sub
 
 
-    Private Sub backgroundWorker1_ProgressChanged(ByVal sender As Object, _
+    Private Sub backgroundWorker_ProgressChanged(ByVal sender As Object, _
    ByVal e As System.ComponentModel.ProgressChangedEventArgs)
         ' Step the progress bar.
         toolStripProgressBar.Value = e.ProgressPercentage
@@ -298,7 +297,7 @@ Friend Class MailSender
         End If
     End Sub
 
-    Private Sub backgroundWorker1_RunWorkerCompleted(ByVal sender As Object, _
+    Private Sub backgroundWorker_RunWorkerCompleted(ByVal sender As Object, _
        ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         'Stop run worker will cause this function to fire
 
@@ -318,7 +317,7 @@ Friend Class MailSender
         Me.Icon = My.Resources.favicon
     End Sub
 
-    Private Sub button1_Click(ByVal sender As Object, _
+    Private Sub goButton_Click(ByVal sender As Object, _
        ByVal e As System.EventArgs)
         ' Start the BackgroundWorker.
         goButton.Enabled = False
@@ -332,7 +331,7 @@ Friend Class MailSender
 
     End Sub
 
-    Private Sub button2_Click(ByVal sender As Object, _
+    Private Sub stopButton_Click(ByVal sender As Object, _
        ByVal e As System.EventArgs)
         If stopButton.Text = "Cancel" Then
             stopButton.Text = "Close"
