@@ -431,12 +431,12 @@ Public Class CampaignLauncher
         Dim resp As String = cmpf.UpdateEvent(myCmpEvent)
         ' Spaces become "+" so each name stays one command-line argument. Campaign "Spring Sale"
         ' and event "Week 1" give "Spring+Sale Week+1".
-        Dim br_sets As String = myCmpEvent.CampaignName.Replace(" ", "+") & " " & myCmpEvent.EventName.Replace(" ", "+")
+        Dim arguments As String = myCmpEvent.CampaignName.Replace(" ", "+") & " " & myCmpEvent.EventName.Replace(" ", "+")
         Dim mch As New mcImageHost
         Dim logstat As String = mch.LogMailStatus(myCmpEvent.MailID, numClient, myCmpEvent.EventName)
         ' Process.Start returns immediately, so this dialog does not wait for the sending to
         ' finish.
-        Process.Start(IO.Path.Combine(Application.StartupPath, "mailsender.exe"), br_sets)
+        Process.Start(IO.Path.Combine(Application.StartupPath, "mailsender.exe"), arguments)
     End Sub
 
     Private Sub Label8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label8.Click
@@ -453,9 +453,9 @@ Public Class CampaignLauncher
     ''' </summary>
     Public Function GetCurrentMailist() As DataTable
         Dim myDt As New DataTable("MailingList")
-        Dim aryFState As String() = {"Name", "Email", "Status", "Date"}
-        For Each fState As String In aryFState
-            myDt.Columns.Add(fState)
+        Dim columnNames As String() = {"Name", "Email", "Status", "Date"}
+        For Each columnName As String In columnNames
+            myDt.Columns.Add(columnName)
         Next
         With MailCenter.MailingClients
             For Each r As DataGridViewRow In .Rows
@@ -479,9 +479,9 @@ Public Class CampaignLauncher
     ''' </summary>
     Public Function GetSelected() As DataTable
         Dim myDt As New DataTable("MailingList")
-        Dim aryFState As String() = {"Name", "Email", "Status", "Date"}
-        For Each fState As String In aryFState
-            myDt.Columns.Add(fState)
+        Dim columnNames As String() = {"Name", "Email", "Status", "Date"}
+        For Each columnName As String In columnNames
+            myDt.Columns.Add(columnName)
         Next
         With MailCenter.MailingClients
             For Each r As DataGridViewRow In .SelectedRows

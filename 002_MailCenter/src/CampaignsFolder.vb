@@ -94,28 +94,26 @@ Public Class CampaignsFolder
         End If
     End Sub
     Public Sub PopCampaign()
-        Dim geh As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\"
+        Dim folder As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ZENMEZO MailCenter\Campaigns\"
         ListView1.Items.Clear()
         Dim CampaignList As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
-        Dim biz() As String
+        Dim pathParts() As String
         Dim item As ListViewItem
-        Dim z As Integer
         Try
-            CampaignList = FileIO.FileSystem.GetFiles(geh, FileIO.SearchOption.SearchTopLevelOnly, "*.mcc")
-            z = 0
-            Dim rrr As String
-            For Each rrr In CampaignList 'read DB file names
+            CampaignList = FileIO.FileSystem.GetFiles(folder, FileIO.SearchOption.SearchTopLevelOnly, "*.mcc")
+            Dim campaignFile As String
+            For Each campaignFile In CampaignList 'read DB file names
                 ' Splitting the path on the folder separator and reversing puts the file name
-                ' first, e.g. "...\Campaigns\Summer.mcc" gives biz(0) = "Summer.mcc".
-                biz = rrr.Split(IO.Path.DirectorySeparatorChar)
-                System.Array.Reverse(biz)
+                ' first, e.g. "...\Campaigns\Summer.mcc" gives pathParts(0) = "Summer.mcc".
+                pathParts = campaignFile.Split(IO.Path.DirectorySeparatorChar)
+                System.Array.Reverse(pathParts)
                 ' The item text is the file name without its extension, so "Summer.mcc" shows as
                 ' "Summer" and "Spring 2.0.mcc" as "Spring 2.0".
-                Dim gaz As String = IO.Path.GetFileNameWithoutExtension(biz(0))
-                item = New ListViewItem(gaz, 0)
-                item.ToolTipText = (gaz & " Campaigns")
+                Dim baseName As String = IO.Path.GetFileNameWithoutExtension(pathParts(0))
+                item = New ListViewItem(baseName, 0)
+                item.ToolTipText = (baseName & " Campaigns")
                 ' The sub-item keeps the full file name with its extension.
-                item.SubItems.Add(biz(0))
+                item.SubItems.Add(pathParts(0))
                 ListView1.Items.Add(item)
             Next
             ToolStripStatusLabel1.Text = (CStr(ListView1.Items.Count) & " Campaigns")

@@ -44,10 +44,10 @@ Public Class LogStatusFolder
         Me.Text = VwDtble.TableName & " Folder"
     End Sub
     Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
-        For Each _lve As ListViewItem In ListView1.SelectedItems
+        For Each item As ListViewItem In ListView1.SelectedItems
             ' Each selected item opens its own window. SubItems(1) needs at least two columns; the
             ' second column and the first column's text are passed as the two arguments.
-            Dim dtbl As DataTable = ImgHost.GetMailStatus(_lve.SubItems(1).Text, _lve.Text)
+            Dim dtbl As DataTable = ImgHost.GetMailStatus(item.SubItems(1).Text, item.Text)
             Dim logM As New LogStatusFolder(dtbl)
             logM.Show()
         Next
