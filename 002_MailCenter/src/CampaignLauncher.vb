@@ -289,8 +289,7 @@ Public Class CampaignLauncher
                          "PowerPoint Presentations (*.ppt)|*.ppt|" & _
                          "Text Files (*.txt)|*.txt"
         openDlg.Multiselect = True
-        Dim myResult As DialogResult = openDlg.ShowDialog()
-        If myResult = DialogResult.Cancel Then
+        If openDlg.ShowDialog() = DialogResult.Cancel Then
             Exit Sub
         End If
         For Each attached As String In openDlg.FileNames

@@ -124,8 +124,7 @@ Public Class CampaignsFolder
 
     Private Sub NewCampaignsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewCampaignsToolStripMenuItem.Click, NewCampaignFolderToolStripMenuItem.Click, btnNew.Click
         ' The list is reloaded only when the dialog returns OK.
-        Dim Res As DialogResult = CreateCampaign.ShowDialog
-        If Res = Windows.Forms.DialogResult.OK Then
+        If CreateCampaign.ShowDialog = Windows.Forms.DialogResult.OK Then
             PopCampaign()
         End If
 

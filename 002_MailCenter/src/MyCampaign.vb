@@ -84,8 +84,7 @@ Public Class MyCampaign
         campaign.CampaignName = CmpnName
 
         Dim cline As New CampaignLauncher(campaign, "new")
-        Dim drs As DialogResult = cline.ShowDialog()
-        If drs = Windows.Forms.DialogResult.OK Then
+        If cline.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.PopListview()
             ' This replaces the count that PopListview just wrote.
             cmpStatusLabel.Text = cline.cmpname.Text & " event created successfully"
@@ -120,8 +119,7 @@ Public Class MyCampaign
         For Each item As ListViewItem In ListView1.SelectedItems
             Dim campaign As ZENMEZOCampaign = cmpf.GetEvent(item.Text)
             Dim cline As New CampaignLauncher(campaign, "edit")
-            Dim drs As DialogResult = cline.ShowDialog()
-            If drs = Windows.Forms.DialogResult.OK Then
+            If cline.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.PopListview()
                 cmpStatusLabel.Text = "Edit Event ok"
             End If
@@ -159,7 +157,7 @@ Public Class MyCampaign
         For Each item As ListViewItem In ListView1.SelectedItems
             Dim campaign As ZENMEZOCampaign = cmpf.GetEvent(item.Text)
             Dim cline As New CampaignLauncher(campaign, "launch")
-            Dim drs As DialogResult = cline.ShowDialog()
+            cline.ShowDialog()
             cline.Dispose()
         Next
     End Sub
