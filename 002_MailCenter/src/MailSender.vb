@@ -212,16 +212,16 @@ Friend Class MailSender
             mailBody = e_list(1, i)
 
             If InStr(mailBody, ";") = 0 Then
-                Dim fnls() As String = Split(e_list(1, i), "<")
+                Dim nameAndAddress() As String = Split(e_list(1, i), "<")
 
-                If fnls.Length > 1 Then
-                    mailBody = Replace(e_list(1, 0), "cs_name", fnls(0))
-                    mailBody = Replace(mailBody, "cs_email_add", fnls(1).Replace(">", ""))
+                If nameAndAddress.Length > 1 Then
+                    mailBody = Replace(e_list(1, 0), "cs_name", nameAndAddress(0))
+                    mailBody = Replace(mailBody, "cs_email_add", nameAndAddress(1).Replace(">", ""))
                 Else
-                    Dim strnew
-                    strnew = e_list(1, i).Split("@")
+                    Dim addressParts
+                    addressParts = e_list(1, i).Split("@")
 
-                    mailBody = Replace(e_list(1, 0), "cs_name", strnew(0))
+                    mailBody = Replace(e_list(1, 0), "cs_name", addressParts(0))
                     mailBody = Replace(mailBody, "cs_email_add", e_list(1, i))
                 End If
 
