@@ -265,7 +265,7 @@ Public Class TableDialog
         Me.Close()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnbgcolor.Click
+    Private Sub btnbgcolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnbgcolor.Click
         ColorDialog1.AllowFullOpen = True
         If ColorDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
