@@ -64,7 +64,7 @@ Public Class InputTagProperty
                     ' quote kinds are removed.
                     pvalue = pname(UBound(pname)).Replace("'", "")
                     pvalue = pvalue.Replace("""", "")
-                    ' Names are matched case-sensitively, as GetTblAttr matches them.
+                    ' Names are matched case-sensitively, as GetOtherAttr matches them.
                     Select Case Trim(pname(0))
                         Case "id"
                             inptagID.Text = pvalue
@@ -86,7 +86,7 @@ Public Class InputTagProperty
                 Next
                 ' The attributes with no field on this form are kept aside and appended back on
                 ' OK.
-                InpAttr = GetTblAttr(tgatrayy)
+                InpAttr = GetOtherAttr(tgatrayy)
                 WebBrowser1.DocumentText = BuildInputTag()
             End If
         End If
@@ -96,7 +96,7 @@ Public Class InputTagProperty
     ''' This returns Nothing when every token has a field, so callers must check for it. The
     ''' other tokens are kept verbatim, in their original order.
     ''' </summary>
-    Function GetTblAttr(ByVal attr() As String) As String()
+    Function GetOtherAttr(ByVal attr() As String) As String()
         Dim cta As Integer = 0
         Dim attObj As String() = Nothing
         Dim utmpa() As String = {"id", "name", "type", "value", "checked", "class", "align", "style"}

@@ -1,6 +1,6 @@
 Public Class LinkDialog
     Private link_text As String
-    Private InpAttr() As String
+    Private otherAttr() As String
     Private _opentag As String = String.Empty
     Private _StyleString As String = String.Empty
     Private PropString As String = String.Empty
@@ -76,7 +76,7 @@ Public Class LinkDialog
 
                     End Select
                 Next
-                InpAttr = GetTblAttr(propval)
+                otherAttr = GetOtherAttr(propval)
 
             End If
 
@@ -90,7 +90,7 @@ Public Class LinkDialog
     ''' Keeps event-handler and title tokens verbatim, in input order, comparing names lowercased.
     ''' Returns Nothing when none match.
     ''' </summary>
-    Public Function GetTblAttr(ByVal attr() As String) As String()
+    Public Function GetOtherAttr(ByVal attr() As String) As String()
         Dim props(5) As String
         Dim TableAttr() As String = Nothing
 
@@ -225,14 +225,14 @@ Public Class LinkDialog
             For i = 0 To UBound(elips)
                 tab = tab & " " & elips(i)
             Next
-            If InpAttr Is Nothing = False Then
-                For i As Integer = 0 To UBound(InpAttr)
-                    tab = tab & " " & InpAttr(i)
+            If otherAttr Is Nothing = False Then
+                For i As Integer = 0 To UBound(otherAttr)
+                    tab = tab & " " & otherAttr(i)
                 Next
             End If
             tab = tab & ">"
             ' Only the first occurrence of the old opening tag is replaced, which keeps the link
-            ' text and closing tag. Attributes not rebuilt from the fields or held in InpAttr are
+            ' text and closing tag. Attributes not rebuilt from the fields or held in otherAttr are
             ' dropped.
             _htmlanchor = Replace(link_text, _opentag, tab, 1, 1)
         Else

@@ -4,7 +4,7 @@ Public Class PictureDialog
     Dim PropString As String = String.Empty
     Dim opentag As String = String.Empty
     Private _StyleString As String
-    Dim InpAttr As String()
+    Dim otherAttr As String()
     Dim tgname As String
 
     Private Sub PictureDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -81,7 +81,7 @@ Public Class PictureDialog
                     Next
                     ' Keeps event handlers and title as raw text so OK can write them back. They
                     ' have no field in the dialog.
-                    InpAttr = GetTblAttr(Properties)
+                    otherAttr = GetOtherAttr(Properties)
                     PictureBox1.ImageLocation = ImageUrl.Text
                 End If
 
@@ -129,7 +129,7 @@ Public Class PictureDialog
     ''' <summary>
     ''' Returns Nothing when no listed attribute is found. Button1_Click checks for that.
     ''' </summary>
-    Function GetTblAttr(ByVal attr As String()) As String()
+    Function GetOtherAttr(ByVal attr As String()) As String()
         Dim listattr As String() = Nothing
         Dim listattrname As String() = {"onclick", "onmouseover", "onmouseout", "onmousedown", "onmouseup", "title"}
         Dim cnt As Integer = 0
@@ -161,8 +161,8 @@ Public Class PictureDialog
         End Set
     End Property
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Edit mode: rebuilds the tag from the fields plus InpAttr. Attributes with neither a
-        ' field nor an entry in GetTblAttr's list are dropped.
+        ' Edit mode: rebuilds the tag from the fields plus otherAttr. Attributes with neither a
+        ' field nor an entry in GetOtherAttr's list are dropped.
         If (opentag.Length > 0 And opentag.StartsWith("<img")) Then
 
 
@@ -200,10 +200,10 @@ Public Class PictureDialog
             For j = 0 To UBound(prop)
                 currentstr += " " + prop(j)
             Next
-            If (Not InpAttr Is Nothing) Then
-                For k = 0 To UBound(InpAttr)
+            If (Not otherAttr Is Nothing) Then
+                For k = 0 To UBound(otherAttr)
                     ' Written last, after all the attributes that have fields.
-                    currentstr += " " + InpAttr(k)
+                    currentstr += " " + otherAttr(k)
                 Next
             End If
             currentstr += "/>"

@@ -106,7 +106,7 @@ Public Class TagProperty
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
-    Public Function GetTblAttr(ByVal attr() As String) As String()
+    Public Function GetOtherAttr(ByVal attr() As String) As String()
         Dim ve, ve2 As Integer
         Dim resAttr() As String = Nothing
         Dim acol(), ntattr() As String
@@ -245,7 +245,7 @@ Public Class TagProperty
             Next
             ' The attributes the dialog has no field for are kept aside and carried into the
             ' rebuilt tag.
-            tgAttr = GetTblAttr(acol) '分析事件和自訂屬性
+            tgAttr = GetOtherAttr(acol) '分析事件和自訂屬性
         End If
     End Sub
 
