@@ -105,10 +105,8 @@ Public Class BannerHTML
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         If Me.ListView1.SelectedIndices.Count > 0 AndAlso Me.ListView1.SelectedItems(0).SubItems.Count > 1 Then
-            Dim path As String
             ' The second column holds the picture location, which is returned to the caller.
-            path = Me.ListView1.SelectedItems(0).SubItems(1).Text
-            _SelectedImage = path
+            _SelectedImage = Me.ListView1.SelectedItems(0).SubItems(1).Text
             Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
@@ -118,8 +116,7 @@ Public Class BannerHTML
         Dim dlg As New OpenFileDialog
         dlg.Filter = "Image  files (*.jpg *.bmp *.gif *.png)|*.jpg;*.bmp;*.gif;*.png|all files (*.*)|*.*"
         dlg.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyPictures
-        Dim result As DialogResult = dlg.ShowDialog()
-        If result = DialogResult.OK Then
+        If dlg.ShowDialog() = DialogResult.OK Then
             Me.FileTextBox.Text = dlg.FileName
         End If
     End Sub
@@ -230,9 +227,7 @@ Public Class BannerHTML
     Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
         If Me.TreeView1.SelectedNode Is Nothing OrElse Me.TreeView1.SelectedNode.Level > 0 Then
             If Me.ListView1.SelectedIndices.Count > 0 Then
-                Dim path As String
-                path = Me.ListView1.SelectedItems(0).SubItems(1).Text
-                _SelectedImage = path
+                _SelectedImage = Me.ListView1.SelectedItems(0).SubItems(1).Text
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             End If
@@ -267,8 +262,7 @@ Public Class BannerHTML
         If Me.ListView1.SelectedIndices.Count > 0 Then
             ' Folder entries have only one column, so selecting one leaves the preview unchanged.
             If Me.ListView1.SelectedItems(0).SubItems.Count > 1 Then
-                Dim pt As String = Me.ListView1.SelectedItems(0).SubItems(1).Text
-                Me.PictureBox1.ImageLocation = pt
+                Me.PictureBox1.ImageLocation = Me.ListView1.SelectedItems(0).SubItems(1).Text
             End If
         End If
     End Sub

@@ -116,10 +116,8 @@ Public Class CreateNewMail
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         If ListView1.SelectedIndices.Count > 0 Then
-            Dim FileName As String
             ' Uses subitem 1, because the display text has lost its extension.
-            FileName = ListView1.SelectedItems(0).SubItems.Item(1).Text
-            SelectTemplate(FileName)
+            SelectTemplate(ListView1.SelectedItems(0).SubItems.Item(1).Text)
         End If
     End Sub
 End Class

@@ -231,11 +231,9 @@ Public Class FormTagProperty
 
     Private Sub Style_Click(sender As Object, e As EventArgs) Handles Style.Click
         Dim dlg As New StyleDialog
-        Dim dlgresult As DialogResult
 
         dlg.StyleString = tbStyle.Text
-        dlgresult = dlg.ShowDialog
-        If dlgresult = Windows.Forms.DialogResult.OK Then
+        If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             tbStyle.Text = dlg.StyleString
         End If
         dlg.Dispose()

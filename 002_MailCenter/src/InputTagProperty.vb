@@ -184,8 +184,7 @@ Public Class InputTagProperty
         newetg = newetg & " />"
         ' The preview leaves out InpAttr, so onclick and the other handlers never run in the
         ' preview browser.
-        Dim smplhtm As String = "<html><body style='background-color:#D4D0C8;margin:0px'><table width='100%' height='100%'><tr><td align='center'>" & newetg & "</td></tr></table></html>"
-        Return smplhtm
+        Return "<html><body style='background-color:#D4D0C8;margin:0px'><table width='100%' height='100%'><tr><td align='center'>" & newetg & "</td></tr></table></html>"
     End Function
 
     ''' <summary>
@@ -223,8 +222,7 @@ Public Class InputTagProperty
     Private Sub Style_Click(sender As Object, e As EventArgs) Handles Style.Click
         Dim sd As New StyleDialog
         sd.StyleString = tbStyle.Text
-        Dim ret As System.Windows.Forms.DialogResult = sd.ShowDialog()
-        If ret = System.Windows.Forms.DialogResult.OK Then
+        If sd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             tbStyle.Text = sd.StyleString
             WebBrowser1.DocumentText = BuildInputTag()
         End If

@@ -250,11 +250,9 @@ Public Class LinkDialog
     End Sub
 
     Private Sub Style_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Style.Click
-        Dim sbut As DialogResult
         Dim dialog As StyleDialog = New StyleDialog()
         dialog.StyleString = tbStyle.Text
-        sbut = dialog.ShowDialog()
-        If sbut = Windows.Forms.DialogResult.OK Then
+        If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tbStyle.Text = dialog.StyleString
         End If
 

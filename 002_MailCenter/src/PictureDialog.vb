@@ -281,8 +281,7 @@ Public Class PictureDialog
     End Sub
 
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
-        Dim dr As DialogResult = BannerHTML.ShowDialog()
-        If (dr = Windows.Forms.DialogResult.OK) Then
+        If (BannerHTML.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             ImageUrl.Text = BannerHTML.SelectedImage
             PictureBox1.ImageLocation = ImageUrl.Text
         End If
@@ -291,8 +290,7 @@ Public Class PictureDialog
     Private Sub btnStyle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStyle.Click
         Dim sd As New StyleDialog
         sd.StyleString = Style.Text
-        Dim dr As DialogResult = sd.ShowDialog
-        If (dr = Windows.Forms.DialogResult.OK) Then
+        If (sd.ShowDialog = Windows.Forms.DialogResult.OK) Then
             Style.Text = sd.StyleString
         End If
     End Sub

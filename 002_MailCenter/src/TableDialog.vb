@@ -285,8 +285,7 @@ Public Class TableDialog
         Dim dlStyle As New StyleDialog
         ' The current style is passed in and is only replaced when the style dialog returns OK.
         dlStyle.StyleString = tbStyle.Text
-        Dim dlgResult As System.Windows.Forms.DialogResult = dlStyle.ShowDialog()
-        If dlgResult = Windows.Forms.DialogResult.OK Then
+        If dlStyle.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tbStyle.Text = dlStyle.StyleString
         End If
 

@@ -266,10 +266,8 @@ Public Class TagProperty
 
     Private Sub Style_Click(sender As System.Object, e As System.EventArgs) Handles Style.Click
         Dim sfrm As New StyleDialog()
-        Dim sres As DialogResult
         sfrm.StyleString = tbStyle.Text
-        sres = sfrm.ShowDialog()
-        If sres = Windows.Forms.DialogResult.OK Then
+        If sfrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             tbStyle.Text = sfrm.StyleString
         End If
         sfrm.Dispose()
