@@ -125,7 +125,6 @@ Public Class FormTagProperty
             For v As Integer = 0 To UBound(stp)
                 Dim st() As String = stp(v).Split("=")
                 If st(0) = pname Then
-                    st(1) = Chr(34) & nvalue & Chr(34)
                     stp(v) = " " & pname & "=" & Chr(34) & nvalue & Chr(34)
                     ispresent = True : Exit For
                 End If

@@ -197,7 +197,6 @@ Public Class InputTagProperty
             For b = 0 To UBound(stp)
                 Dim sprity As String() = stp(b).Split("=")
                 If sprity(0) = pname Then
-                    sprity(1) = """" & nvalue & """"
                     stp(b) = " " & pname & "=""" & nvalue & """"
                     fgnd = True
                     Exit For

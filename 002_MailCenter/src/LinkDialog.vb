@@ -126,18 +126,13 @@ Public Class LinkDialog
 
         ' A Nothing first element marks an empty list. The first token whose name matches exactly
         ' is overwritten; otherwise the pair is appended.
-        If stp(0) Is Nothing = False Then
+        If stp(0) IsNot Nothing Then
 
 
             For i = 0 To UBound(stp)
                 Dim propitem As String() = stp(i).Split("=")
                 If propitem(0) = pname Then
-                    propitem(1) = """" & nvalue & """"
-                    If pname = "href" Then
-                        stp(i) = pname & "=""" & nvalue & """"
-                    Else
-                        stp(i) = pname & "=""" & nvalue & """"
-                    End If
+                    stp(i) = pname & "=""" & nvalue & """"
 
 
                     pFound = True
@@ -147,21 +142,13 @@ Public Class LinkDialog
 
             If pFound = False Then
                 ReDim Preserve stp(UBound(stp) + 1)
-                If pname = "href" Then
-                    stp.SetValue(pname & "=""" & nvalue & """", UBound(stp))
-                Else
-                    stp.SetValue(pname & "=""" & nvalue & """", UBound(stp))
-                End If
+                stp.SetValue(pname & "=""" & nvalue & """", UBound(stp))
 
             End If
 
         Else
             ReDim stp(0)
-            If pname = "href" Then
-                stp.SetValue(pname & "=""" & nvalue & """", UBound(stp))
-            Else
-                stp.SetValue(pname & "=""" & nvalue & """", UBound(stp))
-            End If
+            stp.SetValue(pname & "=""" & nvalue & """", UBound(stp))
 
         End If
 
@@ -225,7 +212,7 @@ Public Class LinkDialog
             For i = 0 To UBound(elips)
                 tab = tab & " " & elips(i)
             Next
-            If otherAttr Is Nothing = False Then
+            If otherAttr IsNot Nothing Then
                 For i As Integer = 0 To UBound(otherAttr)
                     tab = tab & " " & otherAttr(i)
                 Next

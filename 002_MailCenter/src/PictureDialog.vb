@@ -248,7 +248,6 @@ Public Class PictureDialog
             For k = 0 To UBound(stp)
                 Dim rb As String() = stp(k).Split("="c)
                 If (rb(0) = pname) Then
-                    rb(1) = """" + nvalue + """"
                     stp(k) = " " + pname + "=""" + nvalue + """"
                     isexist = True
                     Exit For

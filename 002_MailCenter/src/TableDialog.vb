@@ -143,7 +143,6 @@ Public Class TableDialog
             For iAttr = 0 To UBound(stp)
                 Dim sAttr As String() = stp(iAttr).Split("="c)
                 If sAttr(0) = pname Then
-                    sAttr(1) = """" & nvalue & """"
                     stp(iAttr) = " " & pname & "=""" & nvalue & """"
                     bDidExist = True
                     Exit For

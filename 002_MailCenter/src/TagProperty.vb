@@ -145,7 +145,6 @@ Public Class TagProperty
             For p2 = 0 To UBound(stp)
                 acol2 = stp(p2).Split("=")
                 If acol2(0) = pname Then
-                    acol2(1) = """" & nvalue & """"
                     stp(p2) = " " & pname & "=""" & nvalue & """"
                     exist = True
                     Exit For
