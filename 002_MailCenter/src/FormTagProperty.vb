@@ -123,8 +123,8 @@ Public Class FormTagProperty
         ' to.
         If Not stp(0) Is Nothing Then
             For v As Integer = 0 To UBound(stp)
-                Dim st() As String = stp(v).Split("=")
-                If st(0) = pname Then
+                Dim pair() As String = stp(v).Split("=")
+                If pair(0) = pname Then
                     stp(v) = " " & pname & "=" & Chr(34) & nvalue & Chr(34)
                     ispresent = True : Exit For
                 End If

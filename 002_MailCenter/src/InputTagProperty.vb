@@ -55,17 +55,17 @@ Public Class InputTagProperty
                 tgatr = tgatr.Trim(" ")
                 ' Only spaces outside quotes separate the attributes. Each token is then read as
                 ' name=value, a bare one such as checked as its own name.
-                Dim tgatrayy() As String = mailallclients.SplitAttributes(tgatr)
-                Dim pname As String()
+                Dim attributes() As String = mailallclients.SplitAttributes(tgatr)
+                Dim pair As String()
                 Dim pvalue As String
-                For t As Integer = 0 To tgatrayy.Length - 1
-                    pname = tgatrayy(t).Split("=".ToCharArray, 2)
+                For t As Integer = 0 To attributes.Length - 1
+                    pair = attributes(t).Split("=".ToCharArray, 2)
                     ' The value runs to the end of the token, so value="a=b" yields "a=b". Both
                     ' quote kinds are removed.
-                    pvalue = pname(UBound(pname)).Replace("'", "")
+                    pvalue = pair(UBound(pair)).Replace("'", "")
                     pvalue = pvalue.Replace("""", "")
                     ' Names are matched case-sensitively, as GetOtherAttr matches them.
-                    Select Case Trim(pname(0))
+                    Select Case Trim(pair(0))
                         Case "id"
                             inptagID.Text = pvalue
                         Case "name"
@@ -86,7 +86,7 @@ Public Class InputTagProperty
                 Next
                 ' The attributes with no field on this form are kept aside and appended back on
                 ' OK.
-                InpAttr = GetOtherAttr(tgatrayy)
+                InpAttr = GetOtherAttr(attributes)
                 WebBrowser1.DocumentText = BuildInputTag()
             End If
         End If
@@ -97,18 +97,18 @@ Public Class InputTagProperty
     ''' other tokens are kept verbatim, in their original order.
     ''' </summary>
     Function GetOtherAttr(ByVal attr() As String) As String()
-        Dim cta As Integer = 0
-        Dim attObj As String() = Nothing
-        Dim utmpa() As String = {"id", "name", "type", "value", "checked", "class", "align", "style"}
+        Dim count As Integer = 0
+        Dim others As String() = Nothing
+        Dim fieldNames() As String = {"id", "name", "type", "value", "checked", "class", "align", "style"}
         For cod = 0 To attr.Length - 1
-            Dim ab As String() = attr(cod).Split("=")
-            If Array.IndexOf(utmpa, Trim(ab(0))) < 0 Then
-                ReDim Preserve attObj(cta)
-                attObj(cta) = attr(cod)
-                cta += 1
+            Dim pair As String() = attr(cod).Split("=")
+            If Array.IndexOf(fieldNames, Trim(pair(0))) < 0 Then
+                ReDim Preserve others(count)
+                others(count) = attr(cod)
+                count += 1
             End If
         Next
-        Return attObj
+        Return others
     End Function
 
     Public Property seltxt() As String
@@ -192,17 +192,17 @@ Public Class InputTagProperty
     ''' entry whose name matches exactly, or appends a new entry.
     ''' </summary>
     Function SetTagProperty(ByVal stp() As String, ByVal pname As String, ByVal nvalue As String) As String()
-        Dim fgnd As Boolean = False
+        Dim found As Boolean = False
         If stp(0) IsNot Nothing Then
             For b = 0 To UBound(stp)
-                Dim sprity As String() = stp(b).Split("=")
-                If sprity(0) = pname Then
+                Dim pair As String() = stp(b).Split("=")
+                If pair(0) = pname Then
                     stp(b) = " " & pname & "=""" & nvalue & """"
-                    fgnd = True
+                    found = True
                     Exit For
                 End If
             Next
-            If fgnd = False Then
+            If found = False Then
                 ReDim Preserve stp(UBound(stp) + 1)
                 stp.SetValue(pname & "=""" & nvalue & """", UBound(stp))
             End If

@@ -23,30 +23,30 @@ Public Class LinkDialog
         ' Only a selection that is wholly one anchor is edited. Any other text becomes the inner
         ' text of a new link with a generated id.
         If link_text.StartsWith("<a") And link_text.EndsWith("</a>") Then
-            Dim endname, x1, x2 As Integer
-            Dim propval As String()
-            Dim propitem As String()
+            Dim endname, stylePos, propStart As Integer
+            Dim attributes As String()
+            Dim pair As String()
             ' endname counts the ">" too, so for <a href="x">t</a> the opening tag is <a
             ' href="x">.
             endname = link_text.IndexOf(">") + 1
             _opentag = Mid(link_text, 1, endname)
 
-            x1 = _opentag.IndexOf("style='")
-            If x1 > -1 Then
-                ' x1 is zero-based and "style='" is 7 characters, so the value starts at one-based
-                ' x1 + 8 and runs to the closing quote. For <a style='color:red'>, x1 = 3 and the
-                ' value is "color:red".
-                _StyleString = Mid(_opentag, x1 + 8, _opentag.IndexOf("'", x1 + 7) - (x1 + 7))
+            stylePos = _opentag.IndexOf("style='")
+            If stylePos > -1 Then
+                ' stylePos is zero-based and "style='" is 7 characters, so the value starts at
+                ' one-based stylePos + 8 and runs to the closing quote. For <a style='color:red'>,
+                ' stylePos = 3 and the value is "color:red".
+                _StyleString = Mid(_opentag, stylePos + 8, _opentag.IndexOf("'", stylePos + 7) - (stylePos + 7))
             Else
-                x1 = _opentag.IndexOf("style=""")
-                If x1 > -1 Then
-                    _StyleString = Mid(_opentag, x1 + 8, _opentag.IndexOf("""", x1 + 7) - (x1 + 7))
+                stylePos = _opentag.IndexOf("style=""")
+                If stylePos > -1 Then
+                    _StyleString = Mid(_opentag, stylePos + 8, _opentag.IndexOf("""", stylePos + 7) - (stylePos + 7))
                 End If
             End If
 
-            x2 = _opentag.IndexOf(" ")
-            If x2 > 0 Then
-                PropString = Mid(_opentag, x2 + 1)
+            propStart = _opentag.IndexOf(" ")
+            If propStart > 0 Then
+                PropString = Mid(_opentag, propStart + 1)
                 PropString = PropString.Replace(">", "")
                 ' Removing the style value leaves style='' behind, so the style case below reads
                 ' _StyleString, not the token.
@@ -54,15 +54,15 @@ Public Class LinkDialog
                 PropString = PropString.Trim(" ")
                 ' Attributes are read as tokens split at spaces outside quotes; a token without "="
                 ' has an empty value.
-                propval = mailallclients.SplitAttributes(PropString)
+                attributes = mailallclients.SplitAttributes(PropString)
 
 
-                For x As Integer = 0 To propval.Length - 1
+                For x As Integer = 0 To attributes.Length - 1
 
-                    propitem = propval(x).Split({"="c}, 2)
-                    Dim av As String = If(propitem.Length > 1, propitem(1), "").Replace("'", "")
+                    pair = attributes(x).Split({"="c}, 2)
+                    Dim av As String = If(pair.Length > 1, pair(1), "").Replace("'", "")
                     av = av.Replace("""", "")
-                    Select Case Trim(propitem(0))
+                    Select Case Trim(pair(0))
                         Case "class"
                             tgclass.Text = av
                         Case "id"
@@ -76,7 +76,7 @@ Public Class LinkDialog
 
                     End Select
                 Next
-                otherAttr = GetOtherAttr(propval)
+                otherAttr = GetOtherAttr(attributes)
 
             End If
 
@@ -92,9 +92,9 @@ Public Class LinkDialog
     ''' </summary>
     Public Function GetOtherAttr(ByVal attr() As String) As String()
         Dim props(5) As String
-        Dim TableAttr() As String = Nothing
+        Dim kept() As String = Nothing
 
-        Dim tcnt As Integer = 0
+        Dim count As Integer = 0
 
         props(0) = "onclick"
         props(1) = "onmouseover"
@@ -105,18 +105,18 @@ Public Class LinkDialog
         Dim x As Integer
 
         For x = 0 To attr.Length - 1
-            Dim ns() As String = attr(x).Split("=")
+            Dim pair() As String = attr(x).Split("=")
             For i = 0 To UBound(props)
-                If props(i) = LCase(ns(0)) Then
-                    ReDim Preserve TableAttr(tcnt)
-                    TableAttr(tcnt) = attr(x)
-                    tcnt += 1
+                If props(i) = LCase(pair(0)) Then
+                    ReDim Preserve kept(count)
+                    kept(count) = attr(x)
+                    count += 1
                     Exit For
                 End If
             Next
         Next
 
-        Return TableAttr
+        Return kept
 
 
     End Function
@@ -130,8 +130,8 @@ Public Class LinkDialog
 
 
             For i = 0 To UBound(stp)
-                Dim propitem As String() = stp(i).Split("=")
-                If propitem(0) = pname Then
+                Dim pair As String() = stp(i).Split("=")
+                If pair(0) = pname Then
                     stp(i) = pname & "=""" & nvalue & """"
 
 
@@ -190,38 +190,38 @@ Public Class LinkDialog
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If _opentag.StartsWith("<a") Then
-            ' elips starts as one Nothing element, so the first SetTagProperty call builds a new
+            ' attrs starts as one Nothing element, so the first SetTagProperty call builds a new
             ' list.
-            Dim elips(0) As String
+            Dim attrs(0) As String
             If tgclass.Text.Length > 0 Then
-                elips = SetTagProperty(elips, "class", tgclass.Text)
+                attrs = SetTagProperty(attrs, "class", tgclass.Text)
             End If
             If aID.Text.Length > 0 Then
-                elips = SetTagProperty(elips, "id", aID.Text)
+                attrs = SetTagProperty(attrs, "id", aID.Text)
             End If
             If hlinkUrl.Text.Length > 0 Then
-                elips = SetTagProperty(elips, "href", hlinkUrl.Text)
+                attrs = SetTagProperty(attrs, "href", hlinkUrl.Text)
             End If
             If aTarget.Text.Length > 0 Then
-                elips = SetTagProperty(elips, "target", aTarget.Text)
+                attrs = SetTagProperty(attrs, "target", aTarget.Text)
             End If
             If tbStyle.Text.Length > 0 Then
-                elips = SetTagProperty(elips, "style", tbStyle.Text)
+                attrs = SetTagProperty(attrs, "style", tbStyle.Text)
             End If
-            Dim tab As String = "<a"
-            For i = 0 To UBound(elips)
-                tab = tab & " " & elips(i)
+            Dim newTag As String = "<a"
+            For i = 0 To UBound(attrs)
+                newTag = newTag & " " & attrs(i)
             Next
             If otherAttr IsNot Nothing Then
                 For i As Integer = 0 To UBound(otherAttr)
-                    tab = tab & " " & otherAttr(i)
+                    newTag = newTag & " " & otherAttr(i)
                 Next
             End If
-            tab = tab & ">"
+            newTag = newTag & ">"
             ' Only the first occurrence of the old opening tag is replaced, which keeps the link
             ' text and closing tag. Attributes not rebuilt from the fields or held in otherAttr are
             ' dropped.
-            _htmlanchor = Replace(link_text, _opentag, tab, 1, 1)
+            _htmlanchor = Replace(link_text, _opentag, newTag, 1, 1)
         Else
             _htmlanchor = MakeAnchor(link_text)
         End If

@@ -5,7 +5,7 @@ Public Class PictureDialog
     Dim opentag As String = String.Empty
     Private _StyleString As String
     Dim otherAttr As String()
-    Dim tgname As String
+    Dim imgTag As String
 
     Private Sub PictureDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Button2.CausesValidation = False
@@ -21,11 +21,11 @@ Public Class PictureDialog
         ImgUrl = String.Empty
         If (IsImgTag = True) Then
             ' Only runs when the Picture setter has accepted an "<img" string.
-            If (tgname.StartsWith("<img") = True And (tgname.EndsWith("/>") = True Or tgname.EndsWith(">") = True)) Then
+            If (imgTag.StartsWith("<img") = True And (imgTag.EndsWith("/>") = True Or imgTag.EndsWith(">") = True)) Then
                 ' Cuts at the first ">", so opentag holds just the opening tag, including any
                 ' "/>".
-                Dim et As Integer = tgname.IndexOf(">") + 1
-                opentag = Mid(tgname, 1, et)
+                Dim et As Integer = imgTag.IndexOf(">") + 1
+                opentag = Mid(imgTag, 1, et)
                 _StyleString = PropertyString("style=")
                 AltText = PropertyString("alt=")
                 ImageAlt.Text = AltText
@@ -102,20 +102,20 @@ Public Class PictureDialog
         Dim ps As Integer = opentag.IndexOf(proptxt)
         If (ps > 0) Then
             ' Converts the 0-based IndexOf result to Mid's 1-based position of the first value
-            ' character. For "<img alt='x'>", "alt=" is at 5, so str = 11, position 10 holds the
-            ' quote and the value is "x".
-            Dim str As Integer = ps + proptxt.Length + 2
+            ' character. For "<img alt='x'>", "alt=" is at 5, so valueStart = 11, position 10
+            ' holds the quote and the value is "x".
+            Dim valueStart As Integer = ps + proptxt.Length + 2
             Try
-                If (Mid(opentag, str - 1, 1) = "'") Then
-                    Dim endind As Integer = opentag.IndexOf("'", str - 1)
-                    Dim leng As Integer = (endind + 1) - str
-                    propvalue = Mid(opentag, str, leng)
-                ElseIf (Mid(opentag, str - 1, 1) = """") Then
+                If (Mid(opentag, valueStart - 1, 1) = "'") Then
+                    Dim endind As Integer = opentag.IndexOf("'", valueStart - 1)
+                    Dim leng As Integer = (endind + 1) - valueStart
+                    propvalue = Mid(opentag, valueStart, leng)
+                ElseIf (Mid(opentag, valueStart - 1, 1) = """") Then
                     ' A value with no closing double quote gives IndexOf -1. The length then
                     ' goes negative, Mid raises, and the Catch returns an empty string.
-                    Dim endind As Integer = opentag.IndexOf("""", str - 1)
-                    Dim leng As Integer = (endind + 1) - str
-                    propvalue = Mid(opentag, str, leng)
+                    Dim endind As Integer = opentag.IndexOf("""", valueStart - 1)
+                    Dim leng As Integer = (endind + 1) - valueStart
+                    propvalue = Mid(opentag, valueStart, leng)
                 End If
 
             Catch ex As Exception
@@ -150,12 +150,12 @@ Public Class PictureDialog
     End Function
     Public Property Picture() As String
         Get
-            Return tgname
+            Return imgTag
         End Get
         Set(ByVal value As String)
             ' Other strings are ignored, which leaves the dialog in new-tag mode.
             If (value.Length > 0 AndAlso value.StartsWith("<img")) Then
-                tgname = value
+                imgTag = value
                 IsImgTag = True
             End If
         End Set
@@ -207,7 +207,7 @@ Public Class PictureDialog
                 Next
             End If
             currentstr += "/>"
-            tgname = currentstr
+            imgTag = currentstr
         Else
             Dim strretval As String = "<img"
             If (ImageID.Text.Length > 0) Then
@@ -235,7 +235,7 @@ Public Class PictureDialog
             End If
 
             strretval += "/>"
-            tgname = strretval
+            imgTag = strretval
         End If
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -246,8 +246,8 @@ Public Class PictureDialog
         ' An array whose first slot is Nothing counts as empty and is recreated with one element.
         If (Not stp(0) Is Nothing) Then
             For k = 0 To UBound(stp)
-                Dim rb As String() = stp(k).Split("="c)
-                If (rb(0) = pname) Then
+                Dim pair As String() = stp(k).Split("="c)
+                If (pair(0) = pname) Then
                     stp(k) = " " + pname + "=""" + nvalue + """"
                     isexist = True
                     Exit For
@@ -274,7 +274,7 @@ Public Class PictureDialog
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' tgname is left untouched, so Picture still returns the tag that was passed in.
+        ' imgTag is left untouched, so Picture still returns the tag that was passed in.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

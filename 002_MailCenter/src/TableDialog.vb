@@ -60,11 +60,11 @@ Public Class TableDialog
                 sObj = mailallclients.SplitAttributes(PropString)
                 Dim iObj As Integer
                 For iObj = 0 To sObj.Length - 1
-                    Dim mObj As String()
-                    mObj = sObj(iObj).Split("="c)
-                    Dim ObjValue As String = If(mObj.Length > 1, mObj(1), "").Replace("'", "")
+                    Dim pair As String()
+                    pair = sObj(iObj).Split("="c)
+                    Dim ObjValue As String = If(pair.Length > 1, pair(1), "").Replace("'", "")
                     ObjValue = ObjValue.Replace("""", "")
-                    Select Case Trim(mObj(0))
+                    Select Case Trim(pair(0))
                         Case Is = "id"
                             FormID.Text = ObjValue
                         Case Is = "class"
@@ -102,25 +102,25 @@ Public Class TableDialog
     ''' Nothing when none match.
     ''' </summary>
     Public Function GetTblAttr(ByVal attr As String()) As String()
-        Dim sTrAttr() As String = Nothing
-        Dim objArr() As String = New String() {"onclick", "onmouseover", "onmouseout", "onmousedown", "onmouseup", "title"}
-        Dim objCount As Integer
-        objCount = 0
-        Dim IATTR As Integer
-        For IATTR = 0 To attr.Length - 1
-            Dim objAttr As String()
-            objAttr = attr(IATTR).Split("="c)
-            Dim IARR As Integer
-            For IARR = 0 To UBound(objArr)
-                If objArr(IARR) = LCase(objAttr(0)) Then
-                    ReDim Preserve sTrAttr(objCount)
-                    sTrAttr(objCount) = attr(IATTR)
-                    objCount += 1
+        Dim kept() As String = Nothing
+        Dim names() As String = New String() {"onclick", "onmouseover", "onmouseout", "onmousedown", "onmouseup", "title"}
+        Dim count As Integer
+        count = 0
+        Dim i As Integer
+        For i = 0 To attr.Length - 1
+            Dim pair As String()
+            pair = attr(i).Split("="c)
+            Dim j As Integer
+            For j = 0 To UBound(names)
+                If names(j) = LCase(pair(0)) Then
+                    ReDim Preserve kept(count)
+                    kept(count) = attr(i)
+                    count += 1
                     Exit For
                 End If
             Next
         Next
-        Return sTrAttr
+        Return kept
     End Function
     Public Property mTable As String
         Get
@@ -141,8 +141,8 @@ Public Class TableDialog
         If Not stp(0) Is Nothing Then
             Dim iAttr As Integer
             For iAttr = 0 To UBound(stp)
-                Dim sAttr As String() = stp(iAttr).Split("="c)
-                If sAttr(0) = pname Then
+                Dim pair As String() = stp(iAttr).Split("="c)
+                If pair(0) = pname Then
                     stp(iAttr) = " " & pname & "=""" & nvalue & """"
                     bDidExist = True
                     Exit For
@@ -221,7 +221,7 @@ Public Class TableDialog
     End Sub
     Public Function MakeTable() As String
         Dim newTag As String = "<table"
-        Dim inserStart As Integer
+        Dim insertStart As Integer
         Dim tdStart As Integer
         If FormID.Text.Length > 0 Then newTag = newTag & " id=""" & FormID.Text & """ "
         If tgclass.Text.Length > 0 Then newTag = newTag & " class=""" & tgclass.Text & """ "
@@ -236,21 +236,21 @@ Public Class TableDialog
         If tbStyle.Text.Length > 0 Then newTag &= " style=""" & tbStyle.Text & """ "
         newTag &= ">" & vbCrLf
 
-        Dim Istr As String = mailallclients.GetIdName("Insert")
-        Dim TDstr As String = mailallclients.GetIdName("Td_")
+        Dim insertId As String = mailallclients.GetIdName("Insert")
+        Dim tdId As String = mailallclients.GetIdName("Td_")
         ' Numbering continues from the next free ids, and each cell uses one Insert and one Td_
         ' number. With 2 rows, 3 columns, Insert5 and Td_8, the cells get Insert5 to Insert10 and
         ' Td_8 to Td_13.
-        inserStart = CInt(Istr.Replace("Insert", ""))
-        tdStart = CInt(TDstr.Replace("Td_", ""))
+        insertStart = CInt(insertId.Replace("Insert", ""))
+        tdStart = CInt(tdId.Replace("Td_", ""))
         Dim irow As Decimal
 
         For irow = 1 To tbrows.Value
             newTag &= "    <tr>" & vbCr
             Dim icol As Integer
             For icol = 1 To CInt(tbcolomns.Text)
-                newTag &= "        <td id=""Td_" & tdStart & """>[Insert" & inserStart & "]</td>" & vbCr
-                inserStart += 1
+                newTag &= "        <td id=""Td_" & tdStart & """>[Insert" & insertStart & "]</td>" & vbCr
+                insertStart += 1
                 tdStart += 1
             Next
             newTag &= "    </tr>" & vbCr

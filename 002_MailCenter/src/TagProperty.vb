@@ -11,7 +11,7 @@ Public Class TagProperty
     Private Sub OK_Button_Click(sender As System.Object, e As System.EventArgs) Handles OK_Button.Click
         Dim np, ve, ve2 As Integer
         Dim newAttr() As String
-        Dim acol() As String
+        Dim pair() As String
         Dim txtstr, newtxt, modString As String
         ' A space after the tag name means the tag already has attributes. The tag is then rebuilt
         ' from its name, the filled fields and the kept attributes. Otherwise the fields are
@@ -52,8 +52,8 @@ Public Class TagProperty
             For ve = 0 To UBound(newAttr)
                 ' Nothing slots and entries without "=" are skipped.
                 If newAttr(ve) IsNot Nothing AndAlso newAttr(ve).IndexOf("=") > 0 Then
-                    acol = newAttr(ve).Split("=")
-                    If acol(1) <> "''" Or acol(1) <> """""" Then
+                    pair = newAttr(ve).Split("=")
+                    If pair(1) <> "''" Or pair(1) <> """""" Then
                         txtstr = txtstr & " " & newAttr(ve)
                     End If
                 End If
@@ -109,15 +109,15 @@ Public Class TagProperty
     Public Function GetOtherAttr(ByVal attr() As String) As String()
         Dim ve, ve2 As Integer
         Dim resAttr() As String = Nothing
-        Dim acol(), ntattr() As String
+        Dim pair(), fieldNames() As String
         ' The names are those the dialog has fields for, matched as the Load reads them; every
         ' other attribute is kept as written. The function returns Nothing when none is left,
         ' which is why the caller tests tgAttr for Nothing.
-        ntattr = New String() {"id", "class", "align", "valign", "width", "height", "bgcolor", "border", "style"}
+        fieldNames = New String() {"id", "class", "align", "valign", "width", "height", "bgcolor", "border", "style"}
         ve2 = 0
         For ve = 0 To attr.Length() - 1
-            acol = attr(ve).Split("=")
-            If Array.IndexOf(ntattr, Trim(acol(0))) < 0 Then
+            pair = attr(ve).Split("=")
+            If Array.IndexOf(fieldNames, Trim(pair(0))) < 0 Then
                 ReDim Preserve resAttr(ve2)
                 resAttr(ve2) = attr(ve)
                 ve2 = ve2 + 1
@@ -140,11 +140,11 @@ Public Class TagProperty
     Public Function SetTagProperty(ByVal stp() As String, ByVal pname As String, ByVal nvalue As String) As String()
         Dim exist As Boolean = False
         Dim p2 As Integer
-        Dim acol2() As String
+        Dim pair() As String
         If stp(0) IsNot Nothing Then
             For p2 = 0 To UBound(stp)
-                acol2 = stp(p2).Split("=")
-                If acol2(0) = pname Then
+                pair = stp(p2).Split("=")
+                If pair(0) = pname Then
                     stp(p2) = " " & pname & "=""" & nvalue & """"
                     exist = True
                     Exit For
@@ -168,16 +168,16 @@ Public Class TagProperty
 
     Private Sub TagProperty_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim p1, ve, i As Integer
-        Dim atw(), acol() As String
-        Dim atwp() As String
+        Dim cssClasses(), attributes() As String
+        Dim pair() As String
         Dim optstr As String
-        Dim atwv As String
+        Dim value As String
 
-        atw = mailallclients.GetCssClass() '取出工具列所使用的class
+        cssClasses = mailallclients.GetCssClass() '取出工具列所使用的class
         ' Index 0 of the GetCssClass result is skipped, and only the first "." is removed from
         ' each class name.
-        For p1 = 1 To UBound(atw)
-            tgclass.Items.Add(Replace(atw(p1), ".", "", 1, 1))
+        For p1 = 1 To UBound(cssClasses)
+            tgclass.Items.Add(Replace(cssClasses(p1), ".", "", 1, 1))
         Next
 
         ' opentag runs from the start of the trimmed selection up to and including the first ">".
@@ -215,36 +215,36 @@ Public Class TagProperty
             optstr = Replace(optstr, _StyleString, "")
             optstr = optstr.Trim(" ")
             ' Only spaces outside quotes separate the attributes, so class='a b' stays one.
-            acol = mailallclients.SplitAttributes(optstr)
-            For ve = 0 To acol.Length() - 1
+            attributes = mailallclients.SplitAttributes(optstr)
+            For ve = 0 To attributes.Length() - 1
                 ' A bare attribute such as nowrap has no "=" and reads as its own name.
-                atwp = acol(ve).Split("=".ToCharArray, 2)
-                atwv = atwp(UBound(atwp)).Replace("'", "")
-                atwv = atwv.Replace("""", "")
-                Select Case Trim(atwp(0))
+                pair = attributes(ve).Split("=".ToCharArray, 2)
+                value = pair(UBound(pair)).Replace("'", "")
+                value = value.Replace("""", "")
+                Select Case Trim(pair(0))
                     Case "id"
-                        Me.FormID.Text = atwv
+                        Me.FormID.Text = value
                     Case "class"
-                        Me.tgclass.SelectedText = atwv
+                        Me.tgclass.SelectedText = value
                     Case "align"
-                        Me.align.Text = atwv
+                        Me.align.Text = value
                     Case "valign"
-                        Me.valign.Text = atwv
+                        Me.valign.Text = value
                     Case "width"
-                        Me.tgwidth.Text = atwv
+                        Me.tgwidth.Text = value
                     Case "height"
-                        Me.tgheight.Text = atwv
+                        Me.tgheight.Text = value
                     Case "bgcolor"
-                        Me.tgbgcolor.Text = atwv
+                        Me.tgbgcolor.Text = value
                     Case "border"
-                        Me.tborder.Text = atwv
+                        Me.tborder.Text = value
                     Case "style" 'Style Handler
                         Me.tbStyle.Text = _StyleString
                 End Select
             Next
             ' The attributes the dialog has no field for are kept aside and carried into the
             ' rebuilt tag.
-            tgAttr = GetOtherAttr(acol) '分析事件和自訂屬性
+            tgAttr = GetOtherAttr(attributes) '分析事件和自訂屬性
         End If
     End Sub
 
