@@ -5,7 +5,7 @@ Imports MailCenter.MailCenterSettings
 <System.Security.Permissions.PermissionSet(System.Security.Permissions.SecurityAction.Demand, Name:="FullTrust")> _
 Public Class BannerHTML
 
-    Dim mhst As MailCenterSettings.mcMailHost = MailCenterSettings.EmailHostSettings.getMailHost()
+    Dim mailHost As MailCenterSettings.mcMailHost = MailCenterSettings.EmailHostSettings.getMailHost()
 
     Dim mytrial As MailCenterSettings.TrialVersion
     Dim mycsMCReg As New zenroRioReg
@@ -139,7 +139,7 @@ Public Class BannerHTML
         Dim parts() As String = vr.Split("\"c)
         Array.Reverse(parts)
 
-        Dim vpath As String = mhst.ImageUrl
+        Dim vpath As String = mailHost.ImageUrl
 
         Try
             ' The selected subfolder's text, for example "Banner", is sent as the server folder
@@ -219,10 +219,10 @@ Public Class BannerHTML
     ''' <summary>
     ''' Browse, upload and delete are switched together. Sample folders turn all three off.
     ''' </summary>
-    Public Sub SetUpLoad(ByVal tsk As Boolean)
-        Me.btnUpload.Enabled = tsk
-        Me.btnBrowse.Enabled = tsk
-        Me.btnDelete.Enabled = tsk
+    Public Sub SetUpLoad(ByVal enabled As Boolean)
+        Me.btnUpload.Enabled = enabled
+        Me.btnBrowse.Enabled = enabled
+        Me.btnDelete.Enabled = enabled
     End Sub
     Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
         If Me.TreeView1.SelectedNode Is Nothing OrElse Me.TreeView1.SelectedNode.Level > 0 Then

@@ -36,22 +36,22 @@ Public Class CreateNewMail
         ListView1.Items.Clear()
 
         Try
-            Dim F As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
-            F = FileIO.FileSystem.GetFiles(Templates, FileIO.SearchOption.SearchTopLevelOnly, "*.htm")
+            Dim files As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
+            files = FileIO.FileSystem.GetFiles(Templates, FileIO.SearchOption.SearchTopLevelOnly, "*.htm")
 
-            Dim im As Integer = 0
+            Dim imageIndex As Integer = 0
             ' Image 0 is used for the first category and image 1 for all the others.
-            If ListBox1.SelectedIndex > 0 Then im = 1
-            For Each F1 As String In F
-                filedir = F1.Split(IO.Path.DirectorySeparatorChar)
+            If ListBox1.SelectedIndex > 0 Then imageIndex = 1
+            For Each file As String In files
+                filedir = file.Split(IO.Path.DirectorySeparatorChar)
                 ' After reversing, element 0 is the file name without its folder.
                 Array.Reverse(filedir)
                 FileName = filedir(0).Split("."c)
                 ' The item text is cut at the first dot, and subitem 1 keeps the whole name.
                 ' For example, "Spring.Sale.htm" is shown as "Spring".
-                Dim F2 As New ListViewItem(FileName(0), im)
-                F2.SubItems.Add(filedir(0))
-                ListView1.Items.Add(F2)
+                Dim item As New ListViewItem(FileName(0), imageIndex)
+                item.SubItems.Add(filedir(0))
+                ListView1.Items.Add(item)
 
             Next
         Catch err As Exception

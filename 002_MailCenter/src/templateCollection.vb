@@ -61,8 +61,8 @@ Public Class templateCollection
     ''' </summary>
     Function CitySmalltrack(ByVal emailadd As String, ByVal mbdy As String, ByVal sbj As String) As String
         If InStr(emailadd, "<") > 0 Then
-            Dim tembr() As String = Split(emailadd, "<")
-            emailadd = Replace(tembr(1), ">", "")
+            Dim parts() As String = Split(emailadd, "<")
+            emailadd = Replace(parts(1), ">", "")
         End If
         Dim temphtml As String = ""
         temphtml += "<html xmlns='http://www.w3.org/1999/xhtml'><head><title>Dralaria.com Enterprise</title>"
@@ -85,11 +85,11 @@ Public Class templateCollection
     ''' </summary>
     Default ReadOnly Property SelectTemplate(ByVal index As Integer, ByVal mailbody As String) As String
         Get
-            Dim templateady As Integer = mailbody.LastIndexOf("</body>")
+            Dim bodyEnd As Integer = mailbody.LastIndexOf("</body>")
             ' A result of -1 means not found. Positions 0 and 1 are also treated as not found and
             ' the footer is appended.
-            If templateady > 1 Then
-                mailbody = mailbody.Insert(templateady, MailFooter.Text & vbCr)
+            If bodyEnd > 1 Then
+                mailbody = mailbody.Insert(bodyEnd, MailFooter.Text & vbCr)
             Else
                 mailbody &= MailFooter.Text
             End If
