@@ -5,7 +5,7 @@ Imports MailCenter.MailCenterSettings
 <System.Security.Permissions.PermissionSet(System.Security.Permissions.SecurityAction.Demand, Name:="FullTrust")> _
 Public Class BannerHTML
 
-    Dim mhst As MailCenterSettings.mcMailHost = MailCenterSettings.EmailHostSettings.getMailHost()
+    Dim mailHost As MailCenterSettings.mcMailHost = MailCenterSettings.EmailHostSettings.getMailHost()
 
     Dim mytrial As MailCenterSettings.TrialVersion
     Dim mycsMCReg As New zenroRioReg
@@ -88,7 +88,7 @@ Public Class BannerHTML
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
     End Sub
@@ -105,10 +105,8 @@ Public Class BannerHTML
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         If Me.ListView1.SelectedIndices.Count > 0 AndAlso Me.ListView1.SelectedItems(0).SubItems.Count > 1 Then
-            Dim path As String
             ' The second column holds the picture location, which is returned to the caller.
-            path = Me.ListView1.SelectedItems(0).SubItems(1).Text
-            _SelectedImage = path
+            _SelectedImage = Me.ListView1.SelectedItems(0).SubItems(1).Text
             Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
@@ -118,8 +116,7 @@ Public Class BannerHTML
         Dim dlg As New OpenFileDialog
         dlg.Filter = "Image  files (*.jpg *.bmp *.gif *.png)|*.jpg;*.bmp;*.gif;*.png|all files (*.*)|*.*"
         dlg.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyPictures
-        Dim result As DialogResult = dlg.ShowDialog()
-        If result = DialogResult.OK Then
+        If dlg.ShowDialog() = DialogResult.OK Then
             Me.FileTextBox.Text = dlg.FileName
         End If
     End Sub
@@ -142,7 +139,7 @@ Public Class BannerHTML
         Dim parts() As String = vr.Split("\"c)
         Array.Reverse(parts)
 
-        Dim vpath As String = mhst.ImageUrl
+        Dim vpath As String = mailHost.ImageUrl
 
         Try
             ' The selected subfolder's text, for example "Banner", is sent as the server folder
@@ -222,17 +219,15 @@ Public Class BannerHTML
     ''' <summary>
     ''' Browse, upload and delete are switched together. Sample folders turn all three off.
     ''' </summary>
-    Public Sub SetUpLoad(ByVal tsk As Boolean)
-        Me.btnUpload.Enabled = tsk
-        Me.btnBrowse.Enabled = tsk
-        Me.btnDelete.Enabled = tsk
+    Public Sub SetUpLoad(ByVal enabled As Boolean)
+        Me.btnUpload.Enabled = enabled
+        Me.btnBrowse.Enabled = enabled
+        Me.btnDelete.Enabled = enabled
     End Sub
     Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
         If Me.TreeView1.SelectedNode Is Nothing OrElse Me.TreeView1.SelectedNode.Level > 0 Then
             If Me.ListView1.SelectedIndices.Count > 0 Then
-                Dim path As String
-                path = Me.ListView1.SelectedItems(0).SubItems(1).Text
-                _SelectedImage = path
+                _SelectedImage = Me.ListView1.SelectedItems(0).SubItems(1).Text
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             End If
@@ -267,8 +262,7 @@ Public Class BannerHTML
         If Me.ListView1.SelectedIndices.Count > 0 Then
             ' Folder entries have only one column, so selecting one leaves the preview unchanged.
             If Me.ListView1.SelectedItems(0).SubItems.Count > 1 Then
-                Dim pt As String = Me.ListView1.SelectedItems(0).SubItems(1).Text
-                Me.PictureBox1.ImageLocation = pt
+                Me.PictureBox1.ImageLocation = Me.ListView1.SelectedItems(0).SubItems(1).Text
             End If
         End If
     End Sub

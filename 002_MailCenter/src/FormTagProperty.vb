@@ -123,9 +123,8 @@ Public Class FormTagProperty
         ' to.
         If Not stp(0) Is Nothing Then
             For v As Integer = 0 To UBound(stp)
-                Dim st() As String = stp(v).Split("=")
-                If st(0) = pname Then
-                    st(1) = Chr(34) & nvalue & Chr(34)
+                Dim pair() As String = stp(v).Split("=")
+                If pair(0) = pname Then
                     stp(v) = " " & pname & "=" & Chr(34) & nvalue & Chr(34)
                     ispresent = True : Exit For
                 End If
@@ -231,11 +230,9 @@ Public Class FormTagProperty
 
     Private Sub Style_Click(sender As Object, e As EventArgs) Handles Style.Click
         Dim dlg As New StyleDialog
-        Dim dlgresult As DialogResult
 
         dlg.StyleString = tbStyle.Text
-        dlgresult = dlg.ShowDialog
-        If dlgresult = Windows.Forms.DialogResult.OK Then
+        If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             tbStyle.Text = dlg.StyleString
         End If
         dlg.Dispose()
